@@ -1,0 +1,57 @@
+Partial Class mConcorrente
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents bJustify As ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Private WithEvents btnNumberedList As ToolStripButton
+    Private WithEvents btnBulletedList As ToolStripButton
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents sortTips As ToolStripButton
+    Friend WithEvents sortTits As ToolStripButton
+    Friend WithEvents Button1 As Button
+    Friend WithEvents totTime As Label
+    Friend WithEvents atrasSch As Button
+    Friend WithEvents frenteSch As Button
+    Friend WithEvents totTits As Label
+    Friend WithEvents txProcurar As ComboBox
+    Friend WithEvents cboSch As ComboBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents TextTip As TextBox
+    Friend WithEvents TextTit As TextBox
+    Friend WithEvents numTip As Label
+    Friend WithEvents firstTip As Button
+    Friend WithEvents lastTip As Button
+    Friend WithEvents previousTip As Button
+    Friend WithEvents newTip As Button
+    Friend WithEvents delTip As Button
+    Friend WithEvents nextTip As Button
+    Friend WithEvents numTitInTits As Label
+    Friend WithEvents firstTit As Button
+    Friend WithEvents lastTit As Button
+    Friend WithEvents previousTit As Button
+    Friend WithEvents newTit As Button
+    Friend WithEvents delTit As Button
+    Friend WithEvents nextTit As Button
+    Friend WithEvents UpTits As Button
+    Friend WithEvents downTits As Button
+    Friend WithEvents UpTips As Button
+    Friend WithEvents downTips As Button
+    Friend WithEvents cboTips As ComboBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents cboTits As ComboBox
+    Friend WithEvents tabConc As TabControl
+    Friend WithEvents t0 As TabPage
+    Friend WithEvents tabEscala As TabControl
+    Friend WithEvents TabPage3 As TabPage
+    Friend WithEvents Rtf4 As caSharp.ExtendedRichTextBox
+    Friend WithEvents Rtf3 As caSharp.ExtendedRichTextBox
+    Friend WithEvents Rtf2 As caSharp.ExtendedRichTextBox
+    Friend WithEvents lbl2 As Label
+    Friend WithEvents lbl4 As Label
+    Friend WithEvents t0nbrEmpresas As TextBox
+    Friend WithEvents lblNbrEmpresas As Label
+    Friend WithEvents lbl3 As Label
+    Friend WithEvents t0nbrServosEscala As TextBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class mEncrypted
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cxCorTexto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cxCorFundo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents WordWrapTrue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WordWrapFalse As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents btnBold As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnUnderline As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnItalic As System.Windows.Forms.ToolStripButton
+    Private WithEvents btnStrikeThrough As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents bAlignLeft As System.Windows.Forms.ToolStripButton
+    Private WithEvents bAlignCenter As System.Windows.Forms.ToolStripButton
+    Private WithEvents bAlignRight As System.Windows.Forms.ToolStripButton
+    Private WithEvents bJustify As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents btnNumberedList As System.Windows.Forms.ToolStripButton
+    Private WithEvents btnBulletedList As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents sortTips As System.Windows.Forms.ToolStripButton
+    Friend WithEvents sortTits As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bCryptPlus As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents textCryptPassWord As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents lblEscrevaAcimaSenha As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdCifrando As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bDesCryptPlus As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents textDesCryptPassWord As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents lblEscrevaDesCryptPW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdDecifrando As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveRtfCrypt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents rtfDoc As caSharp.ExtendedRichTextBox
+    Friend WithEvents rulerDoc As caSharp.TextRuler
+    Friend WithEvents mnuContext As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuContextUndo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuContextRedo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuContextCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuContextCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuContextPast As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuContextSelAllText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents reporCoresInicio As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents myGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents contarMatch As System.Windows.Forms.Button
+    Friend WithEvents substituirTudo As System.Windows.Forms.Button
+    Friend WithEvents Substituir As System.Windows.Forms.Button
+End Class

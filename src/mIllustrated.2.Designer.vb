@@ -1,0 +1,56 @@
+Partial Class mIllustrated
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents OpenToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PrintToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PrintPreviewToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripDropDownButton3 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents salvarComprimindo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents abrirDataBase As ToolStripMenuItem
+    Friend WithEvents bEditarDocs As ToolStripButton
+    Friend WithEvents ToolStripSeparator17 As ToolStripSeparator
+    Friend WithEvents mnuEditSelectAll As ToolStripButton
+    Private WithEvents btnCut As System.Windows.Forms.ToolStripButton
+    Private WithEvents btnCopy As System.Windows.Forms.ToolStripButton
+    Private WithEvents btnPaste As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bAtualizarRec As ToolStripButton
+    Friend WithEvents bSchSubstituir As ToolStripButton
+    Friend WithEvents ToolStripSeparator18 As ToolStripSeparator
+    Private WithEvents btnUndo As System.Windows.Forms.ToolStripButton
+    Private WithEvents btnRedo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cboFontName As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents cboFontSize As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator15 As ToolStripSeparator
+    Friend WithEvents allFontes As ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents corTexto As ToolStripMenuItem
+    Friend WithEvents corDestaque As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents estiloTacaPonto As ToolStripMenuItem
+    Friend WithEvents estiloOnda As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents cxCorTexto As ToolStripMenuItem
+    Friend WithEvents cxCorFundo As ToolStripMenuItem
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents WordWrapTrue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WordWrapFalse As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents btnBold As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnUnderline As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnItalic As System.Windows.Forms.ToolStripButton
+    Private WithEvents btnStrikeThrough As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents bAlignLeft As System.Windows.Forms.ToolStripButton
+    Private WithEvents bAlignCenter As System.Windows.Forms.ToolStripButton
+    Private WithEvents bAlignRight As System.Windows.Forms.ToolStripButton
+    Private WithEvents bJustify As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents btnNumberedList As System.Windows.Forms.ToolStripButton
+    Private WithEvents btnBulletedList As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents sortTips As System.Windows.Forms.ToolStripButton
+End Class

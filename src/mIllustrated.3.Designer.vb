@@ -1,0 +1,57 @@
+Partial Class mIllustrated
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sortTits As ToolStripButton
+    Friend WithEvents Desfragmentar As ToolStripButton
+    Friend WithEvents Button1 As Button
+    Friend WithEvents totTime As Label
+    Friend WithEvents atrasSch As Button
+    Friend WithEvents frenteSch As Button
+    Friend WithEvents totTits As Label
+    Friend WithEvents txProcurar As ComboBox
+    Friend WithEvents cboSch As ComboBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents TextTip As TextBox
+    Friend WithEvents TextTit As TextBox
+    Friend WithEvents numTip As Label
+    Friend WithEvents firstTip As Button
+    Friend WithEvents lastTip As Button
+    Friend WithEvents previousTip As Button
+    Friend WithEvents newTip As Button
+    Friend WithEvents delTip As Button
+    Friend WithEvents nextTip As Button
+    Friend WithEvents numTitInTits As Label
+    Friend WithEvents firstTit As Button
+    Friend WithEvents lastTit As Button
+    Friend WithEvents previousTit As Button
+    Friend WithEvents newTit As Button
+    Friend WithEvents delTit As Button
+    Friend WithEvents nextTit As Button
+    Friend WithEvents rulerDoc As caSharp.TextRuler
+    Friend WithEvents rtfDoc As caSharp.ExtendedRichTextBox
+    Friend WithEvents splitIIlu As SplitContainer
+    Friend WithEvents picIlus As PictureBox
+    Friend WithEvents numPic As Label
+    Friend WithEvents firstPic As Button
+    Friend WithEvents lastPic As Button
+    Friend WithEvents previousPic As Button
+    Friend WithEvents newPic As Button
+    Friend WithEvents delPic As Button
+    Friend WithEvents nextPic As Button
+    Friend WithEvents Label5 As Label
+    Friend WithEvents dataLegenda As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents txLegenda As TextBox
+    Friend WithEvents btnPastPic As ToolStripButton
+    Friend WithEvents mnuContext As ContextMenuStrip
+    Friend WithEvents mnuContextUndo As ToolStripMenuItem
+    Friend WithEvents mnuContextRedo As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As ToolStripSeparator
+    Friend WithEvents mnuContextCut As ToolStripMenuItem
+    Friend WithEvents mnuContextCopy As ToolStripMenuItem
+    Friend WithEvents mnuContextPast As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents mnuContextSelAllText As ToolStripMenuItem
+    Friend WithEvents mnuContextPics As ContextMenuStrip
+End Class
