@@ -1,0 +1,7 @@
+Namespace Global.GreatMark
+
+    Public Class cCif
+
+    End Class
+
+End Namespace

@@ -1,0 +1,7 @@
+Namespace Global.GreatMark
+
+    Public Class cCont
+
+    End Class
+
+End Namespace

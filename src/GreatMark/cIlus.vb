@@ -1,0 +1,7 @@
+Namespace Global.GreatMark
+
+    Public Class cIlus
+
+    End Class
+
+End Namespace

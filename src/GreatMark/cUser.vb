@@ -1,0 +1,7 @@
+Namespace Global.GreatMark
+
+    Public Class cUser
+
+    End Class
+
+End Namespace

@@ -1,0 +1,7 @@
+Namespace Global.GreatMark
+
+    Public Class cbCli
+
+    End Class
+
+End Namespace

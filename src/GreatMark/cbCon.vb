@@ -1,0 +1,7 @@
+Namespace Global.GreatMark
+
+    Public Class cbCon
+
+    End Class
+
+End Namespace

@@ -1,0 +1,7 @@
+Namespace Global.GreatMark
+
+    Public Class csAbr
+
+    End Class
+
+End Namespace

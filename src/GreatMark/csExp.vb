@@ -1,0 +1,7 @@
+Namespace Global.GreatMark
+
+    Public Class csExp
+
+    End Class
+
+End Namespace

@@ -1,0 +1,17 @@
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>
+        Friend ReadOnly Property Settings() As Global.DalvoVex.My.MySettings
+            Get
+                Return Global.DalvoVex.My.MySettings.Default
+            End Get
+        End Property
+
+    End Module
+
+End Namespace

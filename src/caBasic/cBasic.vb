@@ -1,0 +1,7 @@
+Namespace Global.caBasic
+
+    Public Class cBasic
+
+    End Class
+
+End Namespace

@@ -1,0 +1,8 @@
+Namespace Global.caSharp
+
+    Public Class Canvas
+        Inherits System.Windows.Forms.Panel
+
+    End Class
+
+End Namespace

@@ -1,0 +1,7 @@
+Namespace Global.caSharp
+
+    Public Class ImageHandler
+
+    End Class
+
+End Namespace

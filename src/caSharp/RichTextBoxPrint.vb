@@ -1,0 +1,7 @@
+Namespace Global.caSharp
+
+    Public Class RichTextBoxPrint
+
+    End Class
+
+End Namespace

@@ -1,0 +1,4 @@
+Public Class cfgBrightnessForm
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Public Class cfgContrastForm
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Public Class cfgGammaForm
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Public Class cxAbout
+    Inherits System.Windows.Forms.Form
+
+End Class
