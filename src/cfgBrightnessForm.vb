@@ -1,4 +1,13 @@
 Public Class cfgBrightnessForm
-    Inherits System.Windows.Forms.Form
+
+    ''' <summary>Brightness added to every colour channel, from -255 to 255 (0 leaves the picture as it is).</summary>
+    Public Property BrightnessValue As Integer
+        Get
+            Return CInt(nudBrilho.Value)
+        End Get
+        Set(value As Integer)
+            nudBrilho.Value = value
+        End Set
+    End Property
 
 End Class

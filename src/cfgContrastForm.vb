@@ -1,4 +1,13 @@
 Public Class cfgContrastForm
-    Inherits System.Windows.Forms.Form
+
+    ''' <summary>Contrast from -100 (flat grey) through 0 (the picture as it is) to 100.</summary>
+    Public Property ContrastValue As Integer
+        Get
+            Return CInt(nudContraste.Value)
+        End Get
+        Set(value As Integer)
+            nudContraste.Value = value
+        End Set
+    End Property
 
 End Class

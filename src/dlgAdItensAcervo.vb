@@ -57,7 +57,7 @@ Public Class dlgAdItensAcervo
         cboSelTemaCol.Items(2) = "Tipo/Tema - " & eModule.udtAce.divesosTit
         cboSelTemaCol.Items(9) = "Estado - " & eModule.udtAce.divesosTit
         cboSelTemaCol.SelectedIndex = 0
-        copyNumItemSelected = 1
+        copyNumItemSelected = 0
         numItemSelected = 0
 
         Me.putCopyHdlsFromUdtAce()
@@ -78,7 +78,7 @@ Public Class dlgAdItensAcervo
         If copyNumItemSelected <> numItemSelected Then
             ' Runs before putCopyHdlsFromUdtAce, while hdlTits still refers to the list being
             ' left.
-            Me.chkChgs()
+            numItemSelected = copyNumItemSelected : Me.chkChgs() : numItemSelected = cboSelTemaCol.SelectedIndex
             Me.putCopyHdlsFromUdtAce()
             atualTit = 1
             Me.getTip()

@@ -206,6 +206,25 @@ Partial Public Class mAbr
         End Try
     End Sub
 
+    Private Sub btnUnderline_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUnderline.Click
+        Try
+            If rtfDoc.SelectionCharStyle.Underline Then
+                btnUnderline.Checked = False
+                Dim cs As ExtendedRichTextBox.CharStyle = rtfDoc.SelectionCharStyle
+                cs.Underline = False
+                rtfDoc.SelectionCharStyle = cs
+                cs = Nothing
+            Else
+                btnUnderline.Checked = True
+                Dim cs As ExtendedRichTextBox.CharStyle = rtfDoc.SelectionCharStyle
+                cs.Underline = True
+                rtfDoc.SelectionCharStyle = cs
+                cs = Nothing
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
     Private Sub btnStrikeThrough_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnStrikeThrough.Click
         Try
             If rtfDoc.SelectionCharStyle.Strikeout Then

@@ -49,10 +49,10 @@ Partial Public Class mClientes
 
     ''' <summary>
     ''' Unlike the event handlers, this sets the label without calling dataRegistroModulo. It copies
-    ''' myDataRecAbr into the main window's dataRec before testes runs.
+    ''' myDataRecCli into the main window's dataRec before testes runs.
     ''' </summary>
     Private Sub myModulo()
-        mMDIParent.dataRec.Text = myDataRecAbr
+        mMDIParent.dataRec.Text = myDataRecCli
         mMDIParent.txtModulo.Text = "Módulo Clientes"
         testes()
     End Sub

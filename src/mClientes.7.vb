@@ -108,11 +108,13 @@ Partial Public Class mClientes
         udt.SelectedIndex = cboTits.SelectedIndex
         chkChgs()
         ' Reload the tip first when atualTipCBO and udtCli.atualTip differ. yTitFromCBO is set
-        ' only around that getTip call.
+        ' only around that getTip call, and stopCmd is released for it (getTip skips while set).
         If atualTipCBO <> udtCli.atualTip Then
             udtCli.atualTip = atualTipCBO
             yTitFromCBO = True
+            stopCmd = False
             getTip()
+            stopCmd = True
             yTitFromCBO = False
         End If
         yStopCBOs = True

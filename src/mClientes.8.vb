@@ -152,13 +152,11 @@ Partial Public Class mClientes
                     Rtf7.SelectAll()
                 ElseIf Rtf8.Focused Then
                     Rtf8.SelectAll()
+                ElseIf t1EstadoCivil.Focused Then
+                    t1EstadoCivil.SelectAll()
                 End If
             ElseIf tabCliente.SelectedIndex = 2 Then
-                ' Matching is by tab index, not by name prefix. t1EstadoCivil is handled under tab
-                ' 2, and moving it to another page means moving this line with it.
-                If t1EstadoCivil.Focused Then
-                    t1EstadoCivil.SelectAll()
-                ElseIf t2NomeMulher.Focused Then
+                If t2NomeMulher.Focused Then
                     t2NomeMulher.SelectAll()
                 ElseIf t2NivelMulher.Focused Then
                     t2NivelMulher.SelectAll()
@@ -356,11 +354,11 @@ Partial Public Class mClientes
                 If Rtf7.SelectionLength > 0 Then Rtf7.Cut()
             ElseIf Rtf8.Focused Then
                 If Rtf8.SelectionLength > 0 Then Rtf8.Cut()
+            ElseIf t1EstadoCivil.Focused Then
+                If t1EstadoCivil.SelectionLength > 0 Then t1EstadoCivil.Cut()
             End If
         ElseIf tabCliente.SelectedIndex = 2 Then
-            If t1EstadoCivil.Focused Then
-                If t1EstadoCivil.SelectionLength > 0 Then t1EstadoCivil.Cut()
-            ElseIf t2NasceMulher.Focused Then
+            If t2NasceMulher.Focused Then
                 ' Same pattern for t2NasceMulher, which is the only date field handled on tab 2.
                 tmpTextBox.Text = t2NasceMulher.Text
                 If tmpTextBox.SelectionLength > 0 Then tmpTextBox.Cut()

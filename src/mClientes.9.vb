@@ -89,14 +89,12 @@ Partial Public Class mClientes
                 If Rtf7.SelectionLength > 0 Then copyRTF(Rtf7)
             ElseIf Rtf8.Focused Then
                 If Rtf8.SelectionLength > 0 Then copyRTF(Rtf8)
+            ElseIf t1EstadoCivil.Focused Then
+                If t1EstadoCivil.SelectionLength > 0 Then copyText(t1EstadoCivil)
             End If
             Exit Sub
         ElseIf tabCliente.SelectedIndex = 2 Then
-            ' The tab 2 list also reads t1EstadoCivil. Its prefix does not follow the tab
-            ' index, so match fields by control, not by prefix, when moving them.
-            If t1EstadoCivil.Focused Then
-                If t1EstadoCivil.SelectionLength > 0 Then copyText(t1EstadoCivil)
-            ElseIf t2NasceMulher.Focused Then
+            If t2NasceMulher.Focused Then
                 tmpTextBox.Text = t2NasceMulher.Text
                 If tmpTextBox.SelectionLength > 0 Then copyText(tmpTextBox)
             ElseIf t2NomeMulher.Focused Then
@@ -293,13 +291,13 @@ Partial Public Class mClientes
                     Rtf7.Paste()
                 ElseIf Rtf8.Focused Then
                     Rtf8.Paste()
+                ElseIf t1EstadoCivil.Focused Then
+                    t1EstadoCivil.Paste()
                 End If
             ElseIf tabCliente.SelectedIndex = 2 Then
                 ' t2NasceMulher has no paste branch, so pasting does nothing while it has
                 ' focus.
-                If t1EstadoCivil.Focused Then
-                    t1EstadoCivil.Paste()
-                ElseIf t2NomeMulher.Focused Then
+                If t2NomeMulher.Focused Then
                     t2NomeMulher.Paste()
                 ElseIf t2NivelMulher.Focused Then
                     t2NivelMulher.Paste()

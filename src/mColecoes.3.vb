@@ -68,7 +68,7 @@ Partial Public Class mColecoes
     End Sub
     Private Sub yAtualizarCbos()
         ' Lists are rebuilt only when flagged, and each flag is cleared after its refresh.
-        If yAtualizaTodosCboCol Then : atualizarCbos()
+        If yAtualizaTodosCboCol Then : putInUdt_AtualTitsClones() : putInClones_AllUdtAce() : atualizarCbos()
 
             yAtualizaTodosCboCol = False
         End If
@@ -118,7 +118,7 @@ Partial Public Class mColecoes
 
         rtfDoc.BackColor = My.Settings.rtfCol_BackColor
     End Sub
-    Private Sub AddItensCbos_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles AddItensCbos.SelectedIndexChanged
+    Private Sub AddItensCbos_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles AddItensCbos.SelectionChangeCommitted
 
         If yStopCBOs Then Exit Sub
         Select Case Me.AddItensCbos.SelectedIndex
@@ -261,14 +261,14 @@ Partial Public Class mColecoes
                                                selAcervo, txtDataAqui.Value, txtDataTema.Value, myDataRecAce, udt.dblTotalCustoUni, udt.sgl_Iva, _
                                                decTotCusto, Me.qtdTotalCol, clone_hdlTot, stopCmd)
 
-        ' With combo events suppressed, only the save happens and the display is left as it is.
-        If yStopCBOs Then Exit Sub '* parar label alfabético invisível
+        ' With combo events suppressed, only the save and its total happen; the display is left as it is.
+        putInUdt_clones_TotalTits() : If yStopCBOs Then Exit Sub '* parar label alfabético invisível
 
         ' The new record is the last title, so clone_TotalTits becomes both the current title and
         ' the shown id.
         yAtualizarCbos() : numPic = clone_TotalTits : clone_AtualTit = clone_TotalTits : myModulo()
 
-        putInUdt_clones_TotalTits() : getValores()
+        getValores()
 
         cboFirstListTips()
     End Sub

@@ -317,7 +317,7 @@ Partial Public Class mColecoes
                 posFind = CType(doAce,_cbAce).searchFirstPos(udt.strSearch, yForward, clone_BytesRtf, clone_HdlTit, clone_HdlRtf, selAcervo, clone_AtualTit, txTitulo.Text, txtAutor.Text, txtEditor.Text, rtfDoc.Rtf, udt.intNumUni, udt.dblPrecoUni, udt.dblTotalCustoUni, numTemaCol, numSituacao, numPais, numSitio, numEstante, numPrateleira, numColuna, chkCarimbo.Checked, udt.dblPrecoFacial, udt.dblPrecoNaPraca, txtDataAqui.Value, txtDataTema.Value, My.Forms.mMDIParent.dataRec.Text, indexSch, clone_TotalTits, udt.sgl_Iva, txtCustosTotaisColecao.Text, qtdTotalCol, clone_hdlTot, txtId.Text, stopCmd)
                 Cursor.Current = Cursors.Default
                 If posFind >= 0 Then
-                    numPic = clone_AtualTit
+                    numPic = clone_AtualTit : getTip()
                     myDataRecAce = My.Forms.mMDIParent.dataRec.Text
                     ' Any exception from selecting or focusing the match is swallowed, so the
                     ' counters are still refreshed by getLabelsTip.

@@ -15,7 +15,7 @@ Partial Public Class mColecoes
         stopCmd = False
         ' Creation stops once any of these counters reaches 10, unless the licence came from
         ' login; for example, 10 records in any one counter is enough to block.
-        If Not udtLic.ylicenca_FromLogin And (udtAce.totalLic >= 10 Or udtAce.totalLiv >= 10 Or udtAce.totalMod >= 10 Or udtAce.totalMoe >= 10 Or udtAce.totalMus >= 10 Or udtAce.totalUse >= 10) Then
+        If Not udtLic.ylicenca_FromLogin And (udtAce.totalLic >= 10 Or udtAce.totalLiv >= 10 Or udtAce.totalMod >= 10 Or udtAce.totalMoe >= 10 Or udtAce.totalMus >= 10 Or udtAce.totalUse >= 10 Or udtAce.totalSel >= 10) Then
             Call msgBox10Maximo()
         Else
             Call newTipClik()
@@ -79,9 +79,9 @@ Partial Public Class mColecoes
     Private Sub getOnePic()
         ' Each record's pictures are files named by numPic plus "f" for the front or "v" for the
         ' back: numPic 12 loads "12f.jpg" and "12v.jpg" under clone_Path. LoadAsync returns before
-        ' the images appear.
-        picFrente.LoadAsync(clone_Path & numPic & "f.jpg")
-        picVerso.LoadAsync(clone_Path & numPic & "v.jpg")
+        ' the images appear. A record without a picture file shows none.
+        If My.Computer.FileSystem.FileExists(clone_Path & numPic & "f.jpg") Then picFrente.LoadAsync(clone_Path & numPic & "f.jpg") Else picFrente.Image = Nothing
+        If My.Computer.FileSystem.FileExists(clone_Path & numPic & "v.jpg") Then picVerso.LoadAsync(clone_Path & numPic & "v.jpg") Else picVerso.Image = Nothing
     End Sub
 
     Private Sub btnPastPicFrente_Click(sender As Object, e As EventArgs) Handles btnPastPicFrente.Click, contxPastPicFrente.Click
@@ -259,7 +259,7 @@ Partial Public Class mColecoes
         Call searchAny()
     End Sub
 
-    Private Sub txtAutor_TextChanged(sender As Object, e As EventArgs) Handles cboPais.TextChanged, cboEstado.TextChanged, cboColuna.TextChanged, cboPrateleira.TextChanged, cboEstante.TextChanged, cboSitio.TextChanged, txtNumUni.TextChanged, txtPrecoUni.TextChanged, txtTotalCustoUnidades.TextChanged, txtPrecoNaPraca.TextChanged, txtPrecoFacial.TextChanged, txTaxa.TextChanged, txTitulo.TextChanged, txtAutor.TextChanged, txtEditor.TextChanged, cboTemaColecao.TextChanged
+    Private Sub txtAutor_TextChanged(sender As Object, e As EventArgs) Handles cboPais.TextChanged, cboEstado.TextChanged, cboColuna.TextChanged, cboPrateleira.TextChanged, cboEstante.TextChanged, cboSitio.TextChanged, txtNumUni.TextChanged, txtPrecoUni.TextChanged, txtTotalCustoUnidades.TextChanged, txtPrecoNaPraca.TextChanged, txtPrecoFacial.TextChanged, txTaxa.TextChanged, txTitulo.TextChanged, txtAutor.TextChanged, txtEditor.TextChanged, cboTemaColecao.TextChanged, chkCarimbo.CheckedChanged
         ' Any edit to a record field marks the record as changed.
         ynTextChg = True
     End Sub
@@ -272,19 +272,19 @@ Partial Public Class mColecoes
         ynTextChg = True
     End Sub
 
-    Private Sub rtfDoc_LinkClicked(sender As Object, e As LinkClickedEventArgs)
+    Private Sub rtfDoc_LinkClicked(sender As Object, e As LinkClickedEventArgs) Handles rtfDoc.LinkClicked
         ' The clicked link text is passed to site_to to open it.
         Call site_to(e.LinkText)
     End Sub
 
-    Private Sub rtfDoc_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub rtfDoc_KeyDown(sender As Object, e As KeyEventArgs) Handles rtfDoc.KeyDown
         If yStopCBOs Then Exit Sub
         If e.Control AndAlso e.KeyCode = Keys.B Then btnBold.PerformClick()
         If e.Control AndAlso e.KeyCode = Keys.I Then btnItalic.PerformClick() : e.SuppressKeyPress = True
         If e.Control AndAlso e.KeyCode = Keys.U Then btnUnderline.PerformClick()
     End Sub
 
-    Private Sub rtfDoc_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub rtfDoc_MouseUp(sender As Object, e As MouseEventArgs) Handles rtfDoc.MouseUp
         If yStopCBOs Then Exit Sub
         If e.Button = MouseButtons.Right Then
             If rtfDoc.SelectionType = RichTextBoxSelectionTypes.Object OrElse rtfDoc.SelectionType = RichTextBoxSelectionTypes.MultiObject Then
@@ -293,7 +293,7 @@ Partial Public Class mColecoes
         End If
     End Sub
 
-    Private Sub rtfDoc_SelectionChanged(sender As Object, e As EventArgs)
+    Private Sub rtfDoc_SelectionChanged(sender As Object, e As EventArgs) Handles rtfDoc.SelectionChanged
         ' Toolbar and ruler are synced from the selection here. The whole body is in a Try, so any
         ' failure leaves them as they were.
         If yStopCBOs Then Exit Sub
@@ -430,7 +430,7 @@ Partial Public Class mColecoes
 
     End Sub
 
-    Private Sub rulerDoc_RightIndentChanging(NewValue As Integer)
+    Private Sub rulerDoc_RightIndentChanging(NewValue As Integer) Handles rulerDoc.RightIndentChanging
         Try
             rtfDoc.SelectionRightIndent = CInt(rulerDoc.RightIndent * rulerDoc.DotsPerMillimeter)
         Catch ex As Exception
@@ -438,7 +438,7 @@ Partial Public Class mColecoes
         End Try
     End Sub
 
-    Private Sub rulerDoc_LeftIndentChanging(NewValue As Integer)
+    Private Sub rulerDoc_LeftIndentChanging(NewValue As Integer) Handles rulerDoc.LeftIndentChanging
         Try
             rtfDoc.SelectionIndent = CInt(rulerDoc.LeftIndent * rulerDoc.DotsPerMillimeter)
             ' This is the inverse of the ruler update in SelectionChanged. Hanging is stored
@@ -450,7 +450,7 @@ Partial Public Class mColecoes
         End Try
     End Sub
 
-    Private Sub rulerDoc_LeftHangingIndentChanging(NewValue As Integer)
+    Private Sub rulerDoc_LeftHangingIndentChanging(NewValue As Integer) Handles rulerDoc.LeftHangingIndentChanging
         Try
             ' Each term goes through CInt separately, so rounding happens per term and can differ
             ' by one from rounding the difference.
@@ -460,7 +460,7 @@ Partial Public Class mColecoes
         End Try
     End Sub
 
-    Private Sub rulerDoc_BothLeftIndentsChanged(LeftIndent As Integer, HangIndent As Integer)
+    Private Sub rulerDoc_BothLeftIndentsChanged(LeftIndent As Integer, HangIndent As Integer) Handles rulerDoc.BothLeftIndentsChanged
         rtfDoc.SelectionIndent = CInt(rulerDoc.LeftIndent * rulerDoc.DotsPerMillimeter)
         rtfDoc.SelectionHangingIndent = CInt(rulerDoc.LeftHangingIndent * rulerDoc.DotsPerMillimeter) - CInt(rulerDoc.LeftIndent * rulerDoc.DotsPerMillimeter)
     End Sub

@@ -76,7 +76,7 @@ Partial Public Class mConcorrente
     End Sub
 
     Private Sub myModulo()
-        mMDIParent.dataRec.Text = eModule.myDataRecExp
+        mMDIParent.dataRec.Text = eModule.myDataRecCon
         mMDIParent.txtModulo.Text = "Módulo Concorrentes"
         eModule.testes()
     End Sub

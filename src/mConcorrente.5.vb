@@ -157,7 +157,7 @@ Partial Public Class mConcorrente
         ' ynTextChg.
         ynAddTip = True
         mMDIParent.dataRec.Text = Date.Now
-        myDataRecFic = mMDIParent.dataRec.Text
+        myDataRecCon = mMDIParent.dataRec.Text
         Call clearRtfs()
         TextTip.Text = Nothing
         ' & binds looser than +, so the sum is done first. With totTips = 4 this shows "de 5", not
@@ -176,7 +176,7 @@ Partial Public Class mConcorrente
         ynAddTit = True
         Call clearRtfs()
         mMDIParent.dataRec.Text = Date.Now
-        myDataRecFic = mMDIParent.dataRec.Text
+        myDataRecCon = mMDIParent.dataRec.Text
         numTitInTits.Text = udtCon.totalTitsInTip + 1
         totTits.Text = "de " & udtCon.totalTitsInTip + 1
         TextTit.Focus()

@@ -46,7 +46,7 @@ Partial Class mConcorrente
             Exit Sub
         End If
         getRtfs()
-        myDataRecDoc = mMDIParent.dataRec.Text
+        myDataRecCon = mMDIParent.dataRec.Text
 
         ' Any exception from the tab switch or the selection is swallowed, so the labels, timing
         ' and flag reset below still run.

@@ -62,9 +62,9 @@ Partial Public Class mDocs
         If stopCmd Then Exit Sub
         stopCmd = True
         ynRemoverRec = True
-        ' Snapshot of the type count before removal, compared in DefragRegistros to detect that
+        ' Snapshot of the title count before removal, compared in DefragRegistros to detect that
         ' records were dropped.
-        posFind = udtDoc.totTips
+        posFind = udtDoc.totTits
         DefragRegistros()
     End Sub
 
@@ -79,10 +79,10 @@ Partial Public Class mDocs
         UseWaitCursor = True
         CType(doDoc, _cDocs).totalTipsDefrag(udtDoc.path, udtDoc.hdlTip, udtDoc.hdlTit, udtDoc.hdlRtf, udtDoc.totTips, udtDoc.totTits, ynRemoverRec, stopCmd)
         UseWaitCursor = False
-        ' posFind holds the type count from before the defrag, set in yesRemoveRec. If records
+        ' posFind holds the title count from before the defrag, set in yesRemoveRec. If records
         ' were removed, the count shrank, so the current type is clamped and the lists are
-        ' rebuilt. Example: posFind 10, totTips now 8, atualTip 9 becomes 8.
-        If posFind > udtDoc.totTips Then
+        ' rebuilt. Example: totTips now 8, atualTip 9 becomes 8.
+        If posFind > udtDoc.totTits Then
             If udtDoc.atualTip > udtDoc.totTips Then udtDoc.atualTip = udtDoc.totTips
             mMDIParent.my_Estatisticas()
             cboFirstListTips()

@@ -75,6 +75,7 @@ Partial Public Class mEncrypted
             ynCrypt = True
             Cursor.Current = Cursors.WaitCursor
             doCif.upDateRecord(TextTip.Text, TextTit.Text, udtCif.hdlTip, udtCif.hdlTit, udtCif.hdlRtf, udtCif.atualTip, udtCif.atualTit, strCifrada, udtCif.lenRtf, ynCrypt, stopCmd)
+            saveTipo = TextTip.Text
             If yStopCBOs = True Then Exit Sub
             cboFirstListTips()
             cboFirstListTits()

@@ -204,8 +204,9 @@ Partial Public Class mEncrypted
         If stopCmd Then Exit Sub
         stopCmd = True
 
-        ' An empty search box does nothing, but the flags are still reset at the end.
+        ' An empty search box does nothing, and pending edits stay pending.
         If txProcurar.Text = Nothing Then
+            stopCmd = False : Exit Sub
         Else
             addCobs(txProcurar, udt.strSearch)
             indexSch = cboSch.SelectedIndex
@@ -237,7 +238,8 @@ Partial Public Class mEncrypted
                 If posFind < 0 Then
                 Else
                     myDataRecCif = mMDIParent.dataRec.Text
-                    rtfDoc.Rtf = strCifrada
+                    If ynCrypt Then rtfDoc.Text = "Texto cifrado!" Else rtfDoc.Rtf = strCifrada
+                    yesDocVisivel = Not ynCrypt
 
                     Try
 
@@ -351,10 +353,10 @@ Partial Public Class mEncrypted
             udtCif.hdlTip, udtCif.hdlTit, udtCif.hdlRtf, udtCif.totTips,
             udtCif.totTits, ynRemoverRec, stopCmd)
         UseWaitCursor = False
-        ' posFind holds the category count taken before compaction (set in yesRemoveRec_Click). If
+        ' posFind holds the title count taken before compaction (set in yesRemoveRec_Click). If
         ' the count dropped, the current index is clamped. Example: 8 categories become 6, so
         ' atualTip 7 becomes 6.
-        If posFind > udtCif.totTips Then
+        If posFind > udtCif.totTits Then
             If udtCif.atualTip > udtCif.totTips Then udtCif.atualTip = udtCif.totTips
 
             mMDIParent.my_Estatisticas()
@@ -383,9 +385,9 @@ Partial Public Class mEncrypted
 
         stopCmd = True
         ynRemoverRec = True
-        ' Remembers the category count so DefragRegistros can tell whether categories were
+        ' Remembers the title count so DefragRegistros can tell whether records were
         ' removed.
-        posFind = udtCif.totTips
+        posFind = udtCif.totTits
         DefragRegistros()
     End Sub
 

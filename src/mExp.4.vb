@@ -214,6 +214,26 @@ Partial Public Class mExp
 
     End Try
   End Sub
+  Private Sub btnUnderline_Click(sender As Object, e As EventArgs) Handles btnUnderline.Click
+    Try
+      ' Toggle underline
+      If rtfDoc.SelectionCharStyle.Underline Then
+        Me.btnUnderline.Checked = False
+        Dim charSt As caSharp.ExtendedRichTextBox.CharStyle = rtfDoc.SelectionCharStyle
+        charSt.Underline = False
+        rtfDoc.SelectionCharStyle = charSt
+        charSt = Nothing
+      Else
+        Me.btnUnderline.Checked = True
+        Dim charSt As caSharp.ExtendedRichTextBox.CharStyle = rtfDoc.SelectionCharStyle
+        charSt.Underline = True
+        rtfDoc.SelectionCharStyle = charSt
+        charSt = Nothing
+      End If
+    Catch ex As Exception
+
+    End Try
+  End Sub
   Private Sub btnStrikeThrough_Click(sender As Object, e As EventArgs) Handles btnStrikeThrough.Click
     Try
       ' Toggle StrikeThrough

@@ -397,7 +397,7 @@ Public Class mMDIParent
                     txtModulo.Text = "Módulo Clientes"
                     myOk = True
                     Exit For
-                ElseIf ChildForm.Text = "Concorrentes" And txtModulo.Text <> "Fecho Concorrentes" Then
+                ElseIf ChildForm.Text = "Marketing - Concorrentes" And txtModulo.Text <> "Fecho Concorrentes" Then
                     dataRec.Text = myDataRecCon
                     txtModulo.Text = "Módulo Concorrentes"
                     myOk = True

@@ -150,7 +150,7 @@ Public Class mPicEditor
 
     Private Sub gama_Img_Click(sender As Object, e As EventArgs) Handles gama_Img.Click
         Dim f As New cfgGammaForm
-        f.RedComponent = f.GreenComponent = f.BlueComponent = 0
+        f.RedComponent = 1 : f.GreenComponent = 1 : f.BlueComponent = 1
         If (f.ShowDialog = System.Windows.Forms.DialogResult.OK) Then
             Me.Cursor = Cursors.WaitCursor
             imgHandler._currentBitmap = Canvas1.CanvasImage

@@ -461,7 +461,7 @@ Public Class mPrevio
     End Sub
     Private Sub cxCorFundo_Click(sender As Object, e As EventArgs) Handles cxCorFundo.Click
         Try
-            My.Settings.rtfPre_BackColor = GetColor(rtfDoc.SelectionColor)
+            My.Settings.rtfPre_BackColor = GetColor(rtfDoc.BackColor)
             rtfDoc.BackColor = My.Settings.rtfPre_BackColor
         Catch ex As Exception
         End Try
