@@ -46,6 +46,7 @@ Partial Class mConcorrente
             Exit Sub
         End If
         getRtfs()
+        getOnePic()
         myDataRecCon = mMDIParent.dataRec.Text
 
         ' Any exception from the tab switch or the selection is swallowed, so the labels, timing

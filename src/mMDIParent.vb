@@ -68,6 +68,7 @@ Public Class mMDIParent
     Private Sub mMDIParent_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         '  next line = permite gravar e aceder dimensões do MDI parent
+        Me.StartPosition = FormStartPosition.Manual ' Mono centres a CenterScreen form after Load
         Me.Location = My.Settings.locMDI
         Me.Size = My.Settings.sizeMDI
         modulo_Checked = My.Settings.moduloChecked

@@ -75,7 +75,7 @@ Namespace Global.GreatMark
             d.Head = s.Head
             d.Texts = New String() {s.t0Subsidia, s.t0SubsidiariaDeQuem, s.t0EmpresaPubPrivada, s.t0Mail, s.t0Movel, s.t0Comercial,
                      s.t0Site, s.t0nbrEmpresas, s.t0nbrServosEscala, s.t0DataPerfil, s.t1nbrEmpregaSubsidiarias,
-                     s.t1nbrSubsidiarias, s.t2FaturacaoAno, s.t2LucroAno}.Select(Function(x) RTrim(x)).ToArray()
+                     s.t1nbrSubsidiarias, s.t2FaturacaoAno, s.t2LucroAno}
             d.Dates = New Date() {s.t2DataFimAnoFiscal}
             d.Pos = s.Pos
             d.Lens = s.Lens
@@ -114,14 +114,14 @@ Namespace Global.GreatMark
             Dim l() As Integer = Nothing
             Dim r() As String = ReadRtfs(MainFields, New Short() {hdlRtf0, hdlRtf6, hdlRtf48}, l)
             NextTit = d.Head.NextTit : BackTit = d.Head.BackTit : numTitInTits = d.Head.numTitInTits
-            dataRec = RTrim(d.Head.DataRec) : numPic = d.Head.numPic
+            dataRec = d.Head.DataRec : numPic = d.Head.numPic
             rtf0 = r(0) : len0 = l(0) : rtf6 = r(1) : len6 = l(1) : rtf48 = r(2) : len48 = l(2)
             subsidia = d.Texts(0) : subsidiariaDeQuem = d.Texts(1) : empresaPubPrivada = d.Texts(2) : mail = d.Texts(3)
             movel = d.Texts(4) : comercial = d.Texts(5) : site = d.Texts(6) : nbrEmpresas = d.Texts(7)
             nbrServosEscala = d.Texts(8) : dataPerfil = d.Texts(9) : nbrEmpregaSubsidiarias = d.Texts(10)
             nbrSubsidiarias = d.Texts(11) : faturacaoAno = d.Texts(12) : lucroAno = d.Texts(13)
             fimAnoFiscal = d.Dates(0)
-            Return RTrim(d.Head.Name)
+            Return d.Head.Name
         End Function
 
         Public Sub ReadRtfs3(ByRef rtf31 As String, ByRef len31 As Integer, ByRef rtf32 As String, ByRef len32 As Integer,

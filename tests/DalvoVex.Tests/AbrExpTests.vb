@@ -5,6 +5,16 @@ Namespace DalvoVex.Tests
     ''' own handlers, on a store opened as cxLogin.load_Abr / load_Exp open it.
     ''' </summary>
     Public Class AbrExpTests
+        Implements IDisposable
+
+        ''' <summary>
+        ''' The main window's default instance, made by the forms' calls, is disposed after each
+        ''' test: left to the finalizer, its tool-strip combo box throws at domain unload under Mono
+        ''' and the runner's summary is lost.
+        ''' </summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Global.DalvoVex.My.MyProject.Forms.mMDIParent = Nothing
+        End Sub
 
         Private Shared Function abrirAbr(Optional ByVal pasta As String = Nothing) As String
             If pasta Is Nothing Then pasta = novaPasta()
@@ -171,6 +181,47 @@ Namespace DalvoVex.Tests
             Assert.Equal("um texto", f.rtfDoc.Text.TrimEnd())
             f.Close()
             closeAbr()
+        End Sub
+
+        <Fact>
+        Public Sub SemLicenca_DecimaAbreviaturaAceite_DecimaPrimeiraRecusadaComAMensagem()
+            abrirAbr()
+            Dim stopCmd As Boolean
+            For n As Integer = 2 To 9
+                doAbr.addNewTitLenDoc("t" & n, udtAbr.hdlTip, udtAbr.hdlRtf, udtAbr.atualTip, "", "", udtAbr.totTips, stopCmd)
+            Next
+            udtLic.ylicenca_FromLogin = False
+            Dim f As mAbr = novoForm()
+            Assert.Empty(responder(Sub() novoRegisto(f, "dez", "d")))
+            Assert.Equal(10, udtAbr.totTips)
+            Assert.Single(responder(Sub() f.newTit.PerformClick()))
+            Assert.Equal("dez", f.TextTit.Text)
+            f.Close()
+            Assert.Equal(10, udtAbr.totTips)
+            closeAbr()
+        End Sub
+
+        <Fact>
+        Public Sub AbrirOutraPasta_MostraAsAbreviaturasDessaPasta()
+            Dim outra As String = abrirAbr()
+            Dim stopCmd As Boolean
+            doAbr.addNewTitLenDoc("de la", udtAbr.hdlTip, udtAbr.hdlRtf, udtAbr.atualTip, "", "", udtAbr.totTips, stopCmd)
+            closeAbr()
+            Dim antes As String = My.Settings.locOutraPastaAbr
+            abrirAbr()
+            Dim f As mAbr = novoForm()
+            novoRegisto(f, "daqui", "d")
+            responder(Sub() f.abrirDataBase.PerformClick(),
+                      Sub(d)
+                          folder_Browser_Dialog.SelectedPath = outra
+                          d.DialogResult = DialogResult.OK
+                      End Sub)
+            Assert.Equal(outra, udtAbr.path)
+            Assert.Equal(outra, My.Settings.locOutraPastaAbr)
+            Assert.Equal({"1:: ", "2:: de la"}, titulos(f))
+            f.Close()
+            closeAbr()
+            My.Settings.locOutraPastaAbr = antes
         End Sub
 
         <Fact>

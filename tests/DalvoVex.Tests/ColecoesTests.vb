@@ -1,15 +1,34 @@
 Namespace DalvoVex.Tests
 
     Public Class ColecoesTests
+        Implements IDisposable
+
+        Private Shared ReadOnly janelas As New List(Of mColecoes)
 
         Private Const privado As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
 
-        ''' <summary>A new collections store in a fresh folder, opened as the login does.</summary>
-        Private Shared Sub abrirLoja()
+        ''' <summary>
+        ''' After each test its windows are closed (saving what they hold), then its store, and the closed
+        ''' forms are finalized while the display is still there.
+        ''' </summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
             For Each janela As Form In mdi().MdiChildren
                 janela.Close()
             Next
+            ' Mono leaves the text box of the date/time menu to the finalizer, which fails once the display
+            ' is gone.
+            For Each janela As mColecoes In janelas
+                CType(GetType(mColecoes).GetProperty("txtCustom", privado).GetValue(janela), IDisposable).Dispose()
+            Next
+            janelas.Clear()
             If doAce IsNot Nothing AndAlso udtAce.hdlLiv > 0 Then closeAce()
+            udtAce = New typAce
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+        End Sub
+
+        ''' <summary>A new collections store in a fresh folder, opened as the login does.</summary>
+        Private Shared Sub abrirLoja()
             Dim pasta As String = Path.Combine(Path.GetTempPath(), "dvxAce" & Guid.NewGuid().ToString("N")) & "\"
             doAce = New GreatMark.cbAce
             udtAce = New typAce
@@ -35,7 +54,8 @@ Namespace DalvoVex.Tests
         Private Shared Function abrirJanela() As mColecoes
             mdi().Show()
             mdi().moduloSelect(10)
-            Return mdi().MdiChildren.OfType(Of mColecoes)().Single()
+            janelas.Add(mdi().MdiChildren.OfType(Of mColecoes)().Single())
+            Return janelas.Last()
         End Function
 
         Private Shared Sub chamar(ByVal alvo As Object, ByVal nome As String)

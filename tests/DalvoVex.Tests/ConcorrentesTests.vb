@@ -2,12 +2,47 @@ Namespace DalvoVex.Tests
 
     Public Class ConcorrentesTests
 
+        ' Starts the program in a new folder, runs the test and closes every window and file, even
+        ' when the test fails (VB has 255 file numbers, kept per calling assembly: the program's files
+        ' are closed by the program's own FileClose).
+        Private Shared Sub comPrograma(ByVal teste As Action(Of mMDIParent))
+            Dim mdi As mMDIParent = entrar()
+            Try
+                teste(mdi)
+            Finally
+                For Each c As Form In mdi.MdiChildren
+                    Try
+                        c.Close()
+                    Catch ex As Exception
+                    End Try
+                Next
+                udtLic.ylicenca_FromLogin = False
+                doBas.CloseAll()
+            End Try
+        End Sub
+
         ' Opens the Concorrentes window as the main menu does, in the program started by entrar().
         Private Shared Function abrir(ByVal mdi As mMDIParent) As mConcorrente
             ynLoadCon = False
             mdi.moduloSelect(7)
-            Return mdi.MdiChildren.OfType(Of mConcorrente).Last()
+            Dim f As mConcorrente = mdi.MdiChildren.OfType(Of mConcorrente).Last()
+            esperarLogo(f)
+            Return f
         End Function
+
+        ' Mono's PictureBox takes no LoadAsync while one runs: after a click that loads a record the
+        ' logo is let finish loading, as it would by the time a user clicks again.
+        Private Shared Sub esperarLogo(ByVal f As mConcorrente)
+            Dim fim As Date = Date.Now.AddMilliseconds(400)
+            Do While Date.Now < fim
+                Application.DoEvents()
+            Loop
+        End Sub
+
+        Private Shared Sub clicar(ByVal f As mConcorrente, ByVal b As Button)
+            b.PerformClick()
+            esperarLogo(f)
+        End Sub
 
         ' Closes the window and the files, opens them again as the login does and reopens the window.
         Private Shared Function reiniciar(ByVal mdi As mMDIParent, ByVal f As mConcorrente) As mConcorrente
@@ -58,159 +93,154 @@ Namespace DalvoVex.Tests
 
         <Fact>
         Public Sub DoisConcorrentesGuardados_ReiniciarMostraCadaUmComOsSeusValores()
-            Dim mdi As mMDIParent = entrar()
-            Dim f As mConcorrente = doisConcorrentes(mdi)
-            Assert.Equal(2, udtCon.totTips)
-            Assert.Equal(3, udtCon.totTits)
+            comPrograma(Sub(mdi)
+                Dim f As mConcorrente = doisConcorrentes(mdi)
+                Assert.Equal(2, udtCon.totTips)
+                Assert.Equal(3, udtCon.totTits)
 
-            f = reiniciar(mdi, f)
-            Assert.Equal(3, udtCon.totTits)
-            f.lastTip.PerformClick()
-            Assert.Equal("Bancos", f.TextTip.Text)
-            verRegisto(f, "Alfa", "Sim", "notas de alfa", #3/31/2025#)
-            f.nextTit.PerformClick()
-            verRegisto(f, "Beta", "Não", "notas de beta, procura-me", #12/31/2024#)
-            Assert.Equal("3", f.recNumber.Text)
-            f.previousTit.PerformClick()
-            Assert.Equal("Alfa", f.TextTit.Text)
-            f.firstTip.PerformClick()
-            Assert.Equal("", f.TextTit.Text)
-            f.Close()
-            FileClose()
+                f = reiniciar(mdi, f)
+                Assert.Equal(3, udtCon.totTits)
+                clicar(f, f.lastTip)
+                Assert.Equal("Bancos", f.TextTip.Text)
+                verRegisto(f, "Alfa", "Sim", "notas de alfa", #3/31/2025#)
+                clicar(f, f.nextTit)
+                verRegisto(f, "Beta", "Não", "notas de beta, procura-me", #12/31/2024#)
+                Assert.Equal("3", f.recNumber.Text)
+                clicar(f, f.previousTit)
+                Assert.Equal("Alfa", f.TextTit.Text)
+                clicar(f, f.firstTip)
+                Assert.Equal("", f.TextTit.Text)
+            End Sub)
         End Sub
 
         <Fact>
         Public Sub CampoEditadoMaiorEDepoisMenor_NaoEstragaOOutroRegisto()
-            Dim mdi As mMDIParent = entrar()
-            Dim f As mConcorrente = doisConcorrentes(mdi)
-            f.previousTit.PerformClick()
-            f.Rtf20.Text = "campo20 Alfa, agora bastante mais comprido do que era"
-            f.nextTit.PerformClick()
-            f.previousTit.PerformClick()
-            Assert.Equal("campo20 Alfa, agora bastante mais comprido do que era", f.Rtf20.Text)
-            f.Rtf20.Text = "curto"
-            f.t0Subsidia.Text = "Talvez"
-            f.bAtualizarRec.PerformClick()
+            comPrograma(Sub(mdi)
+                Dim f As mConcorrente = doisConcorrentes(mdi)
+                clicar(f, f.previousTit)
+                f.Rtf20.Text = "campo20 Alfa, agora bastante mais comprido do que era"
+                clicar(f, f.nextTit)
+                clicar(f, f.previousTit)
+                Assert.Equal("campo20 Alfa, agora bastante mais comprido do que era", f.Rtf20.Text)
+                f.Rtf20.Text = "curto"
+                f.t0Subsidia.Text = "Talvez"
+                f.bAtualizarRec.PerformClick()
 
-            f = reiniciar(mdi, f)
-            f.lastTip.PerformClick()
-            Assert.Equal("curto", f.Rtf20.Text)
-            Assert.Equal("Talvez", f.t0Subsidia.Text)
-            f.nextTit.PerformClick()
-            verRegisto(f, "Beta", "Não", "notas de beta, procura-me", #12/31/2024#)
-            f.Close()
-            FileClose()
+                f = reiniciar(mdi, f)
+                clicar(f, f.lastTip)
+                Assert.Equal("curto", f.Rtf20.Text)
+                Assert.Equal("Talvez", f.t0Subsidia.Text)
+                clicar(f, f.nextTit)
+                verRegisto(f, "Beta", "Não", "notas de beta, procura-me", #12/31/2024#)
+            End Sub)
         End Sub
 
         <Fact>
         Public Sub PesquisaNumCampoRico_EncontraOSegundoEParaTrasOPrimeiro()
-            Dim mdi As mMDIParent = entrar()
-            Dim f As mConcorrente = doisConcorrentes(mdi)
-            f.firstTip.PerformClick()
-            f.cboSch.SelectedIndex = 15 ' Subsid. Notas/Observações = Rtf6
-            f.txProcurar.Text = "PROCURA-ME"
-            f.frenteSch.PerformClick()
-            Assert.Equal("Beta", f.TextTit.Text)
-            Assert.Equal("Bancos", f.TextTip.Text)
-            Assert.Equal("campo47 Beta", f.Rtf47.Text)
-            Assert.Equal("3", f.recNumber.Text)
+            comPrograma(Sub(mdi)
+                Dim f As mConcorrente = doisConcorrentes(mdi)
+                clicar(f, f.firstTip)
+                f.cboSch.SelectedIndex = 15 ' Subsid. Notas/Observações = Rtf6
+                f.txProcurar.Text = "PROCURA-ME"
+                clicar(f, f.frenteSch)
+                Assert.Equal("Beta", f.TextTit.Text)
+                Assert.Equal("Bancos", f.TextTip.Text)
+                Assert.Equal("campo47 Beta", f.Rtf47.Text)
+                Assert.Equal("3", f.recNumber.Text)
 
-            ' Nothing else matches: the record stays.
-            f.txProcurar.Text = "não existe"
-            f.atrasSch.PerformClick()
-            Assert.Equal("Beta", f.TextTit.Text)
+                ' Nothing else matches: the record stays.
+                f.txProcurar.Text = "não existe"
+                clicar(f, f.atrasSch)
+                Assert.Equal("Beta", f.TextTit.Text)
 
-            ' A text field, backwards from Beta: Alfa.
-            f.cboSch.SelectedIndex = 4 ' Subsidiária/Independente
-            f.txProcurar.Text = "sim"
-            f.atrasSch.PerformClick()
-            Assert.Equal("Alfa", f.TextTit.Text)
-            Assert.Equal("campo1 Alfa", f.Rtf1.Text)
-            Assert.Equal(3, f.t0Subsidia.SelectionLength)
-            f.Close()
-            FileClose()
+                ' A text field, backwards from Beta: Alfa.
+                f.cboSch.SelectedIndex = 4 ' Subsidiária/Independente
+                f.txProcurar.Text = "sim"
+                clicar(f, f.atrasSch)
+                Assert.Equal("Alfa", f.TextTit.Text)
+                Assert.Equal("campo1 Alfa", f.Rtf1.Text)
+                Assert.Equal(3, f.t0Subsidia.SelectionLength)
+            End Sub)
         End Sub
 
         <Fact>
         Public Sub RelatorioEmPrevios_LevaOsCamposDoRegisto()
-            Dim mdi As mMDIParent = entrar()
-            Dim f As mConcorrente = doisConcorrentes(mdi)
-            f.bEditarDocs.PerformClick()
-            Dim previo As mPrevio = mdi.MdiChildren.OfType(Of mPrevio).Last()
-            Dim texto As String = previo.rtfDoc.Text
-            Assert.Contains("Beta", texto)
-            Assert.Contains("Não", texto)
-            Assert.Contains("notas de beta, procura-me", texto)
-            Assert.Contains("campo47 Beta", texto)
-            Assert.Contains("finais Beta", texto)
-            previo.Close()
-            f.Close()
-            FileClose()
+            comPrograma(Sub(mdi)
+                Dim f As mConcorrente = doisConcorrentes(mdi)
+                f.bEditarDocs.PerformClick()
+                Dim previo As mPrevio = mdi.MdiChildren.OfType(Of mPrevio).Last()
+                Dim texto As String = previo.rtfDoc.Text
+                Assert.Contains("Beta", texto)
+                Assert.Contains("Não", texto)
+                Assert.Contains("notas de beta, procura-me", texto)
+                Assert.Contains("campo47 Beta", texto)
+                Assert.Contains("finais Beta", texto)
+                previo.Close()
+            End Sub)
         End Sub
 
         <Fact>
         Public Sub OrdenarTits_CadaNomeLevaOsSeusCampos_OrdenarTipsPorNome()
-            Dim mdi As mMDIParent = entrar()
-            Dim f As mConcorrente = doisConcorrentes(mdi)
-            f.newTit.PerformClick()
-            escrever(f, "Aaa", "A", "notas de aaa", #1/1/2020#)
-            f.sortTits.PerformClick()
-            f.firstTit.PerformClick()
-            verRegisto(f, "Aaa", "A", "notas de aaa", #1/1/2020#)
-            f.nextTit.PerformClick()
-            verRegisto(f, "Alfa", "Sim", "notas de alfa", #3/31/2025#)
-            f.lastTit.PerformClick()
-            verRegisto(f, "Beta", "Não", "notas de beta, procura-me", #12/31/2024#)
+            comPrograma(Sub(mdi)
+                Dim f As mConcorrente = doisConcorrentes(mdi)
+                f.newTit.PerformClick()
+                escrever(f, "Aaa", "A", "notas de aaa", #1/1/2020#)
+                f.sortTits.PerformClick()
+                esperarLogo(f)
+                clicar(f, f.firstTit)
+                verRegisto(f, "Aaa", "A", "notas de aaa", #1/1/2020#)
+                clicar(f, f.nextTit)
+                verRegisto(f, "Alfa", "Sim", "notas de alfa", #3/31/2025#)
+                clicar(f, f.lastTit)
+                verRegisto(f, "Beta", "Não", "notas de beta, procura-me", #12/31/2024#)
 
-            ' The blank Tip 1 sorts before "Bancos"; a Tip "Aves" goes before both named ones.
-            f.newTip.PerformClick()
-            f.TextTip.Text = "Aves"
-            escrever(f, "Pardal", "", "", #1/1/2021#)
-            f.sortTips.PerformClick()
-            Assert.Equal(New String() {"1:: ", "2:: Aves", "3:: Bancos"}, f.cboTips.Items.Cast(Of String).ToArray())
-            f.lastTip.PerformClick()
-            Assert.Equal("Bancos", f.TextTip.Text)
-            Assert.Equal("Aaa", f.TextTit.Text)
-            f.Close()
-            FileClose()
+                ' The blank Tip 1 sorts before "Bancos"; a Tip "Aves" goes before both named ones.
+                f.newTip.PerformClick()
+                f.TextTip.Text = "Aves"
+                escrever(f, "Pardal", "", "", #1/1/2021#)
+                f.sortTips.PerformClick()
+                esperarLogo(f)
+                Assert.Equal(New String() {"1:: ", "2:: Aves", "3:: Bancos"}, f.cboTips.Items.Cast(Of String).ToArray())
+                clicar(f, f.lastTip)
+                Assert.Equal("Bancos", f.TextTip.Text)
+                Assert.Equal("Aaa", f.TextTit.Text)
+            End Sub)
         End Sub
 
         <Fact>
         Public Sub SemLicenca_NovoRegistoParaAosDez()
-            Dim mdi As mMDIParent = entrar()
-            Dim f As mConcorrente = abrir(mdi)
-            f.TextTip.Text = "Tipo"
-            For i As Integer = 2 To 10
-                f.newTit.PerformClick()
-                f.TextTit.Text = "N" & i
+            comPrograma(Sub(mdi)
+                Dim f As mConcorrente = abrir(mdi)
+                f.TextTip.Text = "Tipo"
+                For i As Integer = 2 To 10
+                    f.newTit.PerformClick()
+                    f.TextTit.Text = "N" & i
+                    f.bAtualizarRec.PerformClick()
+                Next
+                Assert.Equal(10, udtCon.totTits)
+                Dim msgs As List(Of String) = responder(Sub() f.newTit.PerformClick())
+                Assert.Single(msgs)
+                Assert.Contains("dez registros", msgs(0))
+                f.TextTit.Text = "N11"
                 f.bAtualizarRec.PerformClick()
-            Next
-            Assert.Equal(10, udtCon.totTits)
-            Dim msgs As List(Of String) = responder(Sub() f.newTit.PerformClick())
-            Assert.Single(msgs)
-            Assert.Contains("dez registros", msgs(0))
-            f.TextTit.Text = "N11"
-            f.bAtualizarRec.PerformClick()
-            Assert.Equal(10, udtCon.totTits)
-            Assert.Equal("10", f.numTitInTits.Text)
-            f.Close()
-            FileClose()
+                Assert.Equal(10, udtCon.totTits)
+                Assert.Equal("10", f.numTitInTits.Text)
+            End Sub)
         End Sub
 
         <Fact>
         Public Sub ListaDeTitsEmJanelasDe50_SobeDaPrimeiraParaAUltimaEEscolheORegisto()
-            Dim mdi As mMDIParent = entrar()
-            ' 120 Tits in Tip 1, written as the window's addTit writes them.
-            For i As Integer = 2 To 120
-                udtCon.atualTip = 1
-                doCon.addNewTitLenDoc("", "T" & i, udtCon.LastTit, udtCon.NextTit, udtCon.BackTit, udtCon.totTits, 1,
-                                      udtCon.atualTit, udtCon.numTitInTits, "", "", "", udtCon.lenRtf6, "", udtCon.lenRtf48,
-                                      "", "", "", "", "", "", "", "", "", "", "", "", "", "", Date.Today, udtCon.numPic,
-                                      udtCon.totalTitsInTip, udtCon.hdlTip, udtCon.hdlTit, udtCon.hdlRtf0, udtCon.hdlRtf6,
-                                      udtCon.hdlRtf48)
-            Next
-            udtLic.ylicenca_FromLogin = True
-            Try
+            comPrograma(Sub(mdi)
+                ' 120 Tits in Tip 1, written as the window's addTit writes them.
+                For i As Integer = 2 To 120
+                    udtCon.atualTip = 1
+                    doCon.addNewTitLenDoc("", "T" & i, udtCon.LastTit, udtCon.NextTit, udtCon.BackTit, udtCon.totTits, 1,
+                                          udtCon.atualTit, udtCon.numTitInTits, "", "", "", udtCon.lenRtf6, "", udtCon.lenRtf48,
+                                          "", "", "", "", "", "", "", "", "", "", "", "", "", "", Date.Today, udtCon.numPic,
+                                          udtCon.totalTitsInTip, udtCon.hdlTip, udtCon.hdlTit, udtCon.hdlRtf0, udtCon.hdlRtf6,
+                                          udtCon.hdlRtf48)
+                Next
+                udtLic.ylicenca_FromLogin = True
                 Dim f As mConcorrente = abrir(mdi)
                 Assert.Equal(50, f.cboTits.Items.Count)
                 f.UpTits.PerformClick()
@@ -224,11 +254,7 @@ Namespace DalvoVex.Tests
                 Assert.Equal("54", f.recNumber.Text)
                 f.downTits.PerformClick()
                 Assert.Equal("101:: T101", f.cboTits.Items(0))
-                f.Close()
-            Finally
-                udtLic.ylicenca_FromLogin = False
-                FileClose()
-            End Try
+            End Sub)
         End Sub
 
     End Class

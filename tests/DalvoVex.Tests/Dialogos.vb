@@ -58,7 +58,7 @@ Namespace DalvoVex.Tests
 
         ''' <summary>
         ''' Starts the program as the login does, in a new folder: user "admin", password "segredo".
-        ''' Returns the main window, shown. Close the files with FileClose() at the end.
+        ''' Returns the main window, shown. Close the files with doBas.CloseAll() at the end.
         ''' </summary>
         Friend Function entrar() As mMDIParent
             pathApl = novaPasta()

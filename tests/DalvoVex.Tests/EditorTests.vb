@@ -165,32 +165,23 @@ Namespace DalvoVex.Tests
                     f.rtfDoc.Text = "primeiro" & vbLf & "segundo"
                     f.rtfDoc.Select(2, 0)
                     Dim regua As caSharp.TextRuler = f.rulerDoc
-                    Dim rato As Action(Of String, Integer, Integer) =
-                        Sub(nome, x, y)
-                            GetType(Control).GetMethod(nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-                                .Invoke(regua, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
-                        End Sub
+                    Dim rato As Action(Of String, Integer) =
+                        Sub(nome, x) GetType(Control).GetMethod(nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                                         .Invoke(regua, {New MouseEventArgs(MouseButtons.Left, 1, x, 2, 0)})
+                    Dim x0 As Integer = regua.LeftMargin + CInt(regua.LeftIndent * regua.DotsPerMillimeter)
+                    rato("OnMouseDown", x0)
+                    rato("OnMouseMove", x0 + CInt(10 * regua.DotsPerMillimeter))
+                    rato("OnMouseUp", x0 + CInt(10 * regua.DotsPerMillimeter))
+                    Dim recuo As Integer = f.rtfDoc.SelectionIndent
+                    Assert.True(recuo > 0)
+                    Assert.Equal(CInt(regua.LeftIndent * regua.DotsPerMillimeter), recuo)
 
+                    f.rtfDoc.Select(12, 0)
+                    Assert.Equal(0, f.rtfDoc.SelectionIndent)
+                    f.rtfDoc.Select(3, 0)
+                    Assert.Equal(recuo, f.rtfDoc.SelectionIndent)
+                    Assert.Equal(CInt(recuo / regua.DotsPerMillimeter), regua.LeftIndent)
                 End Sub)
-        End Sub
-                Dim x0 As Integer = regua.LeftMargin + CInt(regua.LeftIndent * regua.DotsPerMillimeter)
-                rato("OnMouseDown", x0, 2)
-                rato("OnMouseMove", x0 + CInt(10 * regua.DotsPerMillimeter), 2)
-                rato("OnMouseUp", x0 + CInt(10 * regua.DotsPerMillimeter), 2)
-                Dim recuo As Integer = f.rtfDoc.SelectionIndent
-                Assert.True(recuo > 0)
-                Assert.Equal(CInt(regua.LeftIndent * regua.DotsPerMillimeter), recuo)
-
-                f.rtfDoc.Select(12, 0)
-                Assert.Equal(0, f.rtfDoc.SelectionIndent)
-                f.rtfDoc.Select(3, 0)
-                Assert.Equal(recuo, f.rtfDoc.SelectionIndent)
-                Assert.Equal(CInt(recuo / regua.DotsPerMillimeter), regua.LeftIndent)
-                f.Close()
-            Finally
-                mdi.Hide()
-                doBas.CloseAll()
-            End Try
         End Sub
 
         <Fact>

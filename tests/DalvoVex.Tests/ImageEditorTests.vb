@@ -184,7 +184,7 @@ Namespace DalvoVex.Tests
                 f.Close()
             Finally
                 mdi.Hide()
-                FileClose()
+                doBas.CloseAll()
             End Try
         End Sub
 

@@ -40,6 +40,7 @@ Namespace DalvoVex.Tests
             abrirUtilizador(pathApl)
             Dim login As New cxLogin
             Assert.Equal(0, login.verificarLogin("admin", "segredo"))
+            My.Settings.Status_Visible = True
             login.iniciarPrograma()
 
             ' No licence: the key check refuses, so the ten-record limit applies.
@@ -51,6 +52,17 @@ Namespace DalvoVex.Tests
             Assert.True(mdi.Visible)
             mdi.my_Estatisticas()
             Assert.StartsWith("Utilizador Sem Licença.;   Documentos: 1", mdi.myEstatistica.Text)
+            mdi.Hide()
+        End Sub
+
+        <Fact>
+        Public Sub JanelaPrincipalAbreComOTamanhoEOLugarGuardados()
+            My.Settings.locMDI = New Point(33, 44)
+            My.Settings.sizeMDI = New Size(900, 650)
+            Dim mdi As New mMDIParent
+            mdi.Show()
+            Assert.Equal(New Point(33, 44), mdi.Location)
+            Assert.Equal(New Size(900, 650), mdi.Size)
             mdi.Hide()
         End Sub
 

@@ -34,9 +34,9 @@ Namespace DalvoVex.Tests
 
             Assert.False(udtLic.ylicenca_FromLogin)
             Assert.False(f.txChaveAtivacao.ReadOnly)
-            Assert.Equal(0L, LOF(udtLic.hdl))
+            Assert.Equal(0L, FileLen(udtLic.path & "dbLicCM"))
             f.Close()
-            FileClose(udtUser.hdl, udtLic.hdl)
+            doBas.CloseAll()
         End Sub
 
         <Fact>
@@ -60,7 +60,7 @@ Namespace DalvoVex.Tests
             f.UsernameTextBox.Text = "chefe"
             f.PasswordTextBox.Text = "nova123"
             f.OK.PerformClick()
-            FileClose(udtUser.hdl, udtLic.hdl)
+            doBas.CloseAll()
 
             abrirUtilizador(pasta)
             Assert.Equal(2, login.verificarLogin("admin", "segredo"))
@@ -70,7 +70,7 @@ Namespace DalvoVex.Tests
             Dim chave As String = "", data As String = "", senha As String = ""
             doUse.readLic(udtLic.hdl, chave, data, senha)
             Assert.Equal({"", "01/02/2024", "nova123"}, {chave, data, senha})
-            FileClose(udtUser.hdl, udtLic.hdl)
+            doBas.CloseAll()
         End Sub
 
         <Fact>
@@ -90,7 +90,7 @@ Namespace DalvoVex.Tests
                 Assert.False(ynLoadAbout)
             Finally
                 mdi.Hide()
-                FileClose()
+                doBas.CloseAll()
             End Try
         End Sub
 
