@@ -83,9 +83,7 @@ Namespace Global.GreatMark
 
         Private Sub seedBlank(ByVal hdlTip As Short, ByVal hdlTit As Short, ByRef totTips As Integer, ByRef totTits As Integer)
             Dim rec As New TitRec(Of TExt)
-            Dim c As TitCore = rec.core
-            c.nome = "" : c.data = CStr(Date.Now) : c.numTitInTits = 1
-            rec.core = c
+            rec.core = New TitCore With {.nome = "", .data = CStr(Date.Now), .numTitInTits = 1}
             totTits += 1
             writeTit(hdlTit, totTits, rec)
             Dim tip As New TipRec With {.nome = "", .firstTit = totTits, .lastTit = totTits, .count = 1}

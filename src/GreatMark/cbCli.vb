@@ -103,8 +103,7 @@ Namespace Global.GreatMark
                     s.t0Mail, s.t0Site, s.t1NomeRespo, s.t1Cargo, s.t1Telef, s.t1Mora, s.t1Altura, s.t1Peso,
                     s.t1LocNasce, s.t1Mail, s.t1Site, s.t1EstadoCivil, s.t2NomeMulher, s.t2NivelMulher, s.t3Mentores,
                     s.t3EmpresaNome, s.t3EmpresaMorada, s.t3LastEmpresaNome, s.t3LastEmpresaMorada,
-                    s.t7capitalSocial, s.t7AreaAtividade, s.t7numEmpregados,
-                    s.t7CAE}.Select(Function(x) RTrim(x)).ToArray()
+                    s.t7capitalSocial, s.t7AreaAtividade, s.t7numEmpregados, s.t7CAE}
             d.Dates = New Date() {s.t1DataNasce, s.t1DataForma, s.t2NasceMulher, s.t7DataAtividade}
             d.Pos = s.Pos
             d.Lens = s.Lens
@@ -154,7 +153,7 @@ Namespace Global.GreatMark
             Dim l() As Integer = Nothing
             Dim r() As String = ReadRtfs(MainFields, New Short() {hdlRtf0, hdlRtf2}, l)
             NextTit = d.Head.NextTit : BackTit = d.Head.BackTit : numTitInTits = d.Head.numTitInTits
-            dataRec = RTrim(d.Head.DataRec) : numPic = d.Head.numPic
+            dataRec = d.Head.DataRec : numPic = d.Head.numPic
             rtf0 = r(0) : len0 = l(0) : rtf2 = r(1) : len2 = l(1)
             t0Descricao = d.Texts(0) : t0Movel = d.Texts(1) : t0Comercial = d.Texts(2) : t0Cidade = d.Texts(3) : t0Pais = d.Texts(4)
             t0Morada = d.Texts(5) : t0Mail = d.Texts(6) : t0Site = d.Texts(7) : t1NomeRespo = d.Texts(8) : t1Cargo = d.Texts(9)
@@ -163,7 +162,7 @@ Namespace Global.GreatMark
             t3Mentores = d.Texts(20) : t3EmpresaNome = d.Texts(21) : t3EmpresaMorada = d.Texts(22) : t3LastEmpresaNome = d.Texts(23) : t3LastEmpresaMorada = d.Texts(24)
             t7capitalSocial = d.Texts(25) : t7AreaAtividade = d.Texts(26) : t7numEmpregados = d.Texts(27) : t7CAE = d.Texts(28)
             t1DataNasce = d.Dates(0) : t1DataForma = d.Dates(1) : t2NasceMulher = d.Dates(2) : t7DataAtividade = d.Dates(3)
-            Return RTrim(d.Head.Name)
+            Return d.Head.Name
         End Function
 
         Public Sub ReadRtfs3(ByRef rtf31 As String, ByRef len31 As Integer, ByRef rtf32 As String,

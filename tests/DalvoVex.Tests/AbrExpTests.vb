@@ -40,6 +40,14 @@ Namespace DalvoVex.Tests
             f.bAtualizarRec.PerformClick()
         End Sub
 
+        ''' <summary>Fills the store, as saving from the window does, with records t2 .. tN.</summary>
+        Private Shared Sub registosAte(ByVal ultimo As Integer)
+            Dim stopCmd As Boolean
+            For n As Integer = 2 To ultimo
+                doAbr.addNewTitLenDoc("t" & n, udtAbr.hdlTip, udtAbr.hdlRtf, udtAbr.atualTip, "", "", udtAbr.totTips, stopCmd)
+            Next
+        End Sub
+
         Private Shared Function titulos(ByVal f As mAbr) As String()
             Return f.cboTits.Items.Cast(Of String).ToArray()
         End Function
@@ -186,10 +194,7 @@ Namespace DalvoVex.Tests
         <Fact>
         Public Sub SemLicenca_DecimaAbreviaturaAceite_DecimaPrimeiraRecusadaComAMensagem()
             abrirAbr()
-            Dim stopCmd As Boolean
-            For n As Integer = 2 To 9
-                doAbr.addNewTitLenDoc("t" & n, udtAbr.hdlTip, udtAbr.hdlRtf, udtAbr.atualTip, "", "", udtAbr.totTips, stopCmd)
-            Next
+            registosAte(9)
             udtLic.ylicenca_FromLogin = False
             Dim f As mAbr = novoForm()
             Assert.Empty(responder(Sub() novoRegisto(f, "dez", "d")))
@@ -227,10 +232,7 @@ Namespace DalvoVex.Tests
         <Fact>
         Public Sub ListaPorPaginasDe50()
             abrirAbr()
-            Dim stopCmd As Boolean
-            For n As Integer = 2 To 60
-                doAbr.addNewTitLenDoc("t" & n, udtAbr.hdlTip, udtAbr.hdlRtf, udtAbr.atualTip, "", "", udtAbr.totTips, stopCmd)
-            Next
+            registosAte(60)
             Dim f As mAbr = novoForm()
             Assert.Equal(50, f.cboTits.Items.Count)
             f.downTits.PerformClick()

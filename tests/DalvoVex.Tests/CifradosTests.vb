@@ -9,7 +9,7 @@ Namespace DalvoVex.Tests
 
         Private Shared Function abrirCif(Optional ByVal pasta As String = Nothing) As mEncrypted
             If pasta Is Nothing Then
-                pathApl = DocsTests.novaPasta()
+                pathApl = novaPasta()
                 pasta = pathApl & "Cifrados\"
             End If
             doBas = New caBasic.cBasic
@@ -72,20 +72,22 @@ Namespace DalvoVex.Tests
         End Sub
 
         <Fact>
-        Public Sub FicheiroCrypt_AbreEmPreviosPelaJanelaDaSenha_SoComASenhaCerta()
+        Public Sub FicheiroCrypt_GuardadoEAbertoEmPreviosPelaJanelaDaSenha_SoComASenhaCerta()
+            Dim mdi As mMDIParent = Global.DalvoVex.My.MyProject.Forms.mMDIParent
+            mdi.Show()
             Dim f As mEncrypted = abrirCif()
             escrever(f, "Bancos", "Conta", "pin 1234")
             cifrar(f, "senha")
-            Dim ficheiro As String = DocsTests.novaPasta() & "conta.crypt"
-            doCif.saveDocCrypt(ficheiro, CStr(DocsTests.privado(f, "strCifrada")))     ' as mnuSaveRtfCrypt does
-            Dim mdi As mMDIParent = Global.DalvoVex.My.MyProject.Forms.mMDIParent
-            mdi.Show()
+            Dim ficheiro As String = novaPasta() & "conta.crypt"
+            responder(Sub() DocsTests.clicar(f, "mnuSaveRtfCrypt_Click"), Sub(d) escolherArquivo(d, ficheiro))
+            Assert.True(File.Exists(ficheiro))
 
             Dim pedir = Function(senha As String) As List(Of String)
-                            openFilterIndexInPrevio(4, ficheiro)            ' Open..., type crypt
+                            dlgOpen.FilterIndex = 4                                  ' Open..., type crypt
+                            responder(Sub() DocsTests.clicar(f, "OpenToolStripButton_Click"), Sub(d) escolherArquivo(d, ficheiro))
                             Dim janela As cxPassWord = mdi.MdiChildren.OfType(Of cxPassWord)().Single()
                             janela.CryptTxPassWord.Text = senha
-                            Return DocsTests.comMensagens(Sub() DocsTests.clicar(janela, "cmfOk_Click"))
+                            Return responder(Sub() DocsTests.clicar(janela, "cmfOk_Click"))
                         End Function
             Assert.Equal({"Senha inválida: tente outra vez!"}, pedir("errada"))
             Assert.Empty(mdi.MdiChildren.OfType(Of mPrevio)())
@@ -98,19 +100,27 @@ Namespace DalvoVex.Tests
         End Sub
 
         <Fact>
-        Public Sub CryptPlus_GuardadoEAbertoComoEmPrevios()
-            Dim rb As New RichTextBox With {.Text = "nota ção"}
-            Dim ficheiro As String = DocsTests.novaPasta() & "nota.CryptPlus"
-            Dim cif As New GreatMark.cCif
+        Public Sub CryptPlus_GuardadoNosPrevios_AbreComASenhaCerta()
+            Dim mdi As mMDIParent = Global.DalvoVex.My.MyProject.Forms.mMDIParent
+            mdi.Show()
+            Dim p As New mPrevio With {.MdiParent = mdi}
+            p.Show()
+            p.rtfDoc.Text = "nota ção"
+            p.ActiveControl = p.rtfDoc
+            Dim ficheiro As String = novaPasta() & "nota.CryptPlus"
+            p.textCryptPassWord.Text = " chave"
+            responder(Sub() DocsTests.clicar(p, "cmdCifrando_Click"), Sub(d) escolherArquivo(d, ficheiro))
+            Assert.DoesNotContain("nota", File.ReadAllText(ficheiro))
+            p.rtfDoc.Text = ""
+            p.textDesCryptPassWord.Text = "outra"
+            Assert.Equal({"Senha inválida: tente outra vez!"}, responder(Sub() DocsTests.clicar(p, "cmdDecifrando_Click"), Sub(d) escolherArquivo(d, ficheiro)))
+            p.textDesCryptPassWord.Text = "chave "
+            Assert.Empty(responder(Sub() DocsTests.clicar(p, "cmdDecifrando_Click"), Sub(d) escolherArquivo(d, ficheiro)))
+            Assert.Equal("nota ção", p.rtfDoc.Text)         ' Prévios open: the text comes into it
+            ' A .crypt is not a CryptPlus file: refused as damaged.
             Dim bas As New caBasic.cBasic
-            cif.saveDocCrypt(ficheiro, bas.my_Encode(rb.Rtf, True, "chave"))
-            Dim lido As String = Nothing
-            cif.openDocCrypt(ficheiro, lido)
-            Assert.Equal(rb.Rtf, bas.my_Encode(lido, False, "chave"))
-            Assert.False(bas.my_Encode(lido, False, "outra").StartsWith(cabecalho))
-            ' A .crypt or damaged file is not a CryptPlus one: it throws (msgBox_DataCorrupt).
-            Assert.ThrowsAny(Of FormatException)(Sub() bas.my_Encode(bas.strEncryptMelorada(rb.Rtf, "chave"), False, "chave"))
-            Assert.ThrowsAny(Of FormatException)(Sub() bas.my_Encode(lido.Substring(0, lido.Length - 3) & "*", False, "chave"))
+            Assert.ThrowsAny(Of FormatException)(Sub() bas.my_Encode(bas.strEncryptMelorada(p.rtfDoc.Rtf, "chave"), False, "chave"))
+            p.Close()
         End Sub
 
         <Fact>
@@ -145,7 +155,7 @@ Namespace DalvoVex.Tests
             ' The encrypted text is not searched; its title is.
             f.txProcurar.Text = "1234"
             f.cboSch.SelectedIndex = 2
-            Assert.Single(DocsTests.comMensagens(Sub() DocsTests.clicar(f, "frenteSch_Click")))
+            Assert.Single(responder(Sub() DocsTests.clicar(f, "frenteSch_Click")))
             f.txProcurar.Text = "secreta"
             f.cboSch.SelectedIndex = 1
             DocsTests.clicar(f, "frenteSch_Click")

@@ -15,8 +15,9 @@ Namespace DalvoVex.Tests
 
         ''' <summary>Opens the store as cxLogin.load_Cli does and shows the window.</summary>
         Private Shared Function abrir(ByVal pasta As String) As mClientes
-            ' Stores left open by earlier tests would use up the 255 file numbers.
-            Reset()
+            ' Stores left open by earlier tests would use up the program's 255 file numbers.
+            doBas = New caBasic.cBasic
+            closeFilesALL()
             doCli = New GreatMark.cbCli
             udtCli = New typClientes
             udtCli.path = pasta

@@ -15,12 +15,13 @@ Namespace DalvoVex.Tests
             For Each janela As Form In mdi().MdiChildren
                 janela.Close()
             Next
-            ' Mono leaves the text box of the date/time menu to the finalizer, which fails once the display
-            ' is gone.
+            ' Mono leaves the text boxes of menus (the date/time one here, the main window's) to the
+            ' finalizer, which fails once the display is gone.
             For Each janela As mColecoes In janelas
                 CType(GetType(mColecoes).GetProperty("txtCustom", privado).GetValue(janela), IDisposable).Dispose()
             Next
             janelas.Clear()
+            GC.SuppressFinalize(mdi().dataRec) : GC.SuppressFinalize(mdi().txtModulo)
             If doAce IsNot Nothing AndAlso udtAce.hdlLiv > 0 Then closeAce()
             udtAce = New typAce
             GC.Collect()

@@ -44,6 +44,16 @@ Namespace DalvoVex.Tests
             esperarLogo(f)
         End Sub
 
+        ' "Abrir outra pasta", answering the folder dialog with pasta.
+        Private Shared Sub abrirPasta(ByVal f As mConcorrente, ByVal pasta As String)
+            responder(Sub() f.abrirDataBase.PerformClick(),
+                      Sub(d)
+                          folder_Browser_Dialog.SelectedPath = pasta
+                          d.DialogResult = DialogResult.OK
+                      End Sub)
+            esperarLogo(f)
+        End Sub
+
         ' Closes the window and the files, opens them again as the login does and reopens the window.
         Private Shared Function reiniciar(ByVal mdi As mMDIParent, ByVal f As mConcorrente) As mConcorrente
             f.Close()
@@ -225,6 +235,143 @@ Namespace DalvoVex.Tests
                 f.bAtualizarRec.PerformClick()
                 Assert.Equal(10, udtCon.totTits)
                 Assert.Equal("10", f.numTitInTits.Text)
+            End Sub)
+        End Sub
+
+        <Fact>
+        Public Sub LogoInserido_FicaComOSeuConcorrenteDepoisDeReiniciar()
+            comPrograma(Sub(mdi)
+                Dim logo As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".jpg")
+                Using bmp As New Bitmap(30, 20)
+                    bmp.Save(logo, Imaging.ImageFormat.Jpeg)
+                End Using
+                ' GDI+ saves and loads pictures without MONO_IOMAP, so this store's folder is written with "/".
+                closeCon()
+                udtCon.path = novaPasta().Replace("\", "/")
+                Global.DalvoVex.My.MyProject.Forms.cxLogin.load_Con()
+                Dim f As mConcorrente = doisConcorrentes(mdi)
+                clicar(f, f.previousTit)
+                responder(Sub() f.contxInsertPic.PerformClick(), Sub(d) escolherArquivo(d, logo))
+                Dim alfa As String = udtCon.path & udtCon.numPic & ".jpg"
+                Assert.True(File.Exists(alfa))
+
+                f = reiniciar(mdi, f)
+                clicar(f, f.lastTip)
+                Assert.Equal(alfa, f.picCon.ImageLocation)
+                Assert.Equal(New Size(30, 20), f.picCon.Image.Size)
+                clicar(f, f.nextTit)
+                Assert.NotEqual(alfa, f.picCon.ImageLocation)
+                Assert.False(File.Exists(f.picCon.ImageLocation))
+            End Sub)
+        End Sub
+
+        <Fact>
+        Public Sub AbrirOutraPasta_MostraALojaDessaPastaEVoltarMostraADeAntes()
+            comPrograma(Sub(mdi)
+                Dim f As mConcorrente = doisConcorrentes(mdi)
+                Dim antes As String = udtCon.path
+                Dim outra As String = novaPasta()
+                Try
+                    abrirPasta(f, outra)
+                    Assert.Equal(outra, udtCon.path)
+                    Assert.Equal(1, udtCon.totTits)
+                    Assert.True(File.Exists(outra & "bdConRtf0"))
+                    Assert.Equal("", f.TextTit.Text)
+
+                    abrirPasta(f, antes)
+                    Assert.Equal(3, udtCon.totTits)
+                    clicar(f, f.lastTip)
+                    Assert.Equal("Alfa", f.TextTit.Text)
+                Finally
+                    My.Settings.locOutraPastaCon = """"""
+                End Try
+            End Sub)
+        End Sub
+
+        <Fact>
+        Public Sub ApagarConcorrente_DeixaORegistoEmBrancoEOOutroIntacto()
+            comPrograma(Sub(mdi)
+                Dim f As mConcorrente = doisConcorrentes(mdi)
+                clicar(f, f.previousTit)
+                responder(Sub() f.delTit.PerformClick())
+                f.bAtualizarRec.PerformClick()
+
+                f = reiniciar(mdi, f)
+                clicar(f, f.lastTip)
+                Assert.Equal("", f.TextTit.Text)
+                Assert.Equal("", f.Rtf20.Text)
+                Assert.Equal("", f.t0Subsidia.Text)
+                Assert.Equal(3, udtCon.totTits)
+                clicar(f, f.nextTit)
+                verRegisto(f, "Beta", "Não", "notas de beta, procura-me", #12/31/2024#)
+            End Sub)
+        End Sub
+
+        ' A control the designer declares Private (btnNew).
+        Private Shared Function privado(Of T)(ByVal f As mConcorrente, ByVal nome As String) As T
+            Return CType(GetType(mConcorrente).GetField("_" & nome, Reflection.BindingFlags.NonPublic Or
+                                                        Reflection.BindingFlags.Instance).GetValue(f), T)
+        End Function
+
+        <Fact>
+        Public Sub NotasFinais_QuebraDeLinhaSubstituirEContar()
+            comPrograma(Sub(mdi)
+                Dim f As mConcorrente = abrir(mdi)
+                f.tabConc.SelectedIndex = 12 ' Notas Finais
+                f.WordWrapFalse.PerformClick()
+                Assert.False(f.rtfDoc.WordWrap)
+                f.WordWrapTrue.PerformClick()
+                Assert.True(f.rtfDoc.WordWrap)
+
+                f.rtfDoc.Text = "alfa beta alfa"
+
+                f.bSchSubstituir.PerformClick()
+                f.cboTxtEncontrar.Text = "alfa"
+                f.cboTxtSubstitui.Text = "gama"
+                Assert.Contains("2 substituições", responder(Sub() f.substituirTudo.PerformClick()).Single())
+                Assert.StartsWith("gama beta gama", f.rtfDoc.Text)
+                f.cboTxtEncontrar.Text = "gama"
+                f.rtfDoc.Select(f.rtfDoc.TextLength, 0) ' from the end the count wraps to the start
+                Assert.Contains("Ocorrência(s): 2", responder(Sub() f.contarMatch.PerformClick()).Single())
+            End Sub)
+        End Sub
+
+        <Fact>
+        Public Sub Previos_NovoEAbrirArquivoDeTexto()
+            comPrograma(Sub(mdi)
+                Dim f As mConcorrente = abrir(mdi)
+                privado(Of ToolStripButton)(f, "btnNew").PerformClick()
+                Dim novo As mPrevio = mdi.MdiChildren.OfType(Of mPrevio).Last()
+                Assert.Equal("", novo.rtfDoc.Text)
+
+                Dim txt As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
+                File.WriteAllText(txt, "texto do arquivo")
+                f.Activate()
+                responder(Sub() f.OpenToolStripButton.PerformClick(), Sub(d) escolherArquivo(d, txt))
+                Assert.Contains(mdi.MdiChildren.OfType(Of mPrevio), Function(p) p.rtfDoc.Text = "texto do arquivo")
+            End Sub)
+        End Sub
+
+        <Fact>
+        Public Sub EscolherNomeNaListaDeOutroTipo_MostraEGuardaComOTipoCerto()
+            comPrograma(Sub(mdi)
+                Dim f As mConcorrente = abrir(mdi)
+                f.TextTip.Text = "Aves"
+                f.newTit.PerformClick()
+                escrever(f, "Pardal", "", "", #1/1/2021#)
+                f.newTip.PerformClick()
+                f.TextTip.Text = "Bancos"
+                escrever(f, "Alfa", "Sim", "notas de alfa", #3/31/2025#)
+                ' The name list still holds Tip 1's names (it is filled from the Tip list's row).
+                Assert.Equal("2:: Pardal", f.cboTits.Items(1))
+                f.cboTits.SelectedIndex = 1
+                esperarLogo(f)
+                Assert.Equal("Aves", f.TextTip.Text)
+                Assert.Equal("Pardal", f.TextTit.Text)
+                f.t0Subsidia.Text = "Não"
+                f.bAtualizarRec.PerformClick()
+                Assert.Equal("Aves", doCon.displayTip(1, udtCon.hdlTip))
+                Assert.Equal("Bancos", doCon.displayTip(2, udtCon.hdlTip))
             End Sub)
         End Sub
 

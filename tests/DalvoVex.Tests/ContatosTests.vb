@@ -7,18 +7,12 @@ Namespace DalvoVex.Tests
     ''' </summary>
     Public Class ContatosTests
 
-        ''' <summary>Opens the store as cxLogin.load_Fichas does and shows the window in the main one.</summary>
+        ''' <summary>Opens the store as cxLogin.load_Fichas does and shows the window.</summary>
         Private Shared Function abrir(ByVal pasta As String) As mContatos
-            doBas = New caBasic.cBasic
             doFic = New GreatMark.cCont
             udtFic = New typFic With {.path = pasta}
             doFic.openFiles(udtFic)
-            udtLic.ylicenca_FromLogin = False
-            Dim mdi As mMDIParent = Global.DalvoVex.My.MyProject.Forms.mMDIParent
-            mdi.Show()
-            Dim f As New mContatos With {.MdiParent = mdi}
-            IlustradosTests.esperar(f.picFic, AddressOf f.Show)
-            Return f
+            Return IlustradosTests.mostrar(Of mContatos)(Function(f) f.picFic)
         End Function
 
         Private Shared Sub fechar(ByVal f As mContatos)
@@ -65,10 +59,6 @@ Namespace DalvoVex.Tests
             Return f
         End Function
 
-        Private Shared Function largura(ByVal arquivo As String) As Integer
-            Return IlustradosTests.largura(arquivo)
-        End Function
-
         ''' <summary>A button that shows another contact (and its photo).</summary>
         Private Shared Sub clicar(ByVal f As mContatos, ByVal botao As Object)
             IlustradosTests.esperar(f.picFic, Sub() CallByName(botao, "PerformClick", CallType.Method))
@@ -87,20 +77,20 @@ Namespace DalvoVex.Tests
             Assert.Equal("notas de Ana", f.rtfDoc.Text.TrimEnd())
             Assert.Equal(pasta & udtFic.numPic & ".jpg", f.picFic.ImageLocation)
             Dim fotos As New List(Of Integer) From {udtFic.numPic}
-            Assert.Equal(11, largura(pasta & udtFic.numPic & ".jpg"))
+            Assert.Equal(11, IlustradosTests.largura(pasta & udtFic.numPic & ".jpg"))
             clicar(f, f.nextTit)
             Assert.Equal("Bruno", f.TextTit.Text)
             Assert.Equal("Engenheiro", f.cxProfissao.Text)        ' profissão and the record date are not swapped
             Assert.True(IsDate(Global.DalvoVex.My.MyProject.Forms.mMDIParent.dataRec.Text))
             Assert.Equal("Porto", f.cxCity.Text)
             Assert.Equal(177, f.listaCodigoPais.SelectedIndex)
-            Assert.Equal(12, largura(pasta & udtFic.numPic & ".jpg"))
+            Assert.Equal(12, IlustradosTests.largura(pasta & udtFic.numPic & ".jpg"))
             fotos.Add(udtFic.numPic)
             clicar(f, f.nextTip)
             Assert.Equal({"Carla", "Professora", "01/02/1913", "Carla@exemplo.pt", "www.Carla.pt", "Empresa Carla", "Rua de Carla, nº 13",
                           "Faro", "Estado Carla", "1000-013", "Portugal", "912345613"}, campos(f))
             Assert.Equal(8, f.listaCodigoPais.SelectedIndex)
-            Assert.Equal(13, largura(pasta & udtFic.numPic & ".jpg"))
+            Assert.Equal(13, IlustradosTests.largura(pasta & udtFic.numPic & ".jpg"))
             fotos.Add(udtFic.numPic)
             Assert.Equal(3, fotos.Distinct().Count())
             fechar(f)
@@ -155,12 +145,12 @@ Namespace DalvoVex.Tests
             Assert.Equal("Alice", f.TextTit.Text)
             Assert.Equal("Évora", f.cxCity.Text)
             Assert.Equal(6, f.listaCodigoPais.SelectedIndex)
-            Assert.Equal(16, largura(pasta & udtFic.numPic & ".jpg"))
+            Assert.Equal(16, IlustradosTests.largura(pasta & udtFic.numPic & ".jpg"))
             clicar(f, f.Desfragmentar)
             clicar(f, f.nextTit)
             Assert.Equal("Zé", f.TextTit.Text)
             Assert.Equal("Pintor", f.cxProfissao.Text)
-            Assert.Equal(15, largura(pasta & udtFic.numPic & ".jpg"))
+            Assert.Equal(15, IlustradosTests.largura(pasta & udtFic.numPic & ".jpg"))
             fechar(f)
         End Sub
 

@@ -50,6 +50,16 @@ Namespace DalvoVex.Tests
             todos.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
         End Sub
 
+        ''' <summary>
+        ''' A path for the file nome in a new folder, written with the system's separator: images are
+        ''' read and written by GDI+, which (under Mono) takes a backslash as part of the name.
+        ''' </summary>
+        Friend Function arquivoNovo(ByVal nome As String) As String
+            Dim pasta As String = Path.Combine(Path.GetTempPath(), "dvx" & Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(pasta)
+            Return Path.Combine(pasta, nome)
+        End Function
+
         Friend Function novaPasta() As String
             Dim pasta As String = Path.Combine(Path.GetTempPath(), "dvx" & Guid.NewGuid().ToString("N")) & "\"
             Directory.CreateDirectory(pasta)

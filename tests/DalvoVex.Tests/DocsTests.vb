@@ -5,12 +5,6 @@ Namespace DalvoVex.Tests
     ''' </summary>
     Public Class DocsTests
 
-        Friend Shared Function novaPasta() As String
-            Dim pasta As String = Path.Combine(Path.GetTempPath(), "dvx" & Guid.NewGuid().ToString("N")) & "\"
-            Directory.CreateDirectory(pasta)
-            Return pasta
-        End Function
-
         ''' <summary>
         ''' Runs a form's own (private) handler.
         ''' </summary>
@@ -24,35 +18,16 @@ Namespace DalvoVex.Tests
         End Function
 
         ''' <summary>
-        ''' Runs acao answering every message box (Yes, else OK) and returns their texts.
+        ''' The texts of the message boxes acao shows, closed by Dialogos.responder (kept for IlustradosTests).
         ''' </summary>
         Friend Shared Function comMensagens(ByVal acao As Action) As List(Of String)
-            Dim textos As New List(Of String)
-            Dim relogio As New Timer With {.Interval = 50}
-            AddHandler relogio.Tick,
-                Sub()
-                    For Each caixa As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                        If Not caixa.GetType().Name.Contains("MessageBox") Then Continue For
-                        Dim campo As Reflection.FieldInfo = caixa.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                        textos.Add(If(campo Is Nothing, caixa.Text, CStr(campo.GetValue(caixa))))
-                        Dim botoes = caixa.Controls.OfType(Of Button)()
-                        Dim sim As Button = If(botoes.FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes), botoes.FirstOrDefault(Function(b) b.DialogResult = DialogResult.OK))
-                        If sim IsNot Nothing Then sim.PerformClick() Else caixa.Close()
-                    Next
-                End Sub
-            relogio.Start()
-            Try
-                acao()
-            Finally
-                relogio.Stop()
-            End Try
-            Return textos
+            Return responder(acao)
         End Function
 
         ''' <summary>
         ''' What cxLogin.load_Docs leaves (store in a new folder under a new pathApl, no licence), then the window.
         ''' </summary>
-        Private Shared Function abrirDocs(Optional ByVal pasta As String = Nothing) As mDocs
+        Private Shared Function abrirDocs(Optional ByVal pasta As String = Nothing, Optional ByVal pai As Form = Nothing) As mDocs
             If pasta Is Nothing Then
                 pathApl = novaPasta()
                 pasta = pathApl & "Documentos\"
@@ -63,7 +38,7 @@ Namespace DalvoVex.Tests
             Directory.CreateDirectory(pasta)
             doDoc.openFiles(udtDoc)
             udtLic.ylicenca_FromLogin = False
-            Dim f As New mDocs
+            Dim f As New mDocs With {.MdiParent = pai}
             f.Show()
             Return f
         End Function
@@ -149,7 +124,7 @@ Namespace DalvoVex.Tests
             ' Nothing found: the message, and the record on screen stays.
             f.txProcurar.Text = "inexistente"
             f.cboSch.SelectedIndex = 2
-            Dim msgs As List(Of String) = comMensagens(Sub() clicar(f, "frenteSch_Click"))
+            Dim msgs As List(Of String) = responder(Sub() clicar(f, "frenteSch_Click"))
             Assert.Contains("Nenhum tópico encontrado.", msgs)
             Assert.Equal("Alfa", f.TextTit.Text)
             Assert.False(CBool(privado(f, "stopCmd")))
@@ -186,7 +161,7 @@ Namespace DalvoVex.Tests
             tresDocumentos(f)
             clicar(f, "firstTip_Click")
             Dim saida As String = novaPasta()
-            Dim msgs As List(Of String) = comMensagens(Sub() f.toExportar(saida))
+            Dim msgs As List(Of String) = responder(Sub() f.toExportar(saida))
             Assert.Contains("Exportação feita com sucesso!", msgs)
             Dim zip As String = saida & "2 Documento(s) - Tipo 1.zip"
             Assert.True(File.Exists(zip))
@@ -195,7 +170,7 @@ Namespace DalvoVex.Tests
             fecharLoja()
 
             Dim g As mDocs = abrirDocs()                 ' another program folder, a new store
-            msgs = comMensagens(Sub() g.toImportar(zip))
+            msgs = responder(Sub() g.toImportar(zip))
             Assert.Contains("Importação feita com sucesso: " & vbNewLine & "um Tipo foi adicionado!", msgs)
             Assert.Equal(2, udtDoc.totTips)
             Assert.Equal(3, udtDoc.totTits)
@@ -214,12 +189,12 @@ Namespace DalvoVex.Tests
             Dim f As mDocs = abrirDocs()
             tresDocumentos(f)
             clicar(f, "firstTip_Click")
-            Dim msgs As List(Of String) = comMensagens(Sub() clicar(f, "delTit_Click"))
+            Dim msgs As List(Of String) = responder(Sub() clicar(f, "delTit_Click"))
             Assert.Single(msgs)
             clicar(f, "nextTit_Click")                  ' saves the blanked record
             Assert.Equal(3, udtDoc.totTits)
             Dim antes As Long = FileLen(udtDoc.path & "bdDocRtfs")
-            msgs = comMensagens(Sub() clicar(f, "yesRemoveRec_Click"))
+            msgs = responder(Sub() clicar(f, "yesRemoveRec_Click"))
             Assert.Single(msgs)                          ' the confirmation, answered Yes
             Assert.Equal(2, udtDoc.totTits)
             Assert.Equal(2, udtDoc.totTips)
@@ -239,12 +214,12 @@ Namespace DalvoVex.Tests
                 clicar(f, "newTit_Click")
                 escrever(f, "Tipo", "T" & i, CStr(i))
             Next
-            Dim msgs As List(Of String) = comMensagens(Sub() clicar(f, "newTit_Click"))
+            Dim msgs As List(Of String) = responder(Sub() clicar(f, "newTit_Click"))
             Assert.Equal(10, udtDoc.totTits)
             Assert.Single(msgs)
             Assert.StartsWith("Utilizador sem licença", msgs(0))
             Assert.Equal("T10", f.TextTit.Text)
-            msgs = comMensagens(Sub() clicar(f, "newTip_Click"))
+            msgs = responder(Sub() clicar(f, "newTip_Click"))
             Assert.Single(msgs)
             Assert.Equal(1, udtDoc.totTips)
             f.Close()
@@ -278,6 +253,24 @@ Namespace DalvoVex.Tests
             Assert.Equal("53", f.numTitInTits.Text)
             clicar(f, "downTits_Click")
             Assert.Equal("101:: T101", CStr(f.cboTits.Items(0)))
+            f.Close()
+            fecharLoja()
+        End Sub
+
+        <Fact>
+        Public Sub Previos_EditarODocumento_ESalvarComoRtf()
+            Dim mdi As mMDIParent = Global.DalvoVex.My.MyProject.Forms.mMDIParent
+            mdi.Show()
+            Dim f As mDocs = abrirDocs(pai:=mdi)
+            escrever(f, "Tipo", "Nota", "texto para os prévios")
+            clicar(f, "bEditarDocs_Click")
+            Dim previo As mPrevio = mdi.MdiChildren.OfType(Of mPrevio)().Single()
+            Assert.Equal("texto para os prévios", previo.rtfDoc.Text)
+            previo.Close()
+            Dim ficheiro As String = novaPasta() & "nota.rtf"
+            responder(Sub() clicar(f, "salvarComprimindo_Click"), Sub(d) escolherArquivo(d, ficheiro))
+            Dim rb As New RichTextBox With {.Rtf = File.ReadAllText(ficheiro)}
+            Assert.Equal("texto para os prévios", rb.Text)
             f.Close()
             fecharLoja()
         End Sub

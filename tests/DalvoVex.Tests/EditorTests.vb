@@ -81,11 +81,12 @@ Namespace DalvoVex.Tests
                     Dim arquivo As String = novaPasta() & "previo.rtf"
                     f.rtfDoc.Select(0, 0)
                     responder(Sub() clicar(f, "salvarComprimindo_Click"), Sub(d) escolherArquivo(d, arquivo))
-                    f.Close()
+                    f.rtfDoc.Rtf = Nothing
 
-                    ' The Open button with the RTF filter.
+                    ' The Open button with the RTF filter, the caret in the text: it loads into this Prévio.
+                    f.ActiveControl = f.rtfDoc
                     openFilterIndexInPrevio(2, arquivo)
-                    Dim g As mPrevio = mdi.MdiChildren.OfType(Of mPrevio)().Last()
+                    Dim g As mPrevio = mdi.MdiChildren.OfType(Of mPrevio)().Single()
                     Assert.Equal("forte inclinado sublinhado riscado vermelho serifa • ção", g.rtfDoc.Text)
                     Assert.Equal(FontStyle.Bold, fonteEm(g.rtfDoc, "forte").Style)
                     Assert.Equal(FontStyle.Italic, fonteEm(g.rtfDoc, "inclinado").Style)

@@ -48,18 +48,25 @@ Namespace DalvoVex.Tests
             End Using
         End Function
 
-        ''' <summary>Opens the store as cxLogin.load_Ilus does and shows the window in the main one.</summary>
-        Private Shared Function abrir(ByVal pasta As String) As mIllustrated
+        ''' <summary>
+        ''' Shows a module window in the main one (no licence), as mMDIParent opens it, its picture loaded.
+        ''' </summary>
+        Friend Shared Function mostrar(Of T As {Form, New})(ByVal imagem As Func(Of T, PictureBox)) As T
             doBas = New caBasic.cBasic
-            doIlu = New GreatMark.cIlus
-            udtIlu = New typIlus With {.path = pasta}
-            doIlu.openFiles(udtIlu)
             udtLic.ylicenca_FromLogin = False
             Dim mdi As mMDIParent = Global.DalvoVex.My.MyProject.Forms.mMDIParent
             mdi.Show()
-            Dim f As New mIllustrated With {.MdiParent = mdi}
-            esperar(f.picIlus, AddressOf f.Show)
+            Dim f As New T With {.MdiParent = mdi}
+            esperar(imagem(f), AddressOf f.Show)
             Return f
+        End Function
+
+        ''' <summary>Opens the store as cxLogin.load_Ilus does and shows the window.</summary>
+        Private Shared Function abrir(ByVal pasta As String) As mIllustrated
+            doIlu = New GreatMark.cIlus
+            udtIlu = New typIlus With {.path = pasta}
+            doIlu.openFiles(udtIlu)
+            Return mostrar(Of mIllustrated)(Function(f) f.picIlus)
         End Function
 
         Private Shared Sub fechar(ByVal f As mIllustrated)

@@ -2,12 +2,6 @@ Namespace DalvoVex.Tests
 
     Public Class LoginTests
 
-        Private Shared Function novaPasta() As String
-            Dim pasta As String = Path.Combine(Path.GetTempPath(), "dvx" & Guid.NewGuid().ToString("N")) & "\"
-            Directory.CreateDirectory(pasta)
-            Return pasta
-        End Function
-
         Private Shared Sub abrirUtilizador(ByVal pasta As String)
             doUse = New GreatMark.cUser
             udtUser.path = pasta

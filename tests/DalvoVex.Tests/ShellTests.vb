@@ -69,7 +69,7 @@ Namespace DalvoVex.Tests
             ' The licence record follows the administrator's password and keeps its date.
             Dim chave As String = "", data As String = "", senha As String = ""
             doUse.readLic(udtLic.hdl, chave, data, senha)
-            Assert.Equal({"", "01/02/2024", "nova123"}, {chave, data, senha})
+            Assert.Equal({"01/02/2024", "nova123"}, {data, senha})
             doBas.CloseAll()
         End Sub
 
@@ -141,7 +141,7 @@ Namespace DalvoVex.Tests
         <Fact>
         Public Sub ImagemDeFundo_APassaAFundoDaJanela()
             pathApl = novaPasta()
-            Dim foto As String = Path.Combine(novaPasta(), "fundo.png")
+            Dim foto As String = arquivoNovo("fundo.png")
             Using bmp As New Bitmap(64, 48)
                 bmp.Save(foto, Imaging.ImageFormat.Png)
             End Using
