@@ -9,7 +9,8 @@ Imports caBasic
 Public Class cxLogin
     Private Sub cxLogin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ynLoadLogin = True
-        pathApl = aplPath()
+        ' Mono's pictures don't take "\" in a path: there the folders end in "/".
+        pathApl = aplPath().Replace("\"c, IO.Path.DirectorySeparatorChar)
         pathAjuda = pathApl & "Ajudas.rtf"
         gsDiskInstalacao = IO.Path.GetPathRoot(pathApl)
         doBas = New cBasic
@@ -102,7 +103,7 @@ Public Class cxLogin
     ''' under the program's folder.
     ''' </summary>
     Private Function pastaModulo(ByVal outraPasta As String, ByVal nome As String) As String
-        If outraPasta = Nothing OrElse outraPasta = """""" Then Return pathApl & nome & "\"
+        If outraPasta = Nothing OrElse outraPasta = """""" Then Return pathApl & nome & IO.Path.DirectorySeparatorChar
         Return outraPasta
     End Function
 

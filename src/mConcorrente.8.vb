@@ -26,6 +26,7 @@ Partial Public Class mConcorrente
         If atualTipCBO <> udtCon.atualTip Then
             udtCon.atualTip = atualTipCBO
             yTitFromCBO = True
+            stopCmd = False
             getTip()
             yTitFromCBO = False
         End If

@@ -81,9 +81,11 @@ Namespace DalvoVex.Tests
                 mdi.AboutToolStripMenuItem.PerformClick()
                 mdi.AboutToolStripMenuItem.PerformClick()
                 Dim f As cxAbout = mdi.MdiChildren.OfType(Of cxAbout).Single
-                Assert.Equal("DalvoVex", f.lblNome.Text)
-                Assert.Equal("Versão 1.0.0.0", f.lblVersao.Text)
-                Assert.StartsWith("Bloco de notas", f.txtDescricao.Text)
+                ' My.Application.Info describes the program that was started: here the test runner.
+                Dim info As New ApplicationServices.AssemblyInfo(Reflection.Assembly.GetEntryAssembly())
+                Assert.Equal(info.ProductName, f.lblNome.Text)
+                Assert.Equal("Versão " & info.Version.ToString, f.lblVersao.Text)
+                Assert.Equal(info.Description, f.txtDescricao.Text)
                 formularioClose = "Acerca..."
                 mdi.closeModulo()
                 Assert.True(f.IsDisposed)
