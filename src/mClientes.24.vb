@@ -67,48 +67,9 @@ Partial Public Class mClientes
         ' Colours are control properties, not part of the RTF, so they come from the settings.
         rtfDoc.BackColor = My.Settings.rtfCli_BackColor
         rtfDoc.ForeColor = My.Settings.rtfCli_ForeColor
-        Rtf1.Rtf = Nothing
-        Rtf2.Rtf = Nothing
-        Rtf3.Rtf = Nothing
-        Rtf4.Rtf = Nothing
-        Rtf5.Rtf = Nothing
-        Rtf6.Rtf = Nothing
-        Rtf7.Rtf = Nothing
-        Rtf8.Rtf = Nothing
-        Rtf9.Rtf = Nothing
-        Rtf10.Rtf = Nothing
-        Rtf11.Rtf = Nothing
-        Rtf12.Rtf = Nothing
-        Rtf13.Rtf = Nothing
-        Rtf14.Rtf = Nothing
-        Rtf15.Rtf = Nothing
-        Rtf16.Rtf = Nothing
-        Rtf17.Rtf = Nothing
-        Rtf18.Rtf = Nothing
-        Rtf19.Rtf = Nothing
-        Rtf20.Rtf = Nothing
-        Rtf21.Rtf = Nothing
-        Rtf22.Rtf = Nothing
-        Rtf23.Rtf = Nothing
-        Rtf24.Rtf = Nothing
-        Rtf25.Rtf = Nothing
-        Rtf26.Rtf = Nothing
-        Rtf27.Rtf = Nothing
-        Rtf28.Rtf = Nothing
-        Rtf29.Rtf = Nothing
-        Rtf30.Rtf = Nothing
-        Rtf31.Rtf = Nothing
-        Rtf32.Rtf = Nothing
-        Rtf33.Rtf = Nothing
-        Rtf34.Rtf = Nothing
-        Rtf35.Rtf = Nothing
-        Rtf36.Rtf = Nothing
-        Rtf37.Rtf = Nothing
-        Rtf38.Rtf = Nothing
-        Rtf39.Rtf = Nothing
-        Rtf40.Rtf = Nothing
-        Rtf41.Rtf = Nothing
-        Rtf42.Rtf = Nothing
+        For nRtf As Integer = 1 To 42
+            CType(Controls.Find("Rtf" & nRtf, True)(0), caSharp.ExtendedRichTextBox).Rtf = Nothing
+        Next
         yStopCBOs = False
     End Sub
 

@@ -280,12 +280,12 @@ Namespace Global.caSharp
         End Property
 
         ''' <summary>
-        ''' Writes the document as RTF with the escapes mended (see WithUnicode); other kinds as the
-        ''' RichTextBox writes them.
+        ''' Writes the document as RTF with the escapes mended (see WithUnicode) and no byte-order
+        ''' mark before it; other kinds as the RichTextBox writes them.
         ''' </summary>
         Public Overloads Sub SaveFile(ByVal path As String, ByVal fileType As System.Windows.Forms.RichTextBoxStreamType)
             If fileType = System.Windows.Forms.RichTextBoxStreamType.RichText Then
-                System.IO.File.WriteAllText(path, Rtf, System.Text.Encoding.Default)
+                System.IO.File.WriteAllText(path, Rtf, New System.Text.UTF8Encoding(False))
             Else
                 MyBase.SaveFile(path, fileType)
             End If

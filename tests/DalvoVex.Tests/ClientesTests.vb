@@ -33,17 +33,33 @@ Namespace DalvoVex.Tests
             Return f
         End Function
 
-        Private Shared Sub fechar(ByVal f As mClientes)
-            f.Close()
+        ''' <summary>Closes the window (it saves), the store, and the Prévios or picture editor
+        ''' windows a test opened.</summary>
+        Private Shared Sub fechar()
+            For Each janela As Form In Global.DalvoVex.My.MyProject.Forms.mMDIParent.MdiChildren
+                If janela.Text = "Clientes" Or janela.Text = "Prévios" Or janela.Text = "Editor Imagens" Then
+                    largarMenus(janela)
+                    janela.Close()
+                End If
+            Next
             Application.DoEvents()
             closeCli()
-            ' Mono leaves the toolbar's drop-downs to the finalizer, which fails on their hosted boxes.
-            For Each item As ToolStripItem In f.ToolStrip.Items
-                If TypeOf item Is ToolStripDropDownItem Then CType(item, ToolStripDropDownItem).DropDown.Dispose()
+        End Sub
+
+        ''' <summary>Mono leaves the menus' drop-downs to the finalizer, which then fails on the boxes
+        ''' they host; they are let go here.</summary>
+        Private Shared Sub largarMenus(ByVal c As Control)
+            For Each filho As Control In c.Controls
+                If TypeOf filho Is ToolStrip Then
+                    For Each item As ToolStripItem In CType(filho, ToolStrip).Items
+                        If TypeOf item Is ToolStripDropDownItem Then CType(item, ToolStripDropDownItem).DropDown.Dispose()
+                    Next
+                End If
+                largarMenus(filho)
             Next
         End Sub
 
-        ''' <summary>Types a client into the blank screen: name, city, a date and a rich pane.</summary>
+        ''' <summary>Types a client into the blank screen: name, city and the Financeiro pane.</summary>
         Private Shared Sub escrever(ByVal f As mClientes, ByVal nome As String, ByVal cidade As String, ByVal nota As String)
             f.TextTit.Text = nome
             f.t0Cidade.Text = cidade
@@ -84,7 +100,7 @@ Namespace DalvoVex.Tests
             f.t7DataAtividade.Value = New Date(2001, 2, 3)
             f.bAtualizarRec.PerformClick()
             Assert.Equal(2, udtCli.totTits)
-            fechar(f)
+            fechar()
 
             f = abrir(pasta)
             Assert.Equal("Empresas", f.TextTip.Text)
@@ -121,7 +137,7 @@ Namespace DalvoVex.Tests
             Assert.True(IsDate(myDataRecCli))
             Assert.Equal(myDataRecCli, Global.DalvoVex.My.MyProject.Forms.mMDIParent.dataRec.Text)
             Assert.Null(f.picCli.Image)
-            fechar(f)
+            fechar()
         End Sub
 
         <Fact>
@@ -137,7 +153,7 @@ Namespace DalvoVex.Tests
             Assert.Equal("Alfa", f.TextTit.Text)
             Assert.Equal("Diretor", f.t1Cargo.Text)
             Assert.Equal("editado", f.Rtf33.Text.TrimEnd())
-            fechar(f)
+            fechar()
         End Sub
 
         <Fact>
@@ -160,7 +176,7 @@ Namespace DalvoVex.Tests
             Assert.Equal("Gama", f.TextTit.Text)
             Assert.Equal("Faro", f.t0Cidade.Text)
             Assert.Equal("gama", f.Rtf2.SelectedText)
-            fechar(f)
+            fechar()
         End Sub
 
         <Fact>
@@ -173,7 +189,7 @@ Namespace DalvoVex.Tests
             Assert.Contains("Cidade: Lisboa", perfil)
             Assert.Contains("financeiro alfa", perfil)
             Assert.Contains(Global.DalvoVex.My.MyProject.Forms.mMDIParent.MdiChildren, Function(c) c.Text = "Prévios")
-            fechar(f)
+            fechar()
         End Sub
 
         <Fact>
@@ -196,7 +212,7 @@ Namespace DalvoVex.Tests
             f.nextTip.PerformClick()
             Assert.Equal("Zeta", f.TextTip.Text)
             Assert.Equal("Cliente Z", f.TextTit.Text)
-            fechar(f)
+            fechar()
         End Sub
 
         <Fact>
@@ -217,7 +233,19 @@ Namespace DalvoVex.Tests
             f.bAtualizarRec.PerformClick()
             Assert.Equal("1:: Empresas", CStr(f.cboTips.Items(0)))
             Assert.Equal("2:: Outro", CStr(f.cboTips.Items(1)))
-            fechar(f)
+            fechar()
+        End Sub
+
+        <Fact>
+        Public Sub SelecionarTudoECopiarNoEstadoCivil_NoSeuSeparador()
+            Dim f As mClientes = abrir(novaPasta())
+            f.tabCliente.SelectedIndex = 1
+            f.t1EstadoCivil.Text = "Casado"
+            f.t1EstadoCivil.Focus()
+            f.t1EstadoCivil.Select(0, 0)
+            f.mnuEditSelectAll.PerformClick()
+            Assert.Equal("Casado", f.t1EstadoCivil.SelectedText)
+            fechar()
         End Sub
 
         <Fact>
@@ -228,7 +256,7 @@ Namespace DalvoVex.Tests
             Assert.True(f.WordWrapFalse.Checked And Not f.WordWrapTrue.Checked)
             f.WordWrapTrue.PerformClick()
             Assert.True(f.rtfDoc.WordWrap)
-            fechar(f)
+            fechar()
         End Sub
 
     End Class

@@ -44,6 +44,13 @@ Namespace DalvoVex.Tests
             esperarLogo(f)
         End Sub
 
+        ' Runs a job that asks for a file and answers with arquivo. The dialog starts in the file's
+        ' folder: Mono's starts on a Desktop folder that may not exist and stops on that message.
+        Private Shared Sub abrirArquivo(ByVal acao As Action, ByVal arquivo As String)
+            dlgOpen.InitialDirectory = Path.GetDirectoryName(arquivo)
+            responder(acao, Sub(d) escolherArquivo(d, arquivo))
+        End Sub
+
         ' "Abrir outra pasta", answering the folder dialog with pasta.
         Private Shared Sub abrirPasta(ByVal f As mConcorrente, ByVal pasta As String)
             responder(Sub() f.abrirDataBase.PerformClick(),
@@ -251,7 +258,7 @@ Namespace DalvoVex.Tests
                 Global.DalvoVex.My.MyProject.Forms.cxLogin.load_Con()
                 Dim f As mConcorrente = doisConcorrentes(mdi)
                 clicar(f, f.previousTit)
-                responder(Sub() f.contxInsertPic.PerformClick(), Sub(d) escolherArquivo(d, logo))
+                abrirArquivo(Sub() f.contxInsertPic.PerformClick(), logo)
                 Dim alfa As String = udtCon.path & udtCon.numPic & ".jpg"
                 Assert.True(File.Exists(alfa))
 
@@ -347,7 +354,7 @@ Namespace DalvoVex.Tests
                 Dim txt As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
                 File.WriteAllText(txt, "texto do arquivo")
                 f.Activate()
-                responder(Sub() f.OpenToolStripButton.PerformClick(), Sub(d) escolherArquivo(d, txt))
+                abrirArquivo(Sub() f.OpenToolStripButton.PerformClick(), txt)
                 Assert.Contains(mdi.MdiChildren.OfType(Of mPrevio), Function(p) p.rtfDoc.Text = "texto do arquivo")
             End Sub)
         End Sub
