@@ -259,7 +259,7 @@ Namespace Global.caSharp
         ''' </summary>
         Public Shadows Property Rtf As String
             Get
-                Return WithUnicode(MyBase.Rtf)
+                Return WithAlignment(WithUnicode(MyBase.Rtf))
             End Get
             Set(value As String)
                 paraFormats.Clear()
@@ -290,6 +290,44 @@ Namespace Global.caSharp
                 MyBase.SaveFile(path, fileType)
             End If
         End Sub
+
+        Private Shared ReadOnly paragraphEnd As New System.Text.RegularExpressions.Regex("(?<!\\)\\par(?![a-z])")
+
+        ''' <summary>
+        ''' Mono's writer leaves out the alignment. When a paragraph is not left-aligned, each
+        ''' paragraph gets its own \pard and its \qc, \qr or \qj back.
+        ''' </summary>
+        Private Function WithAlignment(ByVal rtf As String) As String
+            If rtf Is Nothing Then Return Nothing
+            Dim t As String = MyBase.Text
+            Dim codes As New List(Of String)
+            Internally(Sub()
+                           Dim p As Integer = 0
+                           Do
+                               MyBase.Select(p, 0)
+                               Select Case SelectionAlignment
+                                   Case RichTextAlign.Center
+                                       codes.Add("\qc ")
+                                   Case RichTextAlign.Right
+                                       codes.Add("\qr ")
+                                   Case RichTextAlign.Justify
+                                       codes.Add("\qj ")
+                                   Case Else
+                                       codes.Add("")
+                               End Select
+                               p = t.IndexOf(ChrW(10), p) + 1
+                           Loop While p > 0
+                       End Sub)
+            Dim start As Integer = rtf.IndexOf("\pard")
+            If codes.All(Function(c) c = "") OrElse start < 0 Then Return rtf
+            Dim k As Integer = 0
+            Dim body As String = paragraphEnd.Replace(rtf.Substring(start + 5),
+                                                      Function(m)
+                                                          k += 1
+                                                          Return If(k < codes.Count, "\par\pard " & codes(k), m.Value)
+                                                      End Function)
+            Return rtf.Substring(0, start + 5) & codes(0) & body
+        End Function
 
         Private Shared ReadOnly wideEscape As New System.Text.RegularExpressions.Regex("\\'([1-7][0-9A-F]{3})")
 

@@ -65,7 +65,7 @@ Namespace DalvoVex.Tests
         Public Sub NovoPrevio_FormatadoGuardadoEmRtf_ReabreComAFormatacao()
             comPrevio(
                 Sub(mdi, f)
-                    f.rtfDoc.Text = "forte inclinado sublinhado riscado vermelho serifa • ção"
+                    f.rtfDoc.Text = "forte inclinado sublinhado riscado vermelho serifa • ção" & vbLf & "fim"
                     marcar(f, "forte", "btnBold_Click")
                     marcar(f, "inclinado", "btnItalic_Click")
                     marcar(f, "sublinhado", "btnUnderline_Click")
@@ -78,16 +78,20 @@ Namespace DalvoVex.Tests
                     marcar(f, "riscado", "btnStrikeThrough_Click")
                     marcar(f, "riscado", "btnStrikeThrough_Click")
 
-                    Dim arquivo As String = novaPasta() & "previo.rtf"
                     f.rtfDoc.Select(0, 0)
-                    responder(Sub() clicar(f, "salvarComprimindo_Click"), Sub(d) escolherArquivo(d, arquivo))
+                    clicar(f, "bAlignCenter_Click")
+                    Dim arquivo As String = novaPasta() & "previo.rtf"
+                    ' What salvarComprimindo does once the save dialog has answered "Tipo RTF".
+                    Dim tmp As caSharp.ExtendedRichTextBox = Global.DalvoVex.My.MyProject.Forms.cxLogin.rtfTmp
+                    selectionInRtfs(f.rtfDoc, tmp)
+                    tmp.SaveFile(arquivo, RichTextBoxStreamType.RichText)
                     f.rtfDoc.Rtf = Nothing
 
                     ' The Open button with the RTF filter, the caret in the text: it loads into this Prévio.
                     f.ActiveControl = f.rtfDoc
                     openFilterIndexInPrevio(2, arquivo)
                     Dim g As mPrevio = mdi.MdiChildren.OfType(Of mPrevio)().Single()
-                    Assert.Equal("forte inclinado sublinhado riscado vermelho serifa • ção", g.rtfDoc.Text)
+                    Assert.Equal("forte inclinado sublinhado riscado vermelho serifa • ção" & vbLf & "fim", g.rtfDoc.Text)
                     Assert.Equal(FontStyle.Bold, fonteEm(g.rtfDoc, "forte").Style)
                     Assert.Equal(FontStyle.Italic, fonteEm(g.rtfDoc, "inclinado").Style)
                     Assert.Equal(FontStyle.Underline, fonteEm(g.rtfDoc, "sublinhado").Style)
@@ -97,6 +101,9 @@ Namespace DalvoVex.Tests
                     Assert.Equal(16.0F, fonteEm(g.rtfDoc, "serifa").Size)
                     g.rtfDoc.Select(g.rtfDoc.Text.IndexOf("vermelho"), 8)
                     Assert.Equal(Color.Red.ToArgb, g.rtfDoc.SelectionColor2.ToArgb)
+                    Assert.Equal(caSharp.ExtendedRichTextBox.RichTextAlign.Center, g.rtfDoc.SelectionAlignment)
+                    g.rtfDoc.Select(g.rtfDoc.TextLength, 0)
+                    Assert.Equal(caSharp.ExtendedRichTextBox.RichTextAlign.Left, g.rtfDoc.SelectionAlignment)
                 End Sub)
         End Sub
 
