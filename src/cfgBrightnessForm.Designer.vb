@@ -1,101 +1,31 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class cfgBrightnessForm
-    Inherits System.Windows.Forms.Form
-
-    'Form overrides dispose to clean up the component list.
-    <System.Diagnostics.DebuggerNonUserCode()> _
-    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        Try
-            If disposing AndAlso components IsNot Nothing Then
-                components.Dispose()
-            End If
-        Finally
-            MyBase.Dispose(disposing)
-        End Try
-    End Sub
-
-    'Required by the Windows Form Designer
-    Private components As System.ComponentModel.IContainer
+    Inherits cfgValorForm
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.lblBrilho = New System.Windows.Forms.Label()
-        Me.nudBrilho = New System.Windows.Forms.NumericUpDown()
-        Me.btnOK = New System.Windows.Forms.Button()
-        Me.btnCancel = New System.Windows.Forms.Button()
-        CType(Me.nudBrilho, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.nudValor, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'lblBrilho
+        'lblValor
         '
-        Me.lblBrilho.AutoSize = True
-        Me.lblBrilho.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblBrilho.Location = New System.Drawing.Point(12, 18)
-        Me.lblBrilho.Name = "lblBrilho"
-        Me.lblBrilho.Size = New System.Drawing.Size(105, 13)
-        Me.lblBrilho.TabIndex = 0
-        Me.lblBrilho.Text = "Brilho (-255 a 255):"
+        Me.lblValor.Text = "Brilho (-255 a 255):"
         '
-        'nudBrilho
+        'nudValor
         '
-        Me.nudBrilho.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.nudBrilho.Location = New System.Drawing.Point(130, 15)
-        Me.nudBrilho.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
-        Me.nudBrilho.Minimum = New Decimal(New Integer() {255, 0, 0, -2147483648})
-        Me.nudBrilho.Name = "nudBrilho"
-        Me.nudBrilho.Size = New System.Drawing.Size(70, 21)
-        Me.nudBrilho.TabIndex = 1
-        '
-        'btnOK
-        '
-        Me.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.btnOK.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnOK.Location = New System.Drawing.Point(30, 52)
-        Me.btnOK.Name = "btnOK"
-        Me.btnOK.Size = New System.Drawing.Size(84, 27)
-        Me.btnOK.TabIndex = 2
-        Me.btnOK.Text = "OK"
-        Me.btnOK.UseVisualStyleBackColor = True
-        '
-        'btnCancel
-        '
-        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.btnCancel.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnCancel.Location = New System.Drawing.Point(120, 52)
-        Me.btnCancel.Name = "btnCancel"
-        Me.btnCancel.Size = New System.Drawing.Size(84, 27)
-        Me.btnCancel.TabIndex = 3
-        Me.btnCancel.Text = "Cancelar"
-        Me.btnCancel.UseVisualStyleBackColor = True
+        Me.nudValor.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
+        Me.nudValor.Minimum = New Decimal(New Integer() {255, 0, 0, -2147483648})
         '
         'cfgBrightnessForm
         '
-        Me.AcceptButton = Me.btnOK
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.CancelButton = Me.btnCancel
-        Me.ClientSize = New System.Drawing.Size(234, 91)
-        Me.Controls.Add(Me.btnCancel)
-        Me.Controls.Add(Me.btnOK)
-        Me.Controls.Add(Me.nudBrilho)
-        Me.Controls.Add(Me.lblBrilho)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
-        Me.MaximizeBox = False
-        Me.MinimizeBox = False
         Me.Name = "cfgBrightnessForm"
-        Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Brilho"
-        CType(Me.nudBrilho, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.nudValor, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents lblBrilho As System.Windows.Forms.Label
-    Friend WithEvents nudBrilho As System.Windows.Forms.NumericUpDown
-    Friend WithEvents btnOK As System.Windows.Forms.Button
-    Friend WithEvents btnCancel As System.Windows.Forms.Button
 End Class

@@ -44,8 +44,9 @@ Namespace DalvoVex.Tests
             esperarLogo(f)
         End Sub
 
-        ' Runs a job that asks for a file and answers with arquivo. The dialog starts in the file's
-        ' folder: Mono's starts on a Desktop folder that may not exist and stops on that message.
+        ' Runs a job that asks for a file and answers with arquivo (made by arquivoNovo). The dialog
+        ' starts in the file's small folder: Mono's starts on a Desktop folder that may not exist and
+        ' stops on that message, and it lists a large folder slowly.
         Private Shared Sub abrirArquivo(ByVal acao As Action, ByVal arquivo As String)
             dlgOpen.InitialDirectory = Path.GetDirectoryName(arquivo)
             responder(acao, Sub(d) escolherArquivo(d, arquivo))
@@ -248,7 +249,7 @@ Namespace DalvoVex.Tests
         <Fact>
         Public Sub LogoInserido_FicaComOSeuConcorrenteDepoisDeReiniciar()
             comPrograma(Sub(mdi)
-                Dim logo As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".jpg")
+                Dim logo As String = arquivoNovo("logo.jpg")
                 Using bmp As New Bitmap(30, 20)
                     bmp.Save(logo, Imaging.ImageFormat.Jpeg)
                 End Using
@@ -351,7 +352,7 @@ Namespace DalvoVex.Tests
                 Dim novo As mPrevio = mdi.MdiChildren.OfType(Of mPrevio).Last()
                 Assert.Equal("", novo.rtfDoc.Text)
 
-                Dim txt As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
+                Dim txt As String = arquivoNovo("previo.txt")
                 File.WriteAllText(txt, "texto do arquivo")
                 f.Activate()
                 abrirArquivo(Sub() f.OpenToolStripButton.PerformClick(), txt)

@@ -22,7 +22,9 @@ Namespace DalvoVex.Tests
                                            textos.Add(CStr(campo.GetValue(f)))
                                            f.Close()
                                        Else
-                                           resposta(f)
+                                           ' Answered after this tick, so that a window the answer opens in turn
+                                           ' (a message from a file dialog) is met by the next tick.
+                                           f.BeginInvoke(Sub() resposta(f))
                                        End If
                                    Next
                                End Sub

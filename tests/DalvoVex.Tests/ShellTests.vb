@@ -81,8 +81,8 @@ Namespace DalvoVex.Tests
                 mdi.AboutToolStripMenuItem.PerformClick()
                 mdi.AboutToolStripMenuItem.PerformClick()
                 Dim f As cxAbout = mdi.MdiChildren.OfType(Of cxAbout).Single
-                ' My.Application.Info describes the program that was started: here the test runner.
-                Dim info As New ApplicationServices.AssemblyInfo(Reflection.Assembly.GetEntryAssembly())
+                ' My.Application.Info describes the program that was started (here the test runner).
+                Dim info As ApplicationServices.AssemblyInfo = Global.DalvoVex.My.MyProject.Application.Info
                 Assert.Equal(info.ProductName, f.lblNome.Text)
                 Assert.Equal("Versão " & info.Version.ToString, f.lblVersao.Text)
                 Assert.Equal(info.Description, f.txtDescricao.Text)
