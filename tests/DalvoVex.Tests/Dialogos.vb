@@ -68,17 +68,22 @@ Namespace DalvoVex.Tests
             Return pasta
         End Function
 
+        ''' <summary>The user store and licence file in pasta, opened as the login opens them.</summary>
+        Friend Sub abrirUtilizador(ByVal pasta As String)
+            doBas = New caBasic.cBasic
+            doUse = New GreatMark.cUser
+            udtUser.path = pasta
+            udtLic.path = pasta
+            doUse.openFiles(udtUser, udtLic)
+        End Sub
+
         ''' <summary>
         ''' Starts the program as the login does, in a new folder: user "admin", password "segredo".
         ''' Returns the main window, shown. Close the files with doBas.CloseAll() at the end.
         ''' </summary>
         Friend Function entrar() As mMDIParent
             pathApl = novaPasta()
-            doBas = New caBasic.cBasic
-            doUse = New GreatMark.cUser
-            udtUser.path = pathApl
-            udtLic.path = pathApl
-            doUse.openFiles(udtUser, udtLic)
+            abrirUtilizador(pathApl)
             Dim login As New cxLogin
             login.verificarLogin("admin", "segredo")
             login.iniciarPrograma()

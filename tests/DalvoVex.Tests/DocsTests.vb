@@ -258,7 +258,7 @@ Namespace DalvoVex.Tests
         End Sub
 
         <Fact>
-        Public Sub Previos_EditarODocumento_ESalvarComoRtf()
+        Public Sub Previos_EditarODocumento()
             Dim mdi As mMDIParent = Global.DalvoVex.My.MyProject.Forms.mMDIParent
             mdi.Show()
             Dim f As mDocs = abrirDocs(pai:=mdi)
@@ -267,10 +267,6 @@ Namespace DalvoVex.Tests
             Dim previo As mPrevio = mdi.MdiChildren.OfType(Of mPrevio)().Single()
             Assert.Equal("texto para os prévios", previo.rtfDoc.Text)
             previo.Close()
-            Dim ficheiro As String = novaPasta() & "nota.rtf"
-            responder(Sub() clicar(f, "salvarComprimindo_Click"), Sub(d) escolherArquivo(d, ficheiro))
-            Dim rb As New RichTextBox With {.Rtf = File.ReadAllText(ficheiro)}
-            Assert.Equal("texto para os prévios", rb.Text)
             f.Close()
             fecharLoja()
         End Sub

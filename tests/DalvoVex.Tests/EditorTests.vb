@@ -262,7 +262,7 @@ Namespace DalvoVex.Tests
         Public Sub AjudaConteudo_MostraOTextoDeAjuda_QueSePodeCopiar()
             noPrograma(
                 Sub(mdi)
-                    pathAjuda = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Ajudas.rtf")
+                    pathAjuda = Path.Combine(Path.GetDirectoryName(GetType(cxLogin).Assembly.Location), "Ajudas.rtf")
                     DocsTests.clicar(mdi, "ContentsToolStripMenuItem_Click")
                     Dim f As cxAjudas = mdi.MdiChildren.OfType(Of cxAjudas)().Single()
                     Assert.Contains("Documentos", f.rtfDoc.Text)

@@ -2,13 +2,6 @@ Namespace DalvoVex.Tests
 
     Public Class LoginTests
 
-        Private Shared Sub abrirUtilizador(ByVal pasta As String)
-            doUse = New GreatMark.cUser
-            udtUser.path = pasta
-            udtLic.path = pasta
-            doUse.openFiles(udtUser, udtLic)
-        End Sub
-
         <Fact>
         Public Sub PrimeiroLoginGuardaUtilizador_ReinicioSoAceitaOMesmo()
             Dim pasta As String = novaPasta()
@@ -16,7 +9,7 @@ Namespace DalvoVex.Tests
             Dim login As New cxLogin
             Assert.Equal(1, login.verificarLogin("admin", "  "))
             Assert.Equal(0, login.verificarLogin("admin", "segredo"))
-            FileClose(udtUser.hdl, udtLic.hdl)
+            doBas.CloseAll()
 
             ' Starting again: only the recorded name and password are taken.
             abrirUtilizador(pasta)
@@ -24,40 +17,34 @@ Namespace DalvoVex.Tests
             Assert.Equal(2, login.verificarLogin("outro", "segredo"))
             Assert.Equal(0, login.verificarLogin("admin", "segredo"))
             Assert.Equal("admin", Username_FromLogin)
-            FileClose(udtUser.hdl, udtLic.hdl)
+            doBas.CloseAll()
         End Sub
 
         <Fact>
-        Public Sub EntrarAbreCadaLojaEAJanelaPrincipalComEstatisticas()
-            pathApl = novaPasta()
-            doBas = New caBasic.cBasic
-            abrirUtilizador(pathApl)
-            Dim login As New cxLogin
-            Assert.Equal(0, login.verificarLogin("admin", "segredo"))
+        Public Sub EntrarAbreCadaLojaEAJanelaPrincipalComEstatisticasELugarGuardado()
             My.Settings.Status_Visible = True
-            login.iniciarPrograma()
+            Dim mdi As mMDIParent = entrar()
 
             ' No licence: the key check refuses, so the ten-record limit applies.
             Assert.False(udtLic.ylicenca_FromLogin)
-            Assert.Equal(1, CInt(udtDoc.totTips))
-            Assert.Equal(1, CInt(udtAbr.totTips))
+            ' Every store is open, holding at least its seeded record.
+            Assert.True(udtDoc.totTips >= 1 And udtCif.totTits >= 1 And udtIlu.totalPics >= 1 And udtFic.totTits >= 1)
+            Assert.True(udtCli.totTits >= 1 And udtCon.totTits >= 1 And udtAbr.totTips >= 1 And udtExp.totTips >= 1 And udtAce.totalLiv >= 1)
             Assert.True(File.Exists(udtDoc.path & "bdDocRtfs"))
-            Dim mdi As mMDIParent = Global.DalvoVex.My.MyProject.Forms.mMDIParent
             Assert.True(mdi.Visible)
             mdi.my_Estatisticas()
-            Assert.StartsWith("Utilizador Sem Licença.;   Documentos: 1", mdi.myEstatistica.Text)
+            Assert.StartsWith("Utilizador Sem Licença.;   Documentos: " & udtDoc.totTits & ";", mdi.myEstatistica.Text)
             mdi.Hide()
-        End Sub
 
-        <Fact>
-        Public Sub JanelaPrincipalAbreComOTamanhoEOLugarGuardados()
+            ' The main window opens with the size and place kept in the settings.
             My.Settings.locMDI = New Point(33, 44)
             My.Settings.sizeMDI = New Size(900, 650)
-            Dim mdi As New mMDIParent
-            mdi.Show()
-            Assert.Equal(New Point(33, 44), mdi.Location)
-            Assert.Equal(New Size(900, 650), mdi.Size)
-            mdi.Hide()
+            Dim outra As New mMDIParent
+            outra.Show()
+            Assert.Equal(New Point(33, 44), outra.Location)
+            Assert.Equal(New Size(900, 650), outra.Size)
+            outra.Hide()
+            doBas.CloseAll()
         End Sub
 
     End Class

@@ -2,14 +2,6 @@ Namespace DalvoVex.Tests
 
     Public Class ShellTests
 
-        Private Shared Sub abrirUtilizador(ByVal pasta As String)
-            doBas = New caBasic.cBasic
-            doUse = New GreatMark.cUser
-            udtUser.path = pasta
-            udtLic.path = pasta
-            doUse.openFiles(udtUser, udtLic)
-        End Sub
-
         <Fact>
         Public Sub Licenca_MostraASerieDoDisco_RecusaChaveEscritaEPedeAVazia()
             abrirUtilizador(novaPasta())
