@@ -18,13 +18,6 @@ Namespace DalvoVex.Tests
         End Function
 
         ''' <summary>
-        ''' The texts of the message boxes acao shows, closed by Dialogos.responder (kept for IlustradosTests).
-        ''' </summary>
-        Friend Shared Function comMensagens(ByVal acao As Action) As List(Of String)
-            Return responder(acao)
-        End Function
-
-        ''' <summary>
         ''' What cxLogin.load_Docs leaves (store in a new folder under a new pathApl, no licence), then the window.
         ''' </summary>
         Private Shared Function abrirDocs(Optional ByVal pasta As String = Nothing, Optional ByVal pai As Form = Nothing) As mDocs

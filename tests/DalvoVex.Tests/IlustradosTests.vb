@@ -174,7 +174,7 @@ Namespace DalvoVex.Tests
             Dim f As mIllustrated = tresImagens(pasta)
             clicar(f, f.firstPic)
             clicar(f, f.nextPic)
-            Dim msgs As List(Of String) = DocsTests.comMensagens(Sub() f.delPic.PerformClick())
+            Dim msgs As List(Of String) = responder(Sub() f.delPic.PerformClick())
             Assert.Single(msgs)
             Assert.False(File.Exists(pasta & "2.jpg"))
             Assert.True(File.Exists(pasta & "1.jpg"))
