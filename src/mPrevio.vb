@@ -522,6 +522,17 @@ Public Class mPrevio
         rtfDoc.WordWrap = ynWrapDoc
     End Sub
 
+    ' Under Mono a click doesn't give a password box in a drop-down the focus, and the focus
+    ' doesn't come back to the text once the drop-down closes.
+    Private Sub bCryptPlus_DropDownOpened(sender As Object, e As EventArgs) Handles bCryptPlus.DropDownOpened
+        textCryptPassWord.Focus()
+    End Sub
+    Private Sub bDesCryptPlus_DropDownOpened(sender As Object, e As EventArgs) Handles bDesCryptPlus.DropDownOpened
+        textDesCryptPassWord.Focus()
+    End Sub
+    Private Sub bCryptPlus_DropDownClosed(sender As Object, e As EventArgs) Handles bCryptPlus.DropDownClosed, bDesCryptPlus.DropDownClosed
+        rtfDoc.Focus()
+    End Sub
     Private Sub cmdCifrando_Click(sender As Object, e As EventArgs) Handles cmdCifrando.Click
         eModule.dlgSave.Filter = "CryptPlus |*.CryptPlus"
         eModule.dlgSave.FileName = Nothing

@@ -44,6 +44,13 @@ Namespace DalvoVex.Tests
         Public Sub Cifrado_FicaCifradoAoReiniciar_SoASenhaCertaMostraOTexto()
             Dim f As mEncrypted = abrirCif()
             escrever(f, "Bancos", "Conta", "pin 1234")
+            ' The password box takes the keys while its drop-down is open; the text takes them after.
+            f.bCryptPlus.ShowDropDown()
+            Application.DoEvents()
+            Assert.True(f.textCryptPassWord.Focused)
+            f.bCryptPlus.HideDropDown()
+            Application.DoEvents()
+            Assert.True(f.rtfDoc.Focused)
             cifrar(f, "senha")
             Assert.Equal("Texto cifrado!", f.rtfDoc.Text)
             Assert.False(CBool(DocsTests.privado(f, "stopCmd")))
