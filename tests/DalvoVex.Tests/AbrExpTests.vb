@@ -10,10 +10,12 @@ Namespace DalvoVex.Tests
         ''' <summary>
         ''' The main window's default instance, made by the forms' calls, is disposed after each
         ''' test: left to the finalizer, its tool-strip combo box throws at domain unload under Mono
-        ''' and the runner's summary is lost.
+        ''' and the runner's summary is lost. With it gone the program is as before its main window
+        ''' loaded: the next one's Load must not open Contatos on another test's closed files.
         ''' </summary>
         Public Sub Dispose() Implements IDisposable.Dispose
             Global.DalvoVex.My.MyProject.Forms.mMDIParent = Nothing
+            ynFormMDILoad = False
         End Sub
 
         Private Shared Function abrirAbr(Optional ByVal pasta As String = Nothing) As String
