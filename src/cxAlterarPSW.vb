@@ -1,9 +1,9 @@
 Public Class cxAlterarPSW
 
     Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
-        ' The invalid-password message appears only when both fields are blank after trimming. If
-        ' either has text, the change goes ahead with the untrimmed values.
-        If PasswordTextBox.Text.Trim() = Nothing And UsernameTextBox.Text.Trim() = Nothing Then
+        ' The invalid-password message appears when either field is blank after trimming, as the
+        ' login refuses it. If both have text, the change goes ahead with the untrimmed values.
+        If PasswordTextBox.Text.Trim() = Nothing Or UsernameTextBox.Text.Trim() = Nothing Then
             msgBox_SenhaInvalida()
         Else
             doUse.alterarPassWord(udtUser.hdl, PasswordTextBox.Text, udtLic.hdl, UsernameTextBox.Text)

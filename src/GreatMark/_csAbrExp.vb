@@ -39,7 +39,7 @@ Namespace Global.GreatMark
             FileOpen(hdlRtf, path & strPrefix & "Rtfs", OpenMode.Binary, OpenAccess.ReadWrite, OpenShare.Shared)
             totTips = CInt(LOF(hdlTip) \ lenRec)
             If totTips = 0 Then
-                putRec(hdlTip, 1, String.Empty, 1, 0, String.Empty)
+                putRec(hdlTip, 1, String.Empty, 1, 0, CStr(Date.Now))
                 totTips = 1
             End If
         End Sub

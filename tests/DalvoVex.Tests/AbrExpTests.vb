@@ -86,6 +86,24 @@ Namespace DalvoVex.Tests
         End Sub
 
         <Fact>
+        Public Sub PrimeiroRegistoDeUmaLojaNova_TemDataAntesEDepoisDeGuardarEReabrir()
+            Dim pasta As String = abrirAbr()
+            Dim f As mAbr = novoForm()
+            Dim data As String = Global.DalvoVex.My.MyProject.Forms.mMDIParent.dataRec.Text
+            Assert.True(IsDate(data))
+            f.TextTit.Text = "abr"
+            f.bAtualizarRec.PerformClick()
+            f.Close()
+            closeAbr()
+            abrirAbr(pasta)
+            f = novoForm()
+            Assert.Equal("abr", f.TextTit.Text)
+            Assert.Equal(data, Global.DalvoVex.My.MyProject.Forms.mMDIParent.dataRec.Text)
+            f.Close()
+            closeAbr()
+        End Sub
+
+        <Fact>
         Public Sub EdicaoGuardaAoMudarDeRegisto_SoORegistoAtual()
             abrirAbr()
             Dim f As mAbr = novoForm()

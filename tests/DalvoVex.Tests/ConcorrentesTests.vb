@@ -132,6 +132,20 @@ Namespace DalvoVex.Tests
         End Sub
 
         <Fact>
+        Public Sub PrimeiroRegistoDeUmaLojaNova_TemDataAntesEDepoisDeGuardarEReabrir()
+            comPrograma(Sub(mdi)
+                Dim f As mConcorrente = abrir(mdi)
+                Dim data As String = mdi.dataRec.Text
+                Assert.True(IsDate(data))
+                escrever(f, "Alfa", "Sim", "notas de alfa", #3/31/2025#)
+                Assert.Equal(data, mdi.dataRec.Text)
+                f = reiniciar(mdi, f)
+                Assert.Equal("Alfa", f.TextTit.Text)
+                Assert.Equal(data, mdi.dataRec.Text)
+            End Sub)
+        End Sub
+
+        <Fact>
         Public Sub CampoEditadoMaiorEDepoisMenor_NaoEstragaOOutroRegisto()
             comPrograma(Sub(mdi)
                 Dim f As mConcorrente = doisConcorrentes(mdi)

@@ -49,6 +49,13 @@ Namespace DalvoVex.Tests
 
             Dim f As New cxAlterarPSW
             f.Show()
+            ' A blank password, or a blank name, is refused as the login refuses it; nothing is saved.
+            f.PasswordTextBox.Text = " "
+            Assert.Equal({"Senha inválida: tente outra vez!"}, responder(Sub() f.OK.PerformClick()))
+            f.PasswordTextBox.Text = "x"
+            f.UsernameTextBox.Text = ""
+            Assert.Equal({"Senha inválida: tente outra vez!"}, responder(Sub() f.OK.PerformClick()))
+            Assert.Equal(0, login.verificarLogin("admin", "segredo"))
             f.UsernameTextBox.Text = "chefe"
             f.PasswordTextBox.Text = "nova123"
             f.OK.PerformClick()
