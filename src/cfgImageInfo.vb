@@ -15,8 +15,8 @@ Public Class cfgImageInfo
 
         Dim location As String = imgFile.DirectoryName
         ' Paths over 50 characters keep their first 15 characters, then "...", then the text from
-        ' the last backslash on, so only the innermost folder name stays whole.
-        If location.Length > 50 Then location = location.Substring(0, 15) & "..." & location.Substring(location.LastIndexOf("\"))
+        ' the last separator on, so only the innermost folder name stays whole.
+        If location.Length > 50 Then location = location.Substring(0, 15) & "..." & location.Substring(location.LastIndexOf(IO.Path.DirectorySeparatorChar))
         lblImageLocation.Text = location
 
         lblImageDimension.Text = imageHandler.CurrentBitmap.Width & " x " & imageHandler.CurrentBitmap.Height

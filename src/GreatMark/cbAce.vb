@@ -303,6 +303,8 @@ Namespace Global.GreatMark
                                        ByRef hdl As Short, ByRef hdlRtf As Short, ByRef hdlTot As Short, ByRef total As Integer,
                                        ByRef hdlTemas As Short, ByRef totalTemas As Integer,
                                        ByRef hdlEsta As Short, ByRef totalEsta As Integer)
+            ' In the platform's separator, as the login's folders: GDI+ saves pictures under this path.
+            folder = folder.Replace("\"c, IO.Path.DirectorySeparatorChar)
             Dim prefixo As String = folder & "bd" & prefixos(selAcervo)
             path = folder
             System.IO.Directory.CreateDirectory(folder)

@@ -253,6 +253,39 @@ Namespace DalvoVex.Tests
         End Sub
 
         <Fact>
+        Public Sub ImagensDaFrenteEDoVerso_FicamNaPastaDaColecao_EApagarRetiraOArquivo()
+            abrirLoja()
+            Dim f As mColecoes = abrirJanela()
+            Dim png As String = arquivoNovo("capa.png")
+            Using bmp As New Bitmap(8, 6)
+                bmp.Save(png, Imaging.ImageFormat.Png)
+            End Using
+            dlgOpen.InitialDirectory = Path.GetDirectoryName(png)
+            novoItem(f, "alfa", "", 1, 0, 0)
+            chamar(f, "bAtualizarRec_Click")
+            responder(Sub() chamar(f, "contxInsertPicFrente_Click"), Sub(d) escolherArquivo(d, png))
+            responder(Sub() chamar(f, "contxInsertPicVerso_Click"), Sub(d) escolherArquivo(d, png))
+            Dim pasta As String = udtAce.pathLiv.TrimEnd("\"c, "/"c)
+            Dim frente As String = Path.Combine(pasta, campo(f, "numPic") & "f.jpg")
+            Assert.True(File.Exists(frente))
+            Assert.True(File.Exists(Path.Combine(pasta, campo(f, "numPic") & "v.jpg")))
+
+            f.Close()
+            f = abrirJanela()
+            chamar(f, "lastTit_Click")
+            Dim fim As Date = Date.Now.AddSeconds(5)
+            Do While (f.picFrente.Image Is Nothing Or f.picVerso.Image Is Nothing) And Date.Now < fim
+                Application.DoEvents()
+            Loop
+            Assert.Equal(New Size(8, 6), f.picFrente.Image.Size)
+            Assert.Equal(New Size(8, 6), f.picVerso.Image.Size)
+            Assert.Single(responder(Sub() chamar(f, "contxDelPicFrente_Click")))
+            Assert.Null(f.picFrente.Image)
+            Assert.False(File.Exists(frente))
+            f.Close()
+        End Sub
+
+        <Fact>
         Public Sub DesfragmentarCompactaAsNotasSemAsPerder()
             abrirLoja()
             Dim f As mColecoes = abrirJanela()

@@ -142,10 +142,15 @@ Namespace DalvoVex.Tests
 
         <Fact>
         Public Sub Informacoes_MostramNomeETamanhoEmPixeis()
-            Dim f As mPicEditor = editor(imagem("praia.png", 30, 12, Color.Blue))
+            ' A folder path over 50 characters shows its first 15, "..." and the innermost folder.
+            Dim pasta As String = Path.Combine(Path.GetDirectoryName(imagem("x.png", 1, 1, Color.Blue)), "Ilustrados")
+            Directory.CreateDirectory(pasta)
+            File.Move(imagem("praia.png", 30, 12, Color.Blue), Path.Combine(pasta, "praia.png"))
+            Dim f As mPicEditor = editor(Path.Combine(pasta, "praia.png"))
             f.rodar_90.PerformClick()
             f.info_Img.PerformClick()
             Dim info As cfgImageInfo = Application.OpenForms.OfType(Of cfgImageInfo).Single
+            Assert.Equal(pasta.Substring(0, 15) & "..." & Path.DirectorySeparatorChar & "Ilustrados", info.Controls("lblImageLocation").Text)
             Assert.Equal("praia", info.Controls("lblImageName").Text)
             Assert.Equal(".png", info.Controls("lblImageExtension").Text)
             Assert.Equal("12 x 30", info.Controls("lblImageDimension").Text)
