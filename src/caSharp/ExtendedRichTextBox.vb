@@ -275,9 +275,25 @@ Namespace Global.caSharp
                         MyBase.Select(0, 0)
                         busy -= 1
                     End If
+                    ' Mono's reader takes \qj for centred: the justified paragraphs are set Justify again.
+                    Dim t As String = MyBase.Text
+                    Internally(Sub()
+                                   Dim p As Integer = 0, justified As Boolean = False
+                                   For Each m As System.Text.RegularExpressions.Match In paragraphCode.Matches(value & "\par")
+                                       If m.Value <> "\par" Then
+                                           justified = (m.Value = "\qj")
+                                       Else
+                                           If justified Then MyBase.Select(p, 0) : SelectionAlignment = RichTextAlign.Justify
+                                           p = t.IndexOf(ChrW(10), p) + 1
+                                           If p = 0 Then Exit For
+                                       End If
+                                   Next
+                               End Sub)
                 End If
             End Set
         End Property
+
+        Private Shared ReadOnly paragraphCode As New System.Text.RegularExpressions.Regex("(?<!\\)\\(pard|par|q[lcrj])(?![a-z])")
 
         ''' <summary>
         ''' Writes the document as RTF with the escapes mended (see WithUnicode) and no byte-order

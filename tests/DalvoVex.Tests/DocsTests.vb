@@ -265,6 +265,38 @@ Namespace DalvoVex.Tests
         End Sub
 
         <Fact>
+        Public Sub JustificadoCentradoEDireita_FicamAoRelerENosPrevios()
+            Dim mdi As mMDIParent = Global.DalvoVex.My.MyProject.Forms.mMDIParent
+            mdi.Show()
+            Dim f As mDocs = abrirDocs(pai:=mdi)
+            escrever(f, "Tipo", "Alinhados", "um" & vbLf & "dois" & vbLf & "três")
+            f.rtfDoc.Select(0, 0) : clicar(f, "bJustify_Click")
+            f.rtfDoc.Select(3, 0) : clicar(f, "bAlignCenter_Click")
+            f.rtfDoc.Select(8, 0) : clicar(f, "bAlignRight_Click")
+            clicar(f, "bAtualizarRec_Click")
+            f.Close()
+            fecharLoja()
+
+            f = abrirDocs(udtDoc.path, mdi)
+            Dim esperados = {caSharp.ExtendedRichTextBox.RichTextAlign.Justify, caSharp.ExtendedRichTextBox.RichTextAlign.Center,
+                             caSharp.ExtendedRichTextBox.RichTextAlign.Right}
+            Dim alinhamentos As Func(Of caSharp.ExtendedRichTextBox, caSharp.ExtendedRichTextBox.RichTextAlign()) =
+                Function(r) {0, 3, 8}.Select(Function(p)
+                                                 r.Select(p, 0)
+                                                 Return r.SelectionAlignment
+                                             End Function).ToArray()
+            Assert.Equal(esperados, alinhamentos(f.rtfDoc))
+            Assert.Contains("\pard\qj ", f.rtfDoc.Rtf)
+            f.rtfDoc.Select(0, 0)
+            clicar(f, "bEditarDocs_Click")
+            Dim previo As mPrevio = mdi.MdiChildren.OfType(Of mPrevio)().Single()
+            Assert.Equal(esperados, alinhamentos(previo.rtfDoc))
+            previo.Close()
+            f.Close()
+            fecharLoja()
+        End Sub
+
+        <Fact>
         Public Sub Desfragmentar_Simples_CompactaEGuardaOsNumeros()
             Dim f As mDocs = abrirDocs()
             tresDocumentos(f)
