@@ -49,6 +49,12 @@ Namespace DalvoVex.Tests
                                                End Sub
             juntar(dialogo)
             todos.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = caminho
+            ' Mono's dialog draws thumbnails on a thread that waits for this one; closing the dialog
+            ' before that thread ends can deadlock, so its calls are let through first.
+            Dim fim As Date = Date.Now.AddMilliseconds(500)
+            Do While Date.Now < fim
+                Application.DoEvents()
+            Loop
             todos.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
         End Sub
 
