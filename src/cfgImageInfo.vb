@@ -10,7 +10,7 @@ Public Class cfgImageInfo
     Private Sub cfgImageInfo_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim imgFile As New FileInfo(imageHandler.BitmapPath)
 
-        lblImageName.Text = imgFile.Name.Replace(imgFile.Extension, "")
+        lblImageName.Text = Path.GetFileNameWithoutExtension(imgFile.Name)
         lblImageExtension.Text = imgFile.Extension
 
         Dim location As String = imgFile.DirectoryName
