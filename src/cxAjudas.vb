@@ -8,8 +8,8 @@ Public Class cxAjudas
         ynLoadAjudas = False
         ' Location and size are saved here and restored in Load, so the window reopens where it
         ' was left.
-        My.Settings.locAjudas = Me.Location
-        My.Settings.sizeAjudas = Me.Size
+        My.Settings.locAjudas = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
+        My.Settings.sizeAjudas = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
     End Sub
 
     Private Sub cxAjudas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
