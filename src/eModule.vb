@@ -154,7 +154,7 @@ Module eModule
         End Try
     End Sub
     Public Sub mail_to(ByVal strTxt As String) ' Este modulo eModule
-        Dim rX As New Regex("^[a-zA-Z][\w\.-]*[a-zA-Z0-9]@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$")
+        Dim rX As New Regex("^[\w+][\w\.+-]*@[a-zA-Z0-9]([\w\.-]*[a-zA-Z0-9])?\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$")
         If rX.IsMatch(strTxt) = False Then
             MsgBox("e-Mail incorreto.")
             Exit Sub
@@ -166,7 +166,7 @@ Module eModule
     End Sub
     ''' <summary>
     ''' Loads the DLL, looks up its exported DllRegisterServer and calls it. The result is True only
-    ''' when the value passed back is above zero; a missing file, a failed load or a missing export
+    ''' when the value passed back is zero; a missing file, a failed load or a missing export
     ''' all return False.
     ''' </summary>
     Public Function ynRegisterDll(ByVal strFileName As String) As Boolean ' Este modulo eModule
@@ -191,7 +191,7 @@ Module eModule
                 Else
                     ' Call the Dll Register function
                     lgnTeste = CallWindowProc(lngAddr, 0, 0, 0, 0)
-                    If lgnTeste > 0 Then ynOK_Dll = True
+                    If lgnTeste = 0 Then ynOK_Dll = True
                 End If
                 ' Free the library
                 If lngHand Then
@@ -472,7 +472,7 @@ Module eModule
 
     ''' <summary>
     ''' FilterIndex 1 saves as RTF and 2 as plain text. Cancel returns at once, and write errors are
-    ''' swallowed without a message.
+    ''' shown in a message.
     ''' </summary>
     Public Sub save_DialogRTF_TXT_GZ(ByVal rtfsIn As ExtendedRichTextBox)
         With dlgSave
@@ -484,6 +484,7 @@ Module eModule
                 If .FilterIndex = 1 Then rtfsIn.SaveFile(.FileName, RichTextBoxStreamType.RichText)
                 If .FilterIndex = 2 Then rtfsIn.SaveFile(.FileName, RichTextBoxStreamType.PlainText)
             Catch Ex As Exception
+                MsgBox(Ex.Message, MsgBoxStyle.Critical, My.Application.Info.Title)
             End Try
         End With
     End Sub
@@ -556,7 +557,7 @@ Module eModule
 
     ''' <summary>
     ''' Prints the selection if there is one, otherwise the whole document. Print errors are
-    ''' ignored.
+    ''' shown in a message.
     ''' </summary>
     Public Sub dialogPrint(ByVal rtf_Extended As ExtendedRichTextBox) ' Este modulo eModule
         If rtf_Extended.SelectionLength = 0 Then rtfPrint.Rtf = rtf_Extended.Rtf
@@ -566,6 +567,7 @@ Module eModule
             Try
                 rtfPrint.PrintDocument.Print()
             Catch Ex As Exception
+                MsgBox(Ex.Message, MsgBoxStyle.Exclamation, My.Application.Info.Title)
             End Try
         End If
     End Sub
@@ -720,8 +722,8 @@ Module eModule
         doBas.CloseAll()
     End Sub
     ''' <summary>
-    ''' Saves the box's image to str_Path. On failure, image_Save retries once and ignores a second
-    ''' failure.
+    ''' Saves the box's image to str_Path. On failure, image_Save retries once and reports a second
+    ''' failure in a message.
     ''' </summary>
     Public Sub colarPics(ByVal str_Path As String, ByVal pic_Photo As PictureBox) ' Este modulo eModule
         Try
@@ -741,9 +743,9 @@ Module eModule
                 .ValidateNames = True
                 .Filter = "JPEG |*.jpg |GIF |*.gif|PNG |*.png|TIFF |*.tif|Bitmap |*.bmp"
                 If (.ShowDialog() = DialogResult.OK) Then
-                    ' Image.Save with only a path keeps the image's own format. The extension
-                    ' picked in the filter only names the file.
-                    pic_Photo.Image.Save(.FileName)
+                    ' The image is encoded in the format picked in the filter, in the same order.
+                    Dim fmts() As System.Drawing.Imaging.ImageFormat = {System.Drawing.Imaging.ImageFormat.Jpeg, System.Drawing.Imaging.ImageFormat.Gif, System.Drawing.Imaging.ImageFormat.Png, System.Drawing.Imaging.ImageFormat.Tiff, System.Drawing.Imaging.ImageFormat.Bmp}
+                    pic_Photo.Image.Save(.FileName, fmts(.FilterIndex - 1))
                 End If
             End With
         Catch ex As Exception
@@ -751,6 +753,7 @@ Module eModule
         End Try
     End Sub
     Public Sub inserirPic(ByVal str_Path As String, ByVal pic_Photo As PictureBox) ' Este modulo eModule
+        Dim newImg As Image = Nothing
         Try
             With dlgOpen
                 .FileName = Nothing
@@ -764,15 +767,19 @@ Module eModule
                 .ReadOnlyChecked = False
                 .ValidateNames = True
                 If (.ShowDialog() = DialogResult.OK) Then
-                    ' Image.FromFile keeps the source file locked while the image is alive. If
-                    ' FromFile throws, the box keeps its previous image, and the catch saves that
-                    ' image to str_Path.
-                    pic_Photo.Image = Image.FromFile(.FileName)
+                    ' The picture is read from a copy in memory, so the source file is not locked.
+                    ' If it cannot be read, the box keeps its previous image and a message is shown.
+                    newImg = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(.FileName)))
+                    pic_Photo.Image = newImg
                     pic_Photo.Image.Save(str_Path)
                 End If
             End With
         Catch ex As Exception
-            image_Save(str_Path, pic_Photo)
+            If newImg Is Nothing Then
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Application.Info.Title)
+            Else
+                image_Save(str_Path, pic_Photo)
+            End If
         End Try
     End Sub
     Private Sub image_Save(ByVal str_Path As String, ByVal picPhoto As PictureBox) ' Este modulo eModule
@@ -782,6 +789,7 @@ Module eModule
             ' This clears only the local copy of the parameter; the caller's PictureBox is
             ' unchanged.
             picPhoto = Nothing
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Application.Info.Title)
         End Try
     End Sub
 
