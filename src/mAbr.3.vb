@@ -13,6 +13,7 @@ Partial Public Class mAbr
         ' Fills the whole tool strip with a vertical light-gray-to-white gradient.
         Dim objColorBlend As Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(objRectangle, Color.LightGray, Color.White, Drawing2D.LinearGradientMode.Vertical)
         objGraphicsForm1.FillRectangle(objColorBlend, objRectangle)
+        objColorBlend.Dispose()
     End Sub
 
     Private Sub mAbr_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
@@ -110,7 +111,10 @@ Partial Public Class mAbr
         If udt.yn Then
             msgBox_Max2Gb()
             udtAbr.atualTip = 1
+            Dim ynStopCmd As Boolean = stopCmd
+            stopCmd = False
             getTip()
+            stopCmd = ynStopCmd
         Else
             If ynAddTip Then
                 addTip()
