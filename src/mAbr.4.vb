@@ -483,7 +483,7 @@ Partial Public Class mAbr
         For i As Integer = 1 To udt.start
             lastFind = rtfDoc.Find(gsFindText, lastFind, rtfFinds)
             If lastFind >= 0 Then
-                idxJ += 1 : lastFind += gsFindText.Length + 1
+                idxJ += 1 : lastFind += gsFindText.Length
                 ' Stops before lastFind passes the text length, which Find would reject.
                 If lastFind > udt.start Then
                     Exit For
