@@ -1008,7 +1008,7 @@ Partial Class mAbr
         CharStyle1.Strikeout = False
         CharStyle1.Underline = False
         Me.rtfDoc.SelectionCharStyle = CharStyle1
-        Me.rtfDoc.SelectionFont2 = New System.Drawing.Font("Consolas", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
+        Me.rtfDoc.SelectionFont2 = New System.Drawing.Font("Consolas", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point)
         ParaLineSpacing1.ExactSpacing = 0
         ParaLineSpacing1.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.Percentage
         Me.rtfDoc.SelectionLineSpacing = ParaLineSpacing1
