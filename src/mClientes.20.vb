@@ -284,12 +284,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' This branch does not read Rtf1's font, so cboFontName still holds whatever
-                    ' was last put there. The style tests run against that name.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf1's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf1.SelectionFont IsNot Nothing Then
                         ' Throws ArgumentException if the name matches no installed family. The
                         ' outer Catch then skips the list buttons and UpdateObjects.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf1.SelectionFont.Name)
                         ' A style the family cannot render is disabled and unchecked; the same
                         ' holds for the three tests below.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
