@@ -10,8 +10,9 @@ Partial Public Class mClientes
         Dim gr As Graphics
         gr = e.Graphics
         Dim rec As New Rectangle(0, 0, ToolStrip.Width, ToolStrip.Height)
-        Dim brush As New Drawing2D.LinearGradientBrush(rec, System.Drawing.Color.LightGray, System.Drawing.Color.White, Drawing2D.LinearGradientMode.Vertical)
-        gr.FillRectangle(brush, rec)
+        Using brush As New Drawing2D.LinearGradientBrush(rec, System.Drawing.Color.LightGray, System.Drawing.Color.White, Drawing2D.LinearGradientMode.Vertical)
+            gr.FillRectangle(brush, rec)
+        End Using
     End Sub
 
     Private Sub mClientes_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
