@@ -269,6 +269,7 @@ Partial Public Class mClientes
 
     Private Sub FindAndReplace()
         idxJ = 0
+        If lastFind < 0 Then lastFind = 0
         ' After a single replace the caret sits at the end of the inserted text, which equals
         ' lastFind, so the next click resumes right after it. Any other caret position moves the
         ' start to the caret or one past it.
@@ -309,6 +310,7 @@ Partial Public Class mClientes
 
     Private Sub FindOcorrencias()
         idxJ = 0
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
@@ -317,9 +319,9 @@ Partial Public Class mClientes
             lastFind = rtfDoc.Find(gsFindText, lastFind, rtfFinds)
             If lastFind >= 0 Then
                 idxJ += 1
-                ' Resumes one character past each match end, taking that character as a separator.
-                ' For "ab" in "ab ab" the second search starts at 3.
-                lastFind += gsFindText.Length + 1 ' espaço
+                ' Resumes at each match end, so adjacent matches are also counted.
+                ' For "ab" in "ab ab" the second search starts at 2.
+                lastFind += gsFindText.Length
                 If lastFind > udt.start Then Exit For
             Else
                 Exit For
@@ -333,9 +335,11 @@ Partial Public Class mClientes
     End Sub
 
     Private Sub FindNotReplace()
-        ' The search starts one past the caret unless lastFind already equals it. After a hit at
+        ' The search starts one past the caret unless lastFind already equals it, or was -1 and
+        ' the caret is at 0. After a hit at
         ' 10 of length 4, the selection starts at 10 and lastFind is 14, so the next click
         ' searches from 11.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
