@@ -322,11 +322,13 @@ Partial Public Class mClientes
                 ' selection test and Cut act on that box. Nothing in this branch changes
                 ' t1DataNasce itself.
                 tmpTextBox.Text = t1DataNasce.Text
+                tmpTextBox.SelectAll()
                 If tmpTextBox.SelectionLength > 0 Then tmpTextBox.Cut()
             ElseIf t1DataForma.Focused Then
                 ' Same pattern as above for t1DataForma. tmpTextBox is shared, so its previous
                 ' text is overwritten on each use.
                 tmpTextBox.Text = t1DataForma.Text
+                tmpTextBox.SelectAll()
                 If tmpTextBox.SelectionLength > 0 Then tmpTextBox.Cut()
             ElseIf t1Telef.Focused Then
                 If t1Telef.SelectionLength > 0 Then t1Telef.Cut()
@@ -361,6 +363,7 @@ Partial Public Class mClientes
             If t2NasceMulher.Focused Then
                 ' Same pattern for t2NasceMulher, which is the only date field handled on tab 2.
                 tmpTextBox.Text = t2NasceMulher.Text
+                tmpTextBox.SelectAll()
                 If tmpTextBox.SelectionLength > 0 Then tmpTextBox.Cut()
             ElseIf t2NomeMulher.Focused Then
                 If t2NomeMulher.SelectionLength > 0 Then t2NomeMulher.Cut()
