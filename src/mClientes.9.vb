@@ -59,9 +59,11 @@ Partial Public Class mClientes
                 If t1Cargo.SelectionLength > 0 Then copyText(t1Cargo)
             ElseIf t1DataNasce.Focused Then
                 tmpTextBox.Text = t1DataNasce.Text
+                tmpTextBox.SelectAll()
                 If tmpTextBox.SelectionLength > 0 Then copyText(tmpTextBox)
             ElseIf t1DataForma.Focused Then
                 tmpTextBox.Text = t1DataForma.Text
+                tmpTextBox.SelectAll()
                 If tmpTextBox.SelectionLength > 0 Then copyText(tmpTextBox)
             ElseIf t1Telef.Focused Then
                 If t1Telef.SelectionLength > 0 Then copyText(t1Telef)
@@ -96,6 +98,7 @@ Partial Public Class mClientes
         ElseIf tabCliente.SelectedIndex = 2 Then
             If t2NasceMulher.Focused Then
                 tmpTextBox.Text = t2NasceMulher.Text
+                tmpTextBox.SelectAll()
                 If tmpTextBox.SelectionLength > 0 Then copyText(tmpTextBox)
             ElseIf t2NomeMulher.Focused Then
                 If t2NomeMulher.SelectionLength > 0 Then copyText(t2NomeMulher)
@@ -190,6 +193,7 @@ Partial Public Class mClientes
                 If t7capitalSocial.SelectionLength > 0 Then copyText(t7capitalSocial)
             ElseIf t7DataAtividade.Focused Then
                 tmpTextBox.Text = t7DataAtividade.Text
+                tmpTextBox.SelectAll()
                 If tmpTextBox.SelectionLength > 0 Then copyText(tmpTextBox)
             ElseIf t7AreaAtividade.Focused Then
                 If t7AreaAtividade.SelectionLength > 0 Then copyText(t7AreaAtividade)
