@@ -8,6 +8,7 @@ Partial Public Class mColecoes
         Color.LightGray, Color.White,
         Drawing2D.LinearGradientMode.Vertical)
         g.FillRectangle(rectBrush, bounds)
+        rectBrush.Dispose()
     End Sub
     Private Sub bEditarDocs_Click(sender As Object, e As System.EventArgs) Handles bEditarDocs.Click
         selectionInRtfs(Me.rtfDoc, cxLogin.rtfTmp)
