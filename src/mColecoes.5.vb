@@ -115,6 +115,7 @@ Partial Public Class mColecoes
                 yFrentePic = True
                 PrintImagens.Print()
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         End If
         stopCmd = False
@@ -192,6 +193,7 @@ Partial Public Class mColecoes
                 yFrentePic = False
                 PrintImagens.Print()
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         End If
         stopCmd = False
@@ -600,7 +602,7 @@ Partial Public Class mColecoes
 
                 Dim lp1 = New ExtendedRichTextBox.ParaListStyle
                 With lp1
-                    .Type = ExtendedRichTextBox.ParaListStyle.ListType.NumberedList
+                    .Type = ExtendedRichTextBox.ParaListStyle.ListType.None
                     .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.LINEBREAK
                     rtfDoc.SelectionListType = lp1
                 End With
