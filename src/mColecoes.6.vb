@@ -35,8 +35,8 @@ Partial Public Class mColecoes
         firstTipVisivel = 0
 
         atualTipCBO = 1
-        ' Lists at most the first 50 entries. With zero entries the list stays empty, and setting
-        ' index 0 below throws.
+        ' Lists at most the first 50 entries. With zero entries the list stays empty, and no
+        ' item is selected.
         For idxJ = 1 To clone_TotalTits
             If idxJ > 50 Then
                 Exit For
@@ -46,7 +46,7 @@ Partial Public Class mColecoes
                 cboTits.Items.Add(udt.cboTit)
             End If
         Next
-        cboTits.SelectedIndex = 0
+        If cboTits.Items.Count > 0 Then cboTits.SelectedIndex = 0
         idxSeltTipCbo = cboTits.SelectedIndex
         yStopCBOs = False
     End Sub
