@@ -114,6 +114,7 @@ Partial Public Class mConcorrente
                 End If
             ElseIf t2DataFimAnoFiscal.Focused Then
                 tmpTextBox.Text = t2DataFimAnoFiscal.Text
+                tmpTextBox.SelectAll()
                 If tmpTextBox.SelectionLength > 0 Then copyText(tmpTextBox)
             ElseIf Rtf7.Focused Then
                 If Rtf7.SelectionLength > 0 Then copyRTF(Rtf7)
