@@ -10,8 +10,9 @@ Partial Public Class mConcorrente
         ' The gradient covers the whole strip, running top to bottom from LightGray to White, and
         ' is redrawn on every Paint.
         Dim r As New Rectangle(0, 0, ToolStrip.Width, ToolStrip.Height)
-        Dim b As New System.Drawing.Drawing2D.LinearGradientBrush(r, Color.LightGray, Color.White, Drawing2D.LinearGradientMode.Vertical)
-        g.FillRectangle(b, r)
+        Using b As New System.Drawing.Drawing2D.LinearGradientBrush(r, Color.LightGray, Color.White, Drawing2D.LinearGradientMode.Vertical)
+            g.FillRectangle(b, r)
+        End Using
     End Sub
 #End Region
 
