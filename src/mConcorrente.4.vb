@@ -95,7 +95,7 @@ Partial Public Class mConcorrente
         putFontInExtRichBold()
         cxLogin.rtfTmp.SelectedRtf = rtfExtRich.Rtf
         gsFindText = " Faturação do último ano: " & t2FaturacaoAno.Text
-        gsFindText &= vbCrLf & " Lucro do último ano :" & vbCrLf & " Nome: " & t2LucroAno.Text
+        gsFindText &= vbCrLf & " Lucro do último ano: " & t2LucroAno.Text
         gsFindText &= vbCrLf & " Data em que termina o ano fiscal: " & t2DataFimAnoFiscal.Text
         gsFindText &= vbCrLf & " " & lbl7.Text
         rtfExtRich.Text = gsFindText
