@@ -343,7 +343,7 @@ Partial Public Class mConcorrente
 
             If lastFind >= 0 Then
                 idxJ += 1
-                lastFind += (gsFindText.Length + 1)
+                lastFind += gsFindText.Length
                 ' Stops once the next start would pass the text length, which Find would not
                 ' accept.
                 If lastFind > udt.start Then Exit For
