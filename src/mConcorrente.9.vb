@@ -384,6 +384,7 @@ Partial Public Class mConcorrente
                     If t2LucroAno.SelectionLength > 0 Then t2LucroAno.Cut
                 ElseIf t2DataFimAnoFiscal.Focused Then
                     tmpTextBox.Text = t2DataFimAnoFiscal.Text
+                    tmpTextBox.SelectAll
                     If tmpTextBox.SelectionLength > 0 Then tmpTextBox.Cut
                 ElseIf Rtf7.Focused Then
                     If Rtf7.SelectionLength > 0 Then Rtf7.Cut
