@@ -16,6 +16,7 @@ Partial Public Class mContatos
         Dim b As New LinearGradientBrush(r, Color.LightGray, Color.White, LinearGradientMode.Vertical)
         ' Paint the background
         g.FillRectangle(b, r)
+        b.Dispose()
     End Sub
 
     Private Sub mFichas_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -370,7 +371,10 @@ Partial Public Class mContatos
         If udt.yn Then
             msgBox_Max2Gb()
             udtFic.atualTip = 1
+            Dim wasStopped As Boolean = stopCmd
+            stopCmd = False
             Call getTip()
+            stopCmd = wasStopped
             Exit Sub
         End If
         ' Adding takes priority over updating: a new tip wins over a new title, and only an edit
