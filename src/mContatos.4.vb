@@ -405,7 +405,7 @@ fim:
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = False
                 Dim acumulatedStyle As New ExtendedRichTextBox.ParaListStyle
-                acumulatedStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Number
+                acumulatedStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
                 acumulatedStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.MiddleDot
                 rtfDoc.SelectionListType = acumulatedStyle
             Else
