@@ -119,6 +119,7 @@ Partial Public Class mContatos
             Try
                 PrintImagens.Print()
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Application.Info.Title)
             End Try
         End If
         stopCmd = False
@@ -268,7 +269,7 @@ Partial Public Class mContatos
             If lastFind >= 0 Then
                 idxJ += 1
                 ' Moving past the match means matches are counted without overlap.
-                lastFind += (gsFindText.Length + 1)
+                lastFind += gsFindText.Length
                 If lastFind > udt.start Then
                     Exit For
                 End If
