@@ -9,8 +9,9 @@ Partial Public Class mDocs
     Private Sub ToolStrip_Paint(sender As Object, e As PaintEventArgs) Handles ToolStrip.Paint
         Dim g As Graphics = e.Graphics
         Dim rect As New Rectangle(0, 0, ToolStrip.Width, ToolStrip.Height)
-        Dim brush As New System.Drawing.Drawing2D.LinearGradientBrush(rect, Color.LightGray, Color.White, System.Drawing.Drawing2D.LinearGradientMode.Vertical)
-        g.FillRectangle(brush, rect)
+        Using brush As New System.Drawing.Drawing2D.LinearGradientBrush(rect, Color.LightGray, Color.White, System.Drawing.Drawing2D.LinearGradientMode.Vertical)
+            g.FillRectangle(brush, rect)
+        End Using
     End Sub
 
 
