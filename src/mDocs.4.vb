@@ -342,7 +342,7 @@ Partial Public Class mDocs
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = False
                 Dim lstStyle As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbers
+                lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                 lstStyle.Style = 512
                 rtfDoc.SelectionListType = lstStyle
 
@@ -504,11 +504,12 @@ Partial Public Class mDocs
             Try
                 ' includeBaseDirectory is True, so every entry sits under "DataBase\". toImportar
                 ' extracts into pathApl and so recreates the same folder that doImp reads.
-                ' CreateFromDirectory throws if path_Out already exists, and the early exit below
-                ' leaves the scratch folder in place.
+                ' CreateFromDirectory throws if path_Out already exists, and the scratch folder is
+                ' then removed before the early exit below.
                 ZipFile.CreateFromDirectory(.cboTit, path_Out, CompressionLevel.Optimal, True)
             Catch ex As Exception
                 MessageBox.Show("Problemas na exportação: " & vbNewLine & ex.Message, My.Application.Info.Title)
+                Try : My.Computer.FileSystem.DeleteDirectory(.cboTit, FileIO.DeleteDirectoryOption.DeleteAllContents) : Catch : End Try
                 Exit Sub
             End Try
 
