@@ -315,9 +315,9 @@ Partial Public Class mDocs
             lastFind = rtfDoc.Find(gsFindText, lastFind, rtfFinds)          'a pesquisa é feita por elementos textuais
             If lastFind >= 0 Then
                 idxJ += 1
-                ' The next search starts one character past the end of the match. A match at 10 of
-                ' length 3 resumes at 14.
-                lastFind += gsFindText.Length + 1
+                ' The next search starts at the end of the match. A match at 10 of
+                ' length 3 resumes at 13.
+                lastFind += gsFindText.Length
                 If lastFind > udt.start Then
                     Exit For
                 End If
