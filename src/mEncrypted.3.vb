@@ -16,6 +16,7 @@ Partial Public Class mEncrypted
         Dim bounds As Rectangle = New Rectangle(0, 0, ToolStrip.Width, ToolStrip.Height)
         Dim backBrush As LinearGradientBrush = New LinearGradientBrush(bounds, Color.LightGray, Color.White, LinearGradientMode.Vertical)
         g.FillRectangle(backBrush, bounds)
+        backBrush.Dispose()
     End Sub
     Private Sub mEncrypted_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         My.Settings.locCifs = Location
@@ -94,6 +95,9 @@ Partial Public Class mEncrypted
             rtfDoc.Text = "Texto cifrado!"
             yesDocVisivel = False
         Catch ex As Exception
+            stopCmd = False
+            Cursor.Current = Cursors.Default
+            MsgBox(ex.Message, vbExclamation, My.Application.Info.Title)
         End Try
         Cursor.Current = Cursors.Default
     End Sub
