@@ -110,11 +110,16 @@ Partial Public Class mEncrypted
         Catch ex As Exception
             MessageBox.Show("Problemas na exportação: " & vbNewLine & ex.Message,
                     My.Application.Info.Title)
-            ' Leaving on a zip error skips the cleanup below, so the staging folder stays on disk.
+            ' On a zip error the staging folder is removed here before leaving.
+            Try
+                My.Computer.FileSystem.DeleteDirectory(udt.cboTit,
+                                                       FileIO.DeleteDirectoryOption.DeleteAllContents)
+            Catch
+            End Try
             Exit Sub
         End Try
 
-        ' The staging folder is removed only after the archive was written.
+        ' After the archive was written, the staging folder is removed.
         Try
             My.Computer.FileSystem.DeleteDirectory(udt.cboTit,
                                                        FileIO.DeleteDirectoryOption.DeleteAllContents)
