@@ -56,14 +56,14 @@ Partial Public Class mEncrypted
     End Sub
     Private Sub btnNumberedList_Click(sender As Object, e As EventArgs) Handles btnNumberedList.Click
         Try
-            ' When already checked, both list buttons clear and the selection gets List_Number
+            ' When already checked, both list buttons clear and the selection gets List_NONE
             ' with style List_Symbol. Otherwise it gets List_Number with style List_Number.
             If btnNumberedList.Checked Then
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = False
                 Dim z As New caSharp.ExtendedRichTextBox.ParaListStyle
 
-                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_Number
+                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_NONE
                 z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.List_Symbol
                 rtfDoc.SelectionListType = z
             Else
@@ -428,9 +428,9 @@ Partial Public Class mEncrypted
             lastFind = rtfDoc.Find(gsFindText, lastFind, rtfFinds)
             If Not (lastFind < 0) Then
                 idxJ += 1
-                ' Counting resumes one character past the end of each match, so overlapping
+                ' Counting resumes at the end of each match, so overlapping
                 ' occurrences are not counted.
-                lastFind += gsFindText.Length + 1
+                lastFind += gsFindText.Length
                 ' Stops before Find would be given a start beyond the text.
                 If lastFind > udt.start Then Exit For
             Else
