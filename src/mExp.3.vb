@@ -11,6 +11,7 @@ Partial Public Class mExp
         ' The gradient fills the whole strip, from light gray at the top to white at the bottom.
         Dim brush As LinearGradientBrush = New LinearGradientBrush(r, Color.LightGray, Color.White, LinearGradientMode.Vertical)
         g.FillRectangle(brush, r)
+        brush.Dispose()
     End Sub
 
     Private Sub mExp_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -439,12 +440,13 @@ Partial Public Class mExp
 
                 timeSearching(posFind, totTime)
             End If
+
+            ' Loading a found entry into the editor raises TextChanged, so the change flags are
+            ' cleared to keep that load from being saved as an edit.
+            putAllFlagsFalse()
         End If
 
         stopCmd = False
-        ' Loading a found entry into the editor raises TextChanged, so the change flags are
-        ' cleared to keep that load from being saved as an edit.
-        putAllFlagsFalse()
         yStopCBOs = False
     End Sub
 
