@@ -462,9 +462,9 @@ Partial Public Class mExp
       lastFind = rtfDoc.Find(gsFindText, lastFind, rtfFinds)
       If lastFind >= 0 Then
         idxJ += 1
-        ' The next search starts one character past the end of the match. A 3-character match at 5
-        ' resumes at 9, so a match beginning at 8 is not counted.
-        lastFind += gsFindText.Length + 1 '2016/02/03:atualizado
+        ' The next search starts at the end of the match. A 3-character match at 5
+        ' resumes at 8, so a match beginning at 8 is counted.
+        lastFind += gsFindText.Length '2016/02/03:atualizado
         ' Find rejects a start beyond the text length, so the loop ends before reaching that.
         If lastFind > udt.start Then Exit For
       Else
