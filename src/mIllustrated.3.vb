@@ -15,8 +15,9 @@ Partial Public Class mIllustrated
         Dim g As Graphics
         g = e.Graphics
         Dim myRect As New Rectangle(0, 0, ToolStrip.Width, ToolStrip.Height)
-        Dim lgb As New LinearGradientBrush(myRect, Color.LightGray, Color.White, LinearGradientMode.Vertical)
-        g.FillRectangle(lgb, myRect)
+        Using lgb As New LinearGradientBrush(myRect, Color.LightGray, Color.White, LinearGradientMode.Vertical)
+            g.FillRectangle(lgb, myRect)
+        End Using
     End Sub
     ''' <summary>
     ''' Closing runs whether or not the user saves; position and size are stored first so the next
