@@ -43,10 +43,11 @@ Partial Public Class mIllustrated
 
         dlgPrintPic.Document = Me.PrintImagens
         If dlgPrintPic.ShowDialog = DialogResult.OK Then
-            ' A failed print is swallowed; stopCmd is still cleared below.
+            ' A failed print is reported to the user; stopCmd is still cleared below.
             Try
                 Me.PrintImagens.Print()
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Application.Info.Title)
             End Try
         End If
 
@@ -269,7 +270,7 @@ Partial Public Class mIllustrated
                 Me.btnBulletedList.Checked = False
                 Me.btnNumberedList.Checked = False
                 Dim oList As New caSharp.ExtendedRichTextBox.ParaListStyle
-                oList.Type = ParaListStyle.ListType.Outline_DecimalPeriods
+                oList.Type = ParaListStyle.ListType.Unnumbered
                 oList.Style = (ParaListStyle.ListStyle.LS_RightAligned Or ParaListStyle.ListStyle.LS_TabNumber)
                 Me.rtfDoc.SelectionListType = oList
             Else
@@ -643,7 +644,7 @@ Partial Public Class mIllustrated
             lastFind = rtfDoc.Find(gsFindText, lastFind, rtfFinds)
             If lastFind >= 0 Then
                 idxJ += 1
-                lastFind += gsFindText.Length + 1
+                lastFind += gsFindText.Length
                 If lastFind > udt.start Then
                     Exit For
                 End If
