@@ -27,6 +27,7 @@ Partial Public Class mIllustrated
         ' searches from the top.
         If lastFind = -1 Then
             rtfDoc.SelectionStart = 0
+            lastFind = 0
             msgFinalEncontrar()
         End If
     End Sub
