@@ -515,7 +515,7 @@ Public Class mMDIParent
     Public Sub myPrevio()
         Dim mdiChild As Form = ActiveMdiChild
         ' An open Prévios window is reused; otherwise a new one is created.
-        If mdiChild.Text = "Prévios" Then
+        If mdiChild IsNot Nothing AndAlso mdiChild.Text = "Prévios" Then
             If mdiChild Is Nothing Then Exit Sub
             Dim myTxtCxChild As caSharp.ExtendedRichTextBox = TryCast(mdiChild.ActiveControl, caSharp.ExtendedRichTextBox)
             myTxtCxChild.Rtf = cxLogin.rtfTmp.Rtf
