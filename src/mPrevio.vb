@@ -45,6 +45,7 @@ Public Class mPrevio
         Dim linearGradientBrush As New LinearGradientBrush(rectangle,
           Color.LightGray, Color.White, LinearGradientMode.Vertical)
         canvas.FillRectangle(linearGradientBrush, rectangle)
+        linearGradientBrush.Dispose()
     End Sub
     Private Sub mPrevio_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Raised before rtfDoc is cleared, so clearing it does not run the toolbar sync.
@@ -627,6 +628,7 @@ Public Class mPrevio
         idxJ = 0
         ' The start is moved back to the caret if it lies beyond it, or just past the caret if it
         ' lies before it. Past the end of the text it wraps to 0.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
@@ -664,6 +666,7 @@ Public Class mPrevio
 
     Private Sub FindOcorrencias()
         idxJ = 0
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
@@ -674,9 +677,9 @@ Public Class mPrevio
             lastFind = rtfDoc.Find(gsFindText, lastFind, rtfFinds)
             If lastFind >= 0 Then
                 idxJ += 1
-                ' Each search resumes one character past the end of the previous match. For
-                ' example, a 3-letter match at 10 resumes at 14.
-                lastFind += gsFindText.Length + 1
+                ' Each search resumes at the end of the previous match. For
+                ' example, a 3-letter match at 10 resumes at 13.
+                lastFind += gsFindText.Length
                 If lastFind > udt.start Then Exit For
             Else
                 Exit For
@@ -689,6 +692,7 @@ Public Class mPrevio
         End If
     End Sub
     Private Sub FindNotReplace()
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
