@@ -158,6 +158,7 @@ Partial Public Class mClientes
             Try
                 PrintImagens.Print()
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Application.Info.Title)
             End Try
         End If
         stopCmd = False

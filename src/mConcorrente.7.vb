@@ -410,6 +410,7 @@ Partial Class mConcorrente
             Try
                 PrintImagens.Print()
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Application.Info.Title)
             End Try
         End If
         stopCmd = False

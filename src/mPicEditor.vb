@@ -64,7 +64,7 @@ Public Class mPicEditor
             Try
                 PrintImagens.Print()
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Application.Info.Title)
             End Try
         End If
     End Sub
