@@ -11,7 +11,10 @@ Partial Public Class mClientes
         If udt.yn = True Then
             Call msgBox_Max2Gb()
             udtCli.atualTip = 1
+            Dim ynStopCmd As Boolean = stopCmd
+            stopCmd = False
             Call getTip()
+            stopCmd = ynStopCmd
         Else
             If ynAddTip = True Then
                 Call addTip()

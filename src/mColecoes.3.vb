@@ -205,7 +205,8 @@ Partial Public Class mColecoes
 
         ' When the document file would be too large, the message is shown and title 1 is reloaded
         ' over the edit, so the flags are not cleared on this path.
-        If udt.yn Then : msgBox_Max2Gb() : clone_AtualTit = 1 : getTip()
+        If udt.yn Then : msgBox_Max2Gb() : clone_AtualTit = 1
+            Dim ynStopCmd As Boolean = stopCmd : stopCmd = False : getTip() : stopCmd = ynStopCmd
         Else : If ynAddTip Then : addTip()
             ElseIf ynTextChg Then
                 atualizar()

@@ -13,7 +13,10 @@ Partial Public Class mConcorrente
         If udt.yn = True Then
             Call msgBox_Max2Gb() 'tammanho do livro cheio, sem possiblidadade de adicionar mais conteudo!!
             udtCon.atualTip = 1
+            Dim ynStopCmd As Boolean = stopCmd
+            stopCmd = False
             Call getTip()
+            stopCmd = ynStopCmd
         Else
             If ynAddTip = True Then
                 Call addTip()

@@ -146,7 +146,10 @@ Partial Public Class mDocs
             If udt.yn = True Then
                 msgBox_Max2Gb()
                 udtDoc.atualTip = 1
+                Dim ynStopCmd As Boolean = stopCmd
+                stopCmd = False
                 getTip()
+                stopCmd = ynStopCmd
             Else
 
                 If ynAddTip = True Then

@@ -413,7 +413,10 @@ Partial Public Class mEncrypted
 
             udtCif.atualTip = 1
 
+            Dim ynStopCmd As Boolean = stopCmd
+            stopCmd = False
             getTip()
+            stopCmd = ynStopCmd
         Else
             ' A new category takes precedence over a new title, and a new title over an update of
             ' the current record.

@@ -114,7 +114,10 @@ Partial Public Class mExp
             msgBox_Max2Gb()
 
             udtExp.atualTip = 1
+            Dim ynStopCmd As Boolean = stopCmd
+            stopCmd = False
             getTip()
+            stopCmd = ynStopCmd
         Else
             ' ynAddTip is set only by newTipClik, so a new entry is appended once and later edits
             ' update it in place.

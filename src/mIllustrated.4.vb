@@ -91,7 +91,10 @@ Partial Public Class mIllustrated
         If udt.yn Then
             msgBox_Max2Gb()
             udtIlu.atualTip = 1
+            Dim ynStopCmd As Boolean = stopCmd
+            stopCmd = False
             getTip()
+            stopCmd = ynStopCmd
         Else
             ' A new tip takes precedence over a new title, and either one over a plain update,
             ' because each add also writes the current text and document.
