@@ -971,7 +971,7 @@ Partial Class mDocs
         CharStyle1.Strikeout = False
         CharStyle1.Underline = False
         Me.rtfDoc.SelectionCharStyle = CharStyle1
-        Me.rtfDoc.SelectionFont2 = New System.Drawing.Font("Consolas", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
+        Me.rtfDoc.SelectionFont2 = New System.Drawing.Font("Consolas", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point)
         ParaLineSpacing1.ExactSpacing = 0
         ParaLineSpacing1.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.Single
         Me.rtfDoc.SelectionLineSpacing = ParaLineSpacing1
