@@ -430,6 +430,7 @@ Partial Public Class mAbr
         idxJ = 0
         ' The start point follows the caret: if it moved back before the last position, searching
         ' restarts at the caret; if it moved forward, one character past the caret.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         ' Find rejects a start beyond the text length, so the search wraps to the beginning.
@@ -476,6 +477,7 @@ Partial Public Class mAbr
     ''' </summary>
     Private Sub FindOcorrencias()
         idxJ = 0
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
@@ -503,6 +505,7 @@ Partial Public Class mAbr
     Private Sub FindNotReplace()
         ' After a match is selected, lastFind lies past SelectionStart, so the next search starts
         ' one character after the match start.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0

@@ -250,6 +250,7 @@ Partial Public Class mColecoes
         idxJ = 0
         ' Moves the search start to the caret when the user has moved it. A start beyond the text
         ' wraps to the beginning.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
@@ -289,6 +290,7 @@ Partial Public Class mColecoes
 
     Private Sub FindOcorrencias()
         idxJ = 0
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
@@ -317,6 +319,7 @@ Partial Public Class mColecoes
     Private Sub FindNotReplace()
         ' After a match, the caret is at the match start, so the next search begins one character
         ' later and finds the following match.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0

@@ -278,6 +278,7 @@ Partial Public Class mConcorrente
 
         ' Resets the replacement counter reported below.
         idxJ = Nothing
+        If lastFind < 0 Then lastFind = 0
         'Se o rtfDoc_MouseUp ou rtfDoc_KeyUp posteriormente alteraram
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart
         'Se substituímos a inicial e procedemos à busca na final
@@ -327,6 +328,7 @@ Partial Public Class mConcorrente
     Private Sub FindOcorrencias()
 
         idxJ = Nothing
+        If lastFind < 0 Then lastFind = 0
         'Se o rtfDoc_MouseUp ou rtfDoc_KeyUp posteriormente alteraram
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         'Se substituímos a inicial e procedemos à busca na final
@@ -363,6 +365,7 @@ Partial Public Class mConcorrente
 
     Private Sub FindNotReplace()
 
+        If lastFind < 0 Then lastFind = 0
         'Se o rtfDoc_MouseUp ou rtfDoc_KeyUp posteriormente alteraram
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         'Se substituímos a inicial e procedemos à busca na final

@@ -217,6 +217,7 @@ Partial Public Class mContatos
         idxJ = 0
         ' lastFind is realigned to the caret, so a search resumes from where the user has moved it
         ' since the last search.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         ' Find throws when the start is past the end of the text, so the search wraps to the start
@@ -258,6 +259,7 @@ Partial Public Class mContatos
 
     Private Sub FindOcorrencias()
         idxJ = 0
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
@@ -284,6 +286,7 @@ Partial Public Class mContatos
     End Sub
 
     Private Sub FindNotReplace()
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0

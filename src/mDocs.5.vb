@@ -262,6 +262,7 @@ Partial Public Class mDocs
     Private Sub FindAndReplace()
         idxJ = 0
         'since the selection length may be greater than 0, the behavior of Find and Replace changes slightly
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
@@ -304,6 +305,7 @@ Partial Public Class mDocs
     Private Sub FindOcorrencias()
         idxJ = 0
         ' Unlike FindAndReplace, both directions move the start one past the caret.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
@@ -338,6 +340,7 @@ Partial Public Class mDocs
         ' After a hit, lastFind is the end of the match and SelectionStart is its start. The next
         ' call therefore restarts one character after the match start, so overlapping matches are
         ' found. A match at 10 of length 3 leaves lastFind 13, which is reset to 11.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0

@@ -378,6 +378,7 @@ Partial Public Class mEncrypted
         ' After a replacement the caret sits at the end of the inserted text, which equals
         ' lastFind, so the search carries on there. If the user moved the caret, the search
         ' follows it instead.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         ' RichTextBox.Find throws when the start lies beyond the text, so the search wraps to the
@@ -418,6 +419,7 @@ Partial Public Class mEncrypted
 
     Private Sub FindOcorrencias()
         idxJ = 0
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
@@ -447,6 +449,7 @@ Partial Public Class mEncrypted
         ' After a hit, the match stays selected and lastFind sits at its end, past the caret. The
         ' next search therefore restarts one character after the match start. A hit at 10 of
         ' length 3 leaves lastFind at 13, and the next click searches from 11.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0

@@ -400,6 +400,7 @@ Partial Public Class mExp
     ' A caret before the last position restarts the search at the caret, and a caret after it
     ' restarts one past the caret. Caret 10 with lastFind 4 gives 11; with lastFind 15 it gives
     ' 10.
+    If lastFind < 0 Then lastFind = 0
     If lastFind > rtfDoc.SelectionStart Then
       lastFind = rtfDoc.SelectionStart
     End If
@@ -446,6 +447,7 @@ Partial Public Class mExp
   End Sub
   Private Sub FindOcorrencias()
     idxJ = 0
+    If lastFind < 0 Then lastFind = 0
     If lastFind > rtfDoc.SelectionStart Then
       lastFind = rtfDoc.SelectionStart + 1
     End If
@@ -482,6 +484,7 @@ Partial Public Class mExp
   End Sub
 
   Private Sub FindNotReplace()
+    If lastFind < 0 Then lastFind = 0
     If lastFind > rtfDoc.SelectionStart Then
       lastFind = rtfDoc.SelectionStart + 1
     End If

@@ -586,6 +586,7 @@ Partial Public Class mIllustrated
         idxJ = 0
         ' The start follows the caret: if the caret moved back it restarts there, if it moved
         ' forward it starts one past it, and past the end it wraps to 0.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
 
@@ -633,6 +634,7 @@ Partial Public Class mIllustrated
         idxJ = 0
         ' Counting begins at the caret or one past it, not at the start of the text, so earlier
         ' occurrences are not counted.
+        If lastFind < 0 Then lastFind = 0
         If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
         If lastFind > rtfDoc.TextLength Then lastFind = 0
