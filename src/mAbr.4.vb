@@ -288,7 +288,7 @@ Partial Public Class mAbr
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = False
                 Dim ls As ExtendedRichTextBox.ParaListStyle = New ExtendedRichTextBox.ParaListStyle
-                ls.Type = ExtendedRichTextBox.ParaListStyle.ListType.DECIMAL_Arabic_W_DOT
+                ls.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
                 ls.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightAlign_Or_PREV_Number
                 rtfDoc.SelectionListType = ls
             Else

@@ -34,13 +34,9 @@ Partial Public Class mClientes
                         ' A new ParaListStyle is built on every click, so no style instance is
                         ' shared between boxes or between clicks.
                         Dim style As New ParaListStyle
-                        ' The off path keeps Type as Numbers and expresses the off state through
-                        ' Style alone. Type is the same on both paths, so only Style decides
-                        ' whether numbering is switched on or off.
-                        style.Type = ParaListStyle.ListType.Numbers
-                        ' ListStyle.None is the value this handler uses to switch numbering off.
-                        ' ListStyle.RightParenthesis, in the other branch, is the value it uses to
-                        ' switch it on.
+                        ' The off path takes the list type None, as the rtfDoc block does; the
+                        ' other branch switches numbering on with Numbers and RightParenthesis.
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         ' The buttons are updated before the style is assigned. If this assignment
                         ' throws, the Catch below does not roll them back, so they keep the values
@@ -77,7 +73,7 @@ Partial Public Class mClientes
                         ' box or tab had focus.
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf1.SelectionListType = style
                     Else
@@ -98,7 +94,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf2.SelectionListType = style
                     Else
@@ -122,7 +118,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf3.SelectionListType = style
                     Else
@@ -138,7 +134,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf4.SelectionListType = style
                     Else
@@ -154,7 +150,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf5.SelectionListType = style
                     Else
@@ -172,7 +168,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf6.SelectionListType = style
                     Else
@@ -188,7 +184,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf7.SelectionListType = style
                     Else
@@ -204,7 +200,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf8.SelectionListType = style
                     Else
@@ -226,7 +222,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf9.SelectionListType = style
                     Else
@@ -244,7 +240,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf10.SelectionListType = style
                     Else
@@ -263,7 +259,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf11.SelectionListType = style
                     Else
@@ -279,7 +275,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf12.SelectionListType = style
                     Else
@@ -295,7 +291,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf13.SelectionListType = style
                     Else
@@ -311,7 +307,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf14.SelectionListType = style
                     Else
@@ -323,13 +319,13 @@ Partial Public Class mClientes
                         Rtf14.SelectionListType = style
                     End If
                 ElseIf Rtf15.Focused Then
-                    ' The off path for Rtf15 writes ListStyle.None with Type Numbers, the same
+                    ' The off path for Rtf15 writes Type None with ListStyle.None, the same
                     ' pair used everywhere in this handler to switch numbering off.
                     If btnNumberedList.Checked Then
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf15.SelectionListType = style
                     Else
@@ -345,7 +341,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf16.SelectionListType = style
                     Else
@@ -364,7 +360,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf17.SelectionListType = style
                     Else
@@ -380,7 +376,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf18.SelectionListType = style
                     Else
@@ -396,7 +392,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf19.SelectionListType = style
                     Else
@@ -412,7 +408,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf20.SelectionListType = style
                     Else
@@ -428,7 +424,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf21.SelectionListType = style
                     Else
@@ -444,7 +440,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf22.SelectionListType = style
                     Else
@@ -464,7 +460,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf23.SelectionListType = style
                     Else
@@ -480,7 +476,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf24.SelectionListType = style
                     Else
@@ -496,7 +492,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf25.SelectionListType = style
                     Else
@@ -514,7 +510,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf26.SelectionListType = style
                     Else
@@ -530,7 +526,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf27.SelectionListType = style
                     Else
@@ -546,7 +542,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf28.SelectionListType = style
                     Else
@@ -562,7 +558,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf29.SelectionListType = style
                     Else
@@ -581,7 +577,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf30.SelectionListType = style
                     Else
@@ -597,7 +593,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf31.SelectionListType = style
                     Else
@@ -613,7 +609,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf32.SelectionListType = style
                     Else
@@ -629,7 +625,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf33.SelectionListType = style
                     Else
@@ -645,7 +641,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf34.SelectionListType = style
                     Else
@@ -661,7 +657,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf35.SelectionListType = style
                     Else
@@ -679,7 +675,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf36.SelectionListType = style
                     Else
@@ -700,7 +696,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf37.SelectionListType = style
                     Else
@@ -716,7 +712,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf38.SelectionListType = style
                     Else
@@ -732,7 +728,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf39.SelectionListType = style
                     Else
@@ -748,7 +744,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf40.SelectionListType = style
                     Else
@@ -764,7 +760,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf41.SelectionListType = style
                     Else
@@ -782,7 +778,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         Rtf42.SelectionListType = style
                     Else

@@ -37,9 +37,9 @@ Partial Public Class mConcorrente
                         ' A new style object is built for each assignment rather than reusing a
                         ' shared one.
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ' The off path still passes ListType.Numbered. Only Style None separates
-                        ' it from the on path below, which uses Decimal1.
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ' The off path passes ListType.None; the on path below uses Numbered with
+                        ' Decimal1.
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         ' Only the current selection in this field is affected. Text outside the
@@ -77,8 +77,8 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ' Style None with type Numbered is the off state, as in every other
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ' Style None with type None is the off state, as in every other
                         ' branch.
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
@@ -104,7 +104,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf3.SelectionListType = ls
@@ -125,7 +125,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf4.SelectionListType = ls
@@ -146,7 +146,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf1.SelectionListType = ls
@@ -172,7 +172,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf5.SelectionListType = ls
@@ -194,7 +194,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf6.SelectionListType = ls
@@ -220,7 +220,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf7.SelectionListType = ls
@@ -241,7 +241,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf8.SelectionListType = ls
@@ -262,7 +262,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf9.SelectionListType = ls
@@ -283,7 +283,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf10.SelectionListType = ls
@@ -308,7 +308,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf11.SelectionListType = ls
@@ -329,7 +329,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf12.SelectionListType = ls
@@ -354,7 +354,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf13.SelectionListType = ls
@@ -375,7 +375,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf14.SelectionListType = ls
@@ -396,7 +396,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf15.SelectionListType = ls
@@ -421,7 +421,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf16.SelectionListType = ls
@@ -442,7 +442,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf17.SelectionListType = ls
@@ -463,7 +463,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf18.SelectionListType = ls
@@ -484,7 +484,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf19.SelectionListType = ls
@@ -505,7 +505,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf20.SelectionListType = ls
@@ -530,7 +530,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf21.SelectionListType = ls
@@ -551,7 +551,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf22.SelectionListType = ls
@@ -572,7 +572,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf23.SelectionListType = ls
@@ -598,7 +598,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf24.SelectionListType = ls
@@ -619,7 +619,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf25.SelectionListType = ls
@@ -640,7 +640,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf26.SelectionListType = ls
@@ -661,7 +661,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf27.SelectionListType = ls
@@ -682,7 +682,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf28.SelectionListType = ls
@@ -703,7 +703,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf29.SelectionListType = ls
@@ -723,7 +723,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf30.SelectionListType = ls
@@ -744,7 +744,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf31.SelectionListType = ls
@@ -765,7 +765,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf32.SelectionListType = ls
@@ -786,7 +786,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf33.SelectionListType = ls
@@ -811,7 +811,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf34.SelectionListType = ls
@@ -832,7 +832,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf35.SelectionListType = ls
@@ -853,7 +853,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf36.SelectionListType = ls
@@ -874,7 +874,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf37.SelectionListType = ls
@@ -895,7 +895,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf38.SelectionListType = ls
@@ -920,7 +920,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf39.SelectionListType = ls
@@ -941,7 +941,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf40.SelectionListType = ls
@@ -962,7 +962,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf41.SelectionListType = ls
@@ -983,7 +983,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf42.SelectionListType = ls
@@ -1004,7 +1004,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf43.SelectionListType = ls
@@ -1029,7 +1029,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf44.SelectionListType = ls
@@ -1050,7 +1050,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf45.SelectionListType = ls
@@ -1071,7 +1071,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf46.SelectionListType = ls
@@ -1092,7 +1092,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         Rtf47.SelectionListType = ls
@@ -1120,7 +1120,7 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                        ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         ' The off style is applied only to Rtf48's selection.
