@@ -312,7 +312,7 @@ Partial Public Class mExp
         Me.btnBulletedList.Checked = False
         Me.btnNumberedList.Checked = False
         Dim listStyle As New caSharp.ExtendedRichTextBox.ParaListStyle
-        listStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Bullets
+        listStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         listStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
         rtfDoc.SelectionListType = listStyle
       Else
