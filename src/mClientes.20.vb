@@ -405,12 +405,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' cboFontName is not refreshed from Rtf2, so the tests below use the name
-                    ' already in the combo box.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf2's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf2.SelectionFont IsNot Nothing Then
                         ' An unknown family name throws here, and the remaining steps for Rtf2 are
                         ' skipped by the outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf2.SelectionFont.Name)
                         ' Unavailable styles are disabled and unchecked rather than read from the
                         ' selection.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
@@ -529,12 +529,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The combo box name is used as it stands; this branch never reads Rtf3's
-                    ' font.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf3's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf3.SelectionFont IsNot Nothing Then
                         ' Construction fails with ArgumentException for a name no installed family
                         ' has. The outer Catch absorbs it and skips the rest.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf3.SelectionFont.Name)
                         ' Each style button is enabled only if the family offers that style, and
                         ' unchecked otherwise.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
@@ -648,12 +648,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' This branch uses the name already in cboFontName and does not read Rtf4's
-                    ' font.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf4's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf4.SelectionFont IsNot Nothing Then
                         ' A name with no installed family throws, and the outer Catch skips the
                         ' list buttons and UpdateObjects.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf4.SelectionFont.Name)
                         ' A missing style disables and unchecks its button so it cannot appear
                         ' active.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
@@ -768,12 +768,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The font name is taken from the combo box as it is; Rtf5's own font is not
-                    ' read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf5's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf5.SelectionFont IsNot Nothing Then
                         ' Throws ArgumentException for an uninstalled name, ending this branch
                         ' through the outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf5.SelectionFont.Name)
                         ' Styles the family lacks are shown disabled and off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -886,12 +886,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The test relies on the combo box name, which this branch does not refresh
-                    ' from Rtf6.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf6's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf6.SelectionFont IsNot Nothing Then
                         ' An unknown family name throws here; the outer Catch then skips the list
                         ' buttons and UpdateObjects.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf6.SelectionFont.Name)
                         ' Unavailable styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -1004,12 +1004,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The name comes from cboFontName as left by an earlier event; Rtf7's font is
-                    ' not read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf7's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf7.SelectionFont IsNot Nothing Then
                         ' A name that matches no installed family throws and ends this branch
                         ' through the outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf7.SelectionFont.Name)
                         ' Each style button is disabled and unchecked when the family lacks that
                         ' style.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
@@ -1123,12 +1123,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The combo box name is used unchanged, since this branch does not read Rtf8's
-                    ' font.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf8's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf8.SelectionFont IsNot Nothing Then
                         ' Throws for a name no installed family has, and the outer Catch skips the
                         ' remaining steps.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf8.SelectionFont.Name)
                         ' A style the family cannot provide is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -1247,12 +1247,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' Uses the name already in cboFontName, because this branch never reads Rtf9's
-                    ' font.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf9's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf9.SelectionFont IsNot Nothing Then
                         ' An uninstalled name throws ArgumentException, and the outer Catch skips
                         ' list buttons and UpdateObjects.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf9.SelectionFont.Name)
                         ' Missing styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -1365,12 +1365,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' cboFontName is not refreshed from Rtf10, so its current text drives the
-                    ' tests.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf10's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf10.SelectionFont IsNot Nothing Then
                         ' A name with no installed family throws, ending this branch through the
                         ' outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf10.SelectionFont.Name)
                         ' A style the family lacks is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -1487,11 +1487,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The combo box name is used as it stands; Rtf11's font is not read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf11's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf11.SelectionFont IsNot Nothing Then
                         ' Throws for an uninstalled family name; the outer Catch then skips the
                         ' rest.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf11.SelectionFont.Name)
                         ' Each style button is disabled and unchecked when the family lacks that
                         ' style.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
@@ -1605,11 +1606,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' This branch relies on the existing combo box text, not on Rtf12's font.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf12's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf12.SelectionFont IsNot Nothing Then
                         ' An unknown family name throws and ends the branch through the outer
                         ' Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf12.SelectionFont.Name)
                         ' Unavailable styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -1722,12 +1724,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The name tested is whatever cboFontName already holds; Rtf13's font is not
-                    ' read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf13's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf13.SelectionFont IsNot Nothing Then
                         ' Throws ArgumentException when no installed family has this name, and the
                         ' rest is skipped.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf13.SelectionFont.Name)
                         ' A style the family cannot render is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -1840,12 +1842,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The existing combo box name drives the tests, since Rtf14's font is not read
-                    ' here.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf14's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf14.SelectionFont IsNot Nothing Then
                         ' An uninstalled name throws, and the outer Catch skips the list buttons
                         ' and UpdateObjects.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf14.SelectionFont.Name)
                         ' Missing styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -1958,11 +1960,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' cboFontName is used as left by an earlier event; Rtf15's font is not read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf15's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf15.SelectionFont IsNot Nothing Then
                         ' Throws for a name with no installed family, ending this branch through
                         ' the outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf15.SelectionFont.Name)
                         ' Each style the family lacks is disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -2075,12 +2078,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The combo box text is used unchanged; this branch does not read Rtf16's
-                    ' font.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf16's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf16.SelectionFont IsNot Nothing Then
                         ' An unknown name throws ArgumentException, and the outer Catch skips the
                         ' remaining steps.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf16.SelectionFont.Name)
                         ' A style the family lacks is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -2198,11 +2201,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The tests use the name already in cboFontName; Rtf17's font is not read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf17's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf17.SelectionFont IsNot Nothing Then
                         ' A name with no installed family throws, and the outer Catch skips the
                         ' list buttons and UpdateObjects.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf17.SelectionFont.Name)
                         ' Unavailable styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -2315,11 +2319,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The existing combo box name is used, since Rtf18's font is not read here.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf18's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf18.SelectionFont IsNot Nothing Then
                         ' Throws for an uninstalled family name, ending this branch through the
                         ' outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf18.SelectionFont.Name)
                         ' A style the family lacks is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -2431,11 +2436,11 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' cboFontName is not refreshed from Rtf19, so its current text drives the
-                    ' tests.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf19's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf19.SelectionFont IsNot Nothing Then
                         ' An unknown family name throws, and the rest of the branch is skipped.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf19.SelectionFont.Name)
                         ' Each missing style is disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -2548,12 +2553,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The name tested is whatever cboFontName already holds; Rtf20's font is not
-                    ' read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf20's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf20.SelectionFont IsNot Nothing Then
                         ' Throws ArgumentException for an uninstalled name, and the outer Catch
                         ' skips the rest.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf20.SelectionFont.Name)
                         ' Unavailable styles are disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -2666,11 +2671,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' This branch relies on the existing combo box text, not on Rtf21's font.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf21's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf21.SelectionFont IsNot Nothing Then
                         ' A name with no installed family throws, ending this branch through the
                         ' outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf21.SelectionFont.Name)
                         ' A style the family cannot render is disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -2783,11 +2789,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The combo box name is used as it stands; Rtf22's font is not read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf22's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf22.SelectionFont IsNot Nothing Then
                         ' An uninstalled name throws, and the outer Catch skips the list buttons
                         ' and UpdateObjects.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf22.SelectionFont.Name)
                         ' Missing styles are disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -2904,12 +2911,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The tests use the name already in cboFontName, since this branch does not
-                    ' read Rtf23's font.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf23's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf23.SelectionFont IsNot Nothing Then
                         ' Throws for a name no installed family has; the outer Catch then skips
                         ' the rest.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf23.SelectionFont.Name)
                         ' Each style button is disabled and unchecked when the family lacks that
                         ' style.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
@@ -3023,11 +3030,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The existing combo box text drives the tests; Rtf24's font is not read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf24's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf24.SelectionFont IsNot Nothing Then
                         ' An unknown family name throws ArgumentException and ends the branch
                         ' through the outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf24.SelectionFont.Name)
                         ' Unavailable styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -3140,11 +3148,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' cboFontName is used as left by an earlier event; Rtf25's font is not read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf25's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf25.SelectionFont IsNot Nothing Then
                         ' A name with no installed family throws, and the remaining steps are
                         ' skipped.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf25.SelectionFont.Name)
                         ' A style the family lacks is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -3256,12 +3265,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The name tested is the combo box text as it stands; Rtf26's font is not
-                    ' read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf26's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf26.SelectionFont IsNot Nothing Then
                         ' Throws for an uninstalled name; the outer Catch skips the list buttons
                         ' and UpdateObjects.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf26.SelectionFont.Name)
                         ' Missing styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -3374,11 +3383,11 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' This branch does not read Rtf27's font, so cboFontName's current text is
-                    ' tested.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf27's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf27.SelectionFont IsNot Nothing Then
                         ' An unknown name throws, ending this branch through the outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf27.SelectionFont.Name)
                         ' Each style the family lacks is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -3491,11 +3500,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The existing combo box name is used; Rtf28's font is not read here.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf28's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf28.SelectionFont IsNot Nothing Then
                         ' A name with no installed family throws ArgumentException, and the outer
                         ' Catch skips the rest.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf28.SelectionFont.Name)
                         ' Unavailable styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -3608,12 +3618,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The combo box text is used unchanged, since this branch does not read
-                    ' Rtf29's font.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf29's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf29.SelectionFont IsNot Nothing Then
                         ' Throws for an uninstalled family name, and the remaining steps are
                         ' skipped.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf29.SelectionFont.Name)
                         ' A style the family cannot render is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -3733,11 +3743,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The tests use the name already in cboFontName; Rtf30's font is not read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf30's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf30.SelectionFont IsNot Nothing Then
                         ' An unknown family name throws, and the outer Catch skips the list
                         ' buttons and UpdateObjects.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf30.SelectionFont.Name)
                         ' Missing styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -3850,12 +3861,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' cboFontName is not refreshed from Rtf31, so its current text drives the
-                    ' tests.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf31's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf31.SelectionFont IsNot Nothing Then
                         ' Throws ArgumentException for an uninstalled name, ending this branch
                         ' through the outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf31.SelectionFont.Name)
                         ' A style the family lacks is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -3968,12 +3979,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The name tested is whatever cboFontName already holds; Rtf32's font is not
-                    ' read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf32's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf32.SelectionFont IsNot Nothing Then
                         ' A name with no installed family throws, and the rest of the branch is
                         ' skipped.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf32.SelectionFont.Name)
                         ' Each style button is disabled and unchecked when the family lacks that
                         ' style.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
@@ -4087,11 +4098,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' This branch relies on the existing combo box text, not on Rtf33's font.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf33's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf33.SelectionFont IsNot Nothing Then
                         ' An unknown name throws, and the outer Catch skips the list buttons and
                         ' UpdateObjects.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf33.SelectionFont.Name)
                         ' Unavailable styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -4203,11 +4215,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The combo box name is used as it stands; Rtf34's font is not read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf34's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf34.SelectionFont IsNot Nothing Then
                         ' Throws for a name no installed family has, ending this branch through
                         ' the outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf34.SelectionFont.Name)
                         ' A style the family cannot provide is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -4320,11 +4333,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' cboFontName is used as left by an earlier event; Rtf35's font is not read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf35's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf35.SelectionFont IsNot Nothing Then
                         ' An uninstalled name throws ArgumentException, and the remaining steps
                         ' are skipped.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf35.SelectionFont.Name)
                         ' Missing styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -4437,12 +4451,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The existing combo box text drives the tests, since Rtf36's font is not
-                    ' read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf36's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf36.SelectionFont IsNot Nothing Then
                         ' A name with no installed family throws, and the outer Catch skips the
                         ' list buttons and UpdateObjects.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf36.SelectionFont.Name)
                         ' A style the family lacks is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -4560,11 +4574,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The tests use the name already in cboFontName; Rtf37's font is not read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf37's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf37.SelectionFont IsNot Nothing Then
                         ' Throws for an uninstalled family name, ending this branch through the
                         ' outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf37.SelectionFont.Name)
                         ' Unavailable styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -4676,11 +4691,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' cboFontName is not refreshed from Rtf38, so its current text is tested.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf38's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf38.SelectionFont IsNot Nothing Then
                         ' An unknown family name throws ArgumentException, and the rest is
                         ' skipped.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf38.SelectionFont.Name)
                         ' Each style the family lacks is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -4793,12 +4809,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The name tested is the combo box text as it stands; Rtf39's font is not
-                    ' read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf39's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf39.SelectionFont IsNot Nothing Then
                         ' A name with no installed family throws, and the outer Catch skips the
                         ' list buttons and UpdateObjects.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf39.SelectionFont.Name)
                         ' Missing styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -4911,11 +4927,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' This branch uses the existing combo box name, not Rtf40's font.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf40's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf40.SelectionFont IsNot Nothing Then
                         ' Throws for a name no installed family has, ending this branch through
                         ' the outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf40.SelectionFont.Name)
                         ' A style the family cannot render is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -5028,11 +5045,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' cboFontName is used as left by an earlier event; Rtf41's font is not read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf41's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf41.SelectionFont IsNot Nothing Then
                         ' An uninstalled name throws, and the remaining steps are skipped by the
                         ' outer Catch.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf41.SelectionFont.Name)
                         ' Unavailable styles are disabled and unchecked.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
@@ -5145,12 +5163,12 @@ Partial Public Class mClientes
                         bJustify.Checked = False
                     End If
 
-                    ' The existing combo box text drives the tests, since Rtf42's font is not
-                    ' read.
-                    If cboFontName.Text <> "" Then
+                    ' The style tests run against the family of Rtf42's selection font; a
+                    ' selection of several fonts has none.
+                    If Rtf42.SelectionFont IsNot Nothing Then
                         ' A name with no installed family throws ArgumentException, and the outer
                         ' Catch skips the rest.
-                        Dim fonts As FontFamily = New FontFamily(cboFontName.Text)
+                        Dim fonts As FontFamily = New FontFamily(Rtf42.SelectionFont.Name)
                         ' A style the family lacks is disabled and shown off.
                         If fonts.IsStyleAvailable(FontStyle.Bold) Then
                             btnBold.Enabled = True
