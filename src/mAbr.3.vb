@@ -290,7 +290,8 @@ Partial Public Class mAbr
         If stopCmd Then Exit Sub
         stopCmd = True
         If txProcurar.Text = Nothing Then
-            GoTo exitFunction
+            stopCmd = False
+            Exit Sub
         Else
             addCobs(txProcurar, udt.strSearch)
         End If
@@ -344,7 +345,8 @@ Partial Public Class mAbr
         End If
         timeSearching(posFind, totTime)
 
-' Every path through the search, including an empty search box or fewer than 3 entries, ends here.
+' Every path through the search, including fewer than 3 entries, ends here; an empty search box
+' leaves at once, and pending edits stay pending.
 ' That releases stopCmd and yStopCBOs, and clears the flags raised when a found entry is loaded.
 exitFunction:
         stopCmd = False

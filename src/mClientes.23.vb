@@ -274,7 +274,6 @@ Partial Public Class mClientes
         stopCmd = True
         If txProcurar.Text = Nothing Then
             stopCmd = False
-            putAllFlagsFalse()
             yStopCBOs = False
             Exit Sub
         End If

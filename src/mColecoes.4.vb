@@ -357,11 +357,11 @@ Partial Public Class mColecoes
                 ' above.
                 timeSearching(posFind, totTime)
             End If
+            putAllFlagsFalse()
         End If
         ' This is cleared on every path, including the early ones. The sort and defragment
         ' handlers do not clear stopCmd themselves; they pass it to the store call.
         stopCmd = False
-        putAllFlagsFalse()
         yStopCBOs = False
     End Sub
     

@@ -11,7 +11,6 @@ Partial Class mConcorrente
         ' ends here.
         If txProcurar.Text = Nothing Then
             stopCmd = False
-            putAllFlagsFalse()
             yStopCBOs = False
             Exit Sub
         End If

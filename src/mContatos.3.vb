@@ -309,10 +309,11 @@ Partial Public Class mContatos
                 End If
                 Call timeSearching(posFind, totTime)
             End If
+            Call putAllFlagsFalse()
         End If
         stopCmd = False
-        ' Flags and yStopCBOs are reset whether or not a search ran or found anything.
-        Call putAllFlagsFalse()
+        ' yStopCBOs is reset whether or not a search ran or found anything; the flags only when
+        ' one ran, so an empty search box leaves pending edits pending.
         yStopCBOs = False
     End Sub
 

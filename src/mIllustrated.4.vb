@@ -325,11 +325,11 @@ Partial Public Class mIllustrated
                 End If
                 timeSearching(posFind, totTime)
             End If
+            putAllFlagsFalse()
         End If
         '________________________________________________________________________________________
         yStopCBOs = False
         stopCmd = False
-        putAllFlagsFalse()
     End Sub
 #End Region
 
