@@ -17,8 +17,8 @@ Partial Public Class mAbr
     End Sub
 
     Private Sub mAbr_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        My.Settings.locAbr = Me.Location
-        My.Settings.sizeAbr = Me.Size
+        My.Settings.locAbr = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
+        My.Settings.sizeAbr = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
 
         ' yStopCBOs is set before chkChgs so that addTip and atualizar return right after saving.
         ' Without it they would refresh the combos and statistics on a form that is closing.

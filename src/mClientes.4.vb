@@ -18,8 +18,8 @@ Partial Public Class mClientes
     Private Sub mClientes_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Location and size are read while the form is still open and stored in the locCli and
         ' sizeCli user settings.
-        My.Settings.locCli = Me.Location
-        My.Settings.sizeCli = Me.Size
+        My.Settings.locCli = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
+        My.Settings.sizeCli = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
 
         ynLoadCli = False
         yStopCBOs = True

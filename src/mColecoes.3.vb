@@ -16,7 +16,7 @@ Partial Public Class mColecoes
         mMDIParent.myPrevio()
     End Sub
     Private Sub mColecoes_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        My.Settings.locCol = Me.Location
+        My.Settings.locCol = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
 
         ' Stops the combo handlers from reacting while the window is torn down.
         yStopCBOs = True

@@ -23,8 +23,8 @@ Partial Public Class mConcorrente
     ''' so the form reopens where it was closed.
     ''' </summary>
     Private Sub mConcorrente_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        My.Settings.locCon = Me.Location
-        My.Settings.sizeCon = Me.Size
+        My.Settings.locCon = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
+        My.Settings.sizeCon = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
         eModule.ynLoadCon = False
         yStopCBOs = True
         chkChgs()

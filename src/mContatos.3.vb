@@ -20,8 +20,8 @@ Partial Public Class mContatos
     End Sub
 
     Private Sub mFichas_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        My.Settings.locFics = Me.Location
-        My.Settings.sizeFics = Me.Size
+        My.Settings.locFics = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
+        My.Settings.sizeFics = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
         ynLoadFichas = False
         yStopCBOs = True
         ' Pending edits are saved before rtfDoc is cleared, since clearing afterwards would leave

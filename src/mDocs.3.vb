@@ -20,8 +20,8 @@ Partial Public Class mDocs
     ''' first so saving on close skips the combo list refresh.
     ''' </summary>
     Private Sub mDocuments_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        My.Settings.locDocs = Me.Location
-        My.Settings.sizeDocs = Me.Size
+        My.Settings.locDocs = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
+        My.Settings.sizeDocs = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
         yStopCBOs = True
         ynLoadDocs = False
         chkChgs()

@@ -15,8 +15,8 @@ Partial Public Class mExp
     End Sub
 
     Private Sub mExp_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        My.Settings.locExp = Me.Location
-        My.Settings.sizeExp = Me.Size
+        My.Settings.locExp = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
+        My.Settings.sizeExp = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
 
         ' Set before chkChgs so addTip and atualizar return after saving, without refreshing lists
         ' on a closing form.

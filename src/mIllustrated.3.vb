@@ -26,8 +26,8 @@ Partial Public Class mIllustrated
     Private Sub mIllustrated_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         yStopCBOs = True
         ynLoadIlus = False
-        My.Settings.locIlus = Me.Location
-        My.Settings.sizeIlus = Me.Size
+        My.Settings.locIlus = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
+        My.Settings.sizeIlus = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
 
         ' chkChgs runs before rtfDoc is emptied, so any pending edit is still in the box when it
         ' is checked.

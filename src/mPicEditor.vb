@@ -7,8 +7,8 @@ Public Class mPicEditor
 
     Private Sub mPicEditor_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Size and position are saved here and restored in Load.
-        My.Settings.sizeAmpliar = Me.Size
-        My.Settings.locAmpliar = Me.Location
+        My.Settings.sizeAmpliar = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
+        My.Settings.locAmpliar = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
         Try
             ' gbmp is Nothing after a failed load, so this call can throw. The error is ignored so
             ' that closing still goes ahead.

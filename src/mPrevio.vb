@@ -51,8 +51,8 @@ Public Class mPrevio
         ' Raised before rtfDoc is cleared, so clearing it does not run the toolbar sync.
         yStopCBOs = True
         ' Saved here and restored in Load.
-        My.Settings.sizePrev = Me.Size
-        My.Settings.locPrev = Me.Location
+        My.Settings.sizePrev = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
+        My.Settings.locPrev = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
         rtfDoc.Rtf = Nothing
     End Sub
     Private Sub mPrevio_Load(sender As Object, e As EventArgs) Handles Me.Load
