@@ -314,6 +314,10 @@ Namespace DalvoVex.Tests
             g.cboSch.SelectedIndex = 1
             g.frenteSch.PerformClick()
             Assert.Equal("de facto", g.TextTit.Text)
+            ' A search with an empty box leaves the edit before it to be saved on closing.
+            g.rtfDoc.Text = "uso de de facto, revisto"
+            g.txProcurar.Text = ""
+            g.frenteSch.PerformClick()
             g.Close()
             closeExp()
             Assert.True(File.Exists(pasta & "bdExpRtfs"))
@@ -321,6 +325,9 @@ Namespace DalvoVex.Tests
 
             doExp.openFiles(udtExp)
             Assert.Equal(4, udtExp.totTips)
+            Dim stopCmd As Boolean, lenRtf As Integer, rtf As String = "", dataRec As String = ""
+            Assert.Equal("de facto", doExp.readTit(lenRtf, udtExp.hdlTip, udtExp.hdlRtf, 3, rtf, dataRec, stopCmd))
+            Assert.Contains("revisto", rtf)
             closeExp()
         End Sub
 

@@ -245,6 +245,11 @@ Namespace DalvoVex.Tests
             f.t1EstadoCivil.Select(0, 0)
             f.mnuEditSelectAll.PerformClick()
             Assert.Equal("Casado", f.t1EstadoCivil.SelectedText)
+            ' Copy in a date field puts its date on the clipboard.
+            Clipboard.Clear()
+            f.t1DataNasce.Focus()
+            DocsTests.clicar(f, "btnCopy_Click")
+            Assert.Equal(f.t1DataNasce.Text, Clipboard.GetText())
             fechar()
         End Sub
 

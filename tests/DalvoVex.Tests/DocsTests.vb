@@ -85,6 +85,12 @@ Namespace DalvoVex.Tests
             Assert.Equal("palavra xyzzy editada", g.rtfDoc.Text)
             Assert.Contains("\b", g.rtfDoc.Rtf)
             Assert.Equal("1", g.numTitInTits.Text)
+            ' The numbered-list button puts a number on and, clicked again, takes it off.
+            g.rtfDoc.Select(0, 0)
+            clicar(g, "btnNumberedList_Click")
+            Assert.Equal("(1)" & vbTab & "palavra xyzzy editada", g.rtfDoc.Text)
+            clicar(g, "btnNumberedList_Click")
+            Assert.Equal("palavra xyzzy editada", g.rtfDoc.Text)
             g.Close()
             fecharLoja()
         End Sub
@@ -158,6 +164,10 @@ Namespace DalvoVex.Tests
             Assert.Contains("Exportação feita com sucesso!", msgs)
             Dim zip As String = saida & "2 Documento(s) - Tipo 1.zip"
             Assert.True(File.Exists(zip))
+            Assert.False(Directory.Exists(pathApl & "DataBase\"))
+            ' A second export to the same folder fails on the zip there and leaves no scratch folder.
+            msgs = responder(Sub() f.toExportar(saida))
+            Assert.Contains(msgs, Function(m) m.StartsWith("Problemas na exportação"))
             Assert.False(Directory.Exists(pathApl & "DataBase\"))
             f.Close()
             fecharLoja()

@@ -207,6 +207,16 @@ Namespace DalvoVex.Tests
                     f.rtfDoc.Select(0, 0)
                     msgs = responder(Sub() clicar(f, "contarMatch_Click"))
                     Assert.StartsWith("Ocorrência(s): 1", msgs.Single)
+
+                    ' Matches side by side all count; once a count has run to the end, the next
+                    ' count and the next find start again at the first character.
+                    f.rtfDoc.Text = "gatogato gato"
+                    f.cboTxtEncontrar.Text = "gato"
+                    f.rtfDoc.Select(0, 0)
+                    Assert.StartsWith("Ocorrência(s): 3", responder(Sub() clicar(f, "contarMatch_Click")).Single)
+                    Assert.StartsWith("Ocorrência(s): 3", responder(Sub() clicar(f, "contarMatch_Click")).Single)
+                    clicar(f, "Adiante_Click")
+                    Assert.Equal(0, f.rtfDoc.SelectionStart)
                 End Sub)
         End Sub
 

@@ -156,6 +156,15 @@ Namespace DalvoVex.Tests
             Assert.Equal("12 x 30", info.Controls("lblImageDimension").Text)
             info.Close()
             f.Close()
+
+            ' A name with no extension is shown whole, with an empty extension.
+            f = editor(imagem("mapa", 4, 4, Color.Red))
+            f.info_Img.PerformClick()
+            info = Application.OpenForms.OfType(Of cfgImageInfo).Single
+            Assert.Equal("mapa", info.Controls("lblImageName").Text)
+            Assert.Equal("", info.Controls("lblImageExtension").Text)
+            info.Close()
+            f.Close()
         End Sub
 
         <Fact>
