@@ -61,7 +61,7 @@ Partial Class cxAjudas
         ParaListStyle1.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
         ParaListStyle1.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Bullet
         Me.rtfDoc.SelectionListType = ParaListStyle1
-        Me.rtfDoc.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Cm005
+        Me.rtfDoc.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Absolute
         Me.rtfDoc.SelectionSpaceAfter = 0
         Me.rtfDoc.SelectionSpaceBefore = 0
         Me.rtfDoc.Size = New System.Drawing.Size(718, 250)

@@ -572,39 +572,39 @@ exitFunction:
 
             End If
 
-            ' Only Bullets, NumberedList and LetterList check a button. The other listed types
+            ' Only Bullet, Numbered and Custom check a button. The other listed types
             ' uncheck both, and types not listed leave the buttons as they were.
             Select Case rtfDoc.SelectionListType.Type
 
-                Case ExtendedRichTextBox.ParaListStyle.ListType.CursiveBullet
+                Case ExtendedRichTextBox.ParaListStyle.ListType.None
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
 
-                Case ExtendedRichTextBox.ParaListStyle.ListType.CursivePeriods
+                Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
 
-                Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumbersParentesis
+                Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
 
-                Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumbersSimple
+                Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
 
-                Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumbersPeriods
+                Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
 
-                Case ExtendedRichTextBox.ParaListStyle.ListType.Bullets
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = True
 
-                Case ExtendedRichTextBox.ParaListStyle.ListType.NumberedList
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                     btnNumberedList.Checked = True
                     btnBulletedList.Checked = False
 
-                Case ExtendedRichTextBox.ParaListStyle.ListType.LetterList
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                     btnNumberedList.Checked = True
                     btnBulletedList.Checked = False
 
@@ -673,11 +673,11 @@ exitFunction:
     End Sub
 
     Private Sub estiloTacaPonto_Click(sender As Object, e As EventArgs) Handles estiloTacaPonto.Click
-        rtfDoc.SelectionUnderlineStyle = ExtendedRichTextBox.UnderlineStyle.DashDot
+        rtfDoc.SelectionUnderlineStyle = ExtendedRichTextBox.UnderlineStyle.DashDotDot
     End Sub
 
     Private Sub estiloOnda_Click(sender As Object, e As EventArgs) Handles estiloOnda.Click
-        rtfDoc.SelectionUnderlineStyle = ExtendedRichTextBox.UnderlineStyle.Shipped
+        rtfDoc.SelectionUnderlineStyle = ExtendedRichTextBox.UnderlineStyle.Wave
     End Sub
 
 End Class

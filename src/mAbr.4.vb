@@ -289,14 +289,14 @@ Partial Public Class mAbr
                 btnNumberedList.Checked = False
                 Dim ls As ExtendedRichTextBox.ParaListStyle = New ExtendedRichTextBox.ParaListStyle
                 ls.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
-                ls.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightAlign_Or_PREV_Number
+                ls.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightAligned
                 rtfDoc.SelectionListType = ls
             Else
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = True
                 Dim ls As ExtendedRichTextBox.ParaListStyle = New ExtendedRichTextBox.ParaListStyle
-                ls.Type = ExtendedRichTextBox.ParaListStyle.ListType.DECIMAL_Arabic_W_DOT
-                ls.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.SEQ_Number_CONTINUES
+                ls.Type = ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                ls.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                 rtfDoc.SelectionListType = ls
             End If
         Catch ex As Exception
@@ -309,15 +309,15 @@ Partial Public Class mAbr
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = False
                 Dim ls As ExtendedRichTextBox.ParaListStyle = New ExtendedRichTextBox.ParaListStyle
-                ls.Type = ExtendedRichTextBox.ParaListStyle.ListType.BULLET_Like_word
-                ls.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.SEQ_Number_CONTINUES
+                ls.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                ls.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                 rtfDoc.SelectionListType = ls
             Else
                 btnBulletedList.Checked = True
                 btnNumberedList.Checked = False
                 Dim ls As ExtendedRichTextBox.ParaListStyle = New ExtendedRichTextBox.ParaListStyle
-                ls.Type = ExtendedRichTextBox.ParaListStyle.ListType.BULLET_Normal
-                ls.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightAlign_Or_PREV_Number
+                ls.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                ls.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightAligned
                 rtfDoc.SelectionListType = ls
             End If
         Catch ex As Exception

@@ -1017,7 +1017,7 @@ Partial Class mAbr
         ParaListStyle1.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
         ParaListStyle1.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.rtfDoc.SelectionListType = ParaListStyle1
-        Me.rtfDoc.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Margin
+        Me.rtfDoc.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Indent
         Me.rtfDoc.SelectionSpaceAfter = 0
         Me.rtfDoc.SelectionSpaceBefore = 0
         Me.rtfDoc.Size = New System.Drawing.Size(728, 152)

@@ -35,7 +35,7 @@ Partial Public Class mClientes
                         ' shared between boxes or between clicks.
                         Dim style As New ParaListStyle
                         ' The off path takes the list type None, as the rtfDoc block does; the
-                        ' other branch switches numbering on with Numbers and RightParenthesis.
+                        ' other branch switches numbering on with Numbered and RightParenthesis.
                         style.Type = ParaListStyle.ListType.None
                         style.Style = ParaListStyle.ListStyle.None
                         ' The buttons are updated before the style is assigned. If this assignment
@@ -49,7 +49,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         ' RightParenthesis is the only numbered style this handler ever applies.
                         ' No other numbering style can be chosen from this button.
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
@@ -82,7 +82,7 @@ Partial Public Class mClientes
                         ' in every other block.
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf1.SelectionListType = style
                     End If
@@ -101,7 +101,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf2.SelectionListType = style
                     End If
@@ -125,7 +125,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf3.SelectionListType = style
                     End If
@@ -141,7 +141,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf4.SelectionListType = style
                     End If
@@ -157,7 +157,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf5.SelectionListType = style
                     End If
@@ -175,7 +175,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf6.SelectionListType = style
                     End If
@@ -191,7 +191,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf7.SelectionListType = style
                     End If
@@ -209,7 +209,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf8.SelectionListType = style
                     End If
@@ -229,7 +229,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf9.SelectionListType = style
                     End If
@@ -247,7 +247,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf10.SelectionListType = style
                     End If
@@ -266,7 +266,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf11.SelectionListType = style
                     End If
@@ -282,7 +282,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf12.SelectionListType = style
                     End If
@@ -298,7 +298,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf13.SelectionListType = style
                     End If
@@ -314,7 +314,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf14.SelectionListType = style
                     End If
@@ -332,7 +332,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf15.SelectionListType = style
                     End If
@@ -348,7 +348,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf16.SelectionListType = style
                     End If
@@ -367,7 +367,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf17.SelectionListType = style
                     End If
@@ -383,7 +383,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf18.SelectionListType = style
                     End If
@@ -399,7 +399,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf19.SelectionListType = style
                     End If
@@ -415,7 +415,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf20.SelectionListType = style
                     End If
@@ -431,7 +431,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf21.SelectionListType = style
                     End If
@@ -447,7 +447,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf22.SelectionListType = style
                     End If
@@ -467,7 +467,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf23.SelectionListType = style
                     End If
@@ -483,7 +483,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf24.SelectionListType = style
                     End If
@@ -499,7 +499,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf25.SelectionListType = style
                     End If
@@ -517,7 +517,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf26.SelectionListType = style
                     End If
@@ -533,7 +533,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf27.SelectionListType = style
                     End If
@@ -549,7 +549,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf28.SelectionListType = style
                     End If
@@ -565,7 +565,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf29.SelectionListType = style
                     End If
@@ -584,7 +584,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf30.SelectionListType = style
                     End If
@@ -600,7 +600,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf31.SelectionListType = style
                     End If
@@ -616,7 +616,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf32.SelectionListType = style
                     End If
@@ -632,7 +632,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf33.SelectionListType = style
                     End If
@@ -648,7 +648,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf34.SelectionListType = style
                     End If
@@ -664,7 +664,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf35.SelectionListType = style
                     End If
@@ -682,7 +682,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf36.SelectionListType = style
                     End If
@@ -703,7 +703,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf37.SelectionListType = style
                     End If
@@ -719,7 +719,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf38.SelectionListType = style
                     End If
@@ -735,7 +735,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf39.SelectionListType = style
                     End If
@@ -751,7 +751,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf40.SelectionListType = style
                     End If
@@ -767,7 +767,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf41.SelectionListType = style
                     End If
@@ -785,7 +785,7 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = True
                         Dim style As New ParaListStyle
-                        style.Type = ParaListStyle.ListType.Numbers
+                        style.Type = ParaListStyle.ListType.Numbered
                         style.Style = ParaListStyle.ListStyle.RightParenthesis
                         Rtf42.SelectionListType = style
                     End If

@@ -39,12 +39,12 @@ Partial Public Class mClientes
                         ' Cleared in both branches, so after any click the bullet and
                         ' numbered-list buttons are never both checked.
                         btnNumberedList.Checked = False
-                        ' This branch pairs ListType.Disc with ListStyle.BulletedLeftParen2. How
+                        ' This branch pairs ListType.None with ListStyle.ParentheticalDecimal. How
                         ' that renders is decided by ExtendedRichTextBox, and every box uses the
                         ' same pair.
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         ' Assigning SelectionListType applies the style to the current selection,
                         ' or the caret's paragraph, of this one box only.
                         rtfDoc.SelectionListType = ListFormat1
@@ -54,11 +54,11 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ' The checked state pairs ListType.Diamond with
-                        ' ListStyle.BulletedRightParen2. Keep the same pair in every box's branch
+                        ' The checked state pairs ListType.Bullet with
+                        ' ListStyle.RightParenthesis. Keep the same pair in every box's branch
                         ' so that all notes get the same bullet.
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         rtfDoc.SelectionListType = ListFormat1
                     End If
                 End If
@@ -70,15 +70,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf1.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf1.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf2.Focused Then
@@ -86,15 +86,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf2.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf2.SelectionListType = ListFormat1
                     End If
                 End If
@@ -106,15 +106,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf3.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf3.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf4.Focused Then
@@ -122,15 +122,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf4.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf4.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf5.Focused Then
@@ -138,15 +138,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf5.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf5.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf6.Focused Then
@@ -154,15 +154,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf6.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf6.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf7.Focused Then
@@ -170,15 +170,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf7.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf7.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf8.Focused Then
@@ -186,15 +186,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf8.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf8.SelectionListType = ListFormat1
                     End If
                 End If
@@ -205,15 +205,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf9.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf9.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf10.Focused Then
@@ -221,15 +221,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf10.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf10.SelectionListType = ListFormat1
                     End If
                 End If
@@ -240,15 +240,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf11.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf11.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf12.Focused Then
@@ -256,15 +256,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf12.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf12.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf13.Focused Then
@@ -272,15 +272,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf13.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf13.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf14.Focused Then
@@ -288,15 +288,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf14.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf14.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf15.Focused Then
@@ -304,15 +304,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf15.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf15.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf16.Focused Then
@@ -320,15 +320,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf16.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf16.SelectionListType = ListFormat1
                     End If
                 End If
@@ -339,15 +339,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf17.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf17.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf18.Focused Then
@@ -355,15 +355,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf18.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf18.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf19.Focused Then
@@ -371,15 +371,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf19.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf19.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf20.Focused Then
@@ -387,15 +387,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf20.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf20.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf21.Focused Then
@@ -403,15 +403,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf21.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf21.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf22.Focused Then
@@ -419,15 +419,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf22.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf22.SelectionListType = ListFormat1
                     End If
                 End If
@@ -438,15 +438,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf23.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf23.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf24.Focused Then
@@ -454,15 +454,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf24.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf24.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf25.Focused Then
@@ -470,15 +470,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf25.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf25.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf26.Focused Then
@@ -486,15 +486,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf26.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf26.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf27.Focused Then
@@ -502,15 +502,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf27.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf27.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf28.Focused Then
@@ -518,15 +518,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf28.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf28.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf29.Focused Then
@@ -534,15 +534,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf29.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf29.SelectionListType = ListFormat1
                     End If
                 End If
@@ -553,15 +553,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf30.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf30.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf31.Focused Then
@@ -569,15 +569,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf31.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf31.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf32.Focused Then
@@ -585,15 +585,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf32.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf32.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf33.Focused Then
@@ -601,15 +601,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf33.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf33.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf34.Focused Then
@@ -617,15 +617,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf34.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf34.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf35.Focused Then
@@ -633,15 +633,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf35.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf35.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf36.Focused Then
@@ -649,15 +649,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf36.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf36.SelectionListType = ListFormat1
                     End If
                 End If
@@ -669,15 +669,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf37.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf37.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf38.Focused Then
@@ -685,15 +685,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf38.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf38.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf39.Focused Then
@@ -701,15 +701,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf39.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf39.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf40.Focused Then
@@ -717,15 +717,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf40.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf40.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf41.Focused Then
@@ -733,15 +733,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf41.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf41.SelectionListType = ListFormat1
                     End If
                 ElseIf Rtf42.Focused Then
@@ -749,15 +749,15 @@ Partial Public Class mClientes
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Disc
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedLeftParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Rtf42.SelectionListType = ListFormat1
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         ListFormat1 = New ExtendedRichTextBox.ParaListStyle
-                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Diamond
-                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.BulletedRightParen2
+                        ListFormat1.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        ListFormat1.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
                         Rtf42.SelectionListType = ListFormat1
                     End If
                 End If

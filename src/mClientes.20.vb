@@ -205,26 +205,26 @@ Partial Public Class mClientes
                         rulerDoc.RightIndent = CInt(rtfDoc.SelectionRightIndent / rulerDoc.DotsPerMillimeter)
                     End If
 
-                    ' None, Circle, Decimal, LowerAlpha and UpperAlpha all clear both list
+                    ' None, LowerLetter and UpperLetter all clear both list
                     ' buttons. A type named in no Case leaves both buttons as they were.
                     Select Case rtfDoc.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -233,13 +233,13 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' None_Period and Decimal_Period are the only types that check the
+                        ' Numbered and Custom are the only types that check the
                         ' numbered button.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -334,26 +334,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Only Bullet checks the bulleted button. Circle, Decimal, LowerAlpha and
-                    ' UpperAlpha clear both buttons, and an unlisted type leaves both unchanged.
+                    ' Only Bullet checks the bulleted button. LowerLetter and
+                    ' UpperLetter clear both buttons, and an unlisted type leaves both unchanged.
                     Select Case Rtf1.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -361,12 +361,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' None_Period and Decimal_Period are the only types shown as numbered.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered and Custom are the only types shown as numbered.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -461,19 +461,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -481,12 +481,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered is checked only for None_Period and Decimal_Period.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered is checked only for Numbered and Custom.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -578,26 +578,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Circle, Decimal, LowerAlpha, UpperAlpha and None clear both list buttons. An
+                    ' LowerLetter, UpperLetter and None clear both list buttons. An
                     ' unlisted type changes neither.
                     Select Case Rtf3.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -606,11 +606,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' Only the two _Period types check the numbered button.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -705,19 +705,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -725,12 +725,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' None_Period and Decimal_Period mark the selection as numbered.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered and Custom mark the selection as numbered.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -823,19 +823,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -843,12 +843,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered covers None_Period and Decimal_Period only.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered covers Numbered and Custom only.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -941,19 +941,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -962,11 +962,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' The numbered button is checked only for the two _Period types.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -1053,26 +1053,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Circle, Decimal, LowerAlpha, UpperAlpha and None clear both buttons.
+                    ' LowerLetter, UpperLetter and None clear both buttons.
                     ' Unlisted types change nothing.
                     Select Case Rtf7.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -1080,12 +1080,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Only None_Period and Decimal_Period count as numbered here.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Only Numbered and Custom count as numbered here.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -1178,19 +1178,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -1198,12 +1198,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered is checked for None_Period and Decimal_Period only.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered is checked for Numbered and Custom only.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -1302,19 +1302,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -1323,11 +1323,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' The two _Period types are the only ones shown as numbered.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -1420,19 +1420,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -1440,12 +1440,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered is checked only for None_Period and Decimal_Period.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered is checked only for Numbered and Custom.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -1536,26 +1536,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Circle, Decimal, LowerAlpha, UpperAlpha and None clear both buttons.
+                    ' LowerLetter, UpperLetter and None clear both buttons.
                     ' Unlisted types leave them as they were.
                     Select Case Rtf11.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -1563,12 +1563,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' None_Period and Decimal_Period are the only numbered types.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered and Custom are the only numbered types.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -1661,19 +1661,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -1682,11 +1682,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' Only the two _Period types check the numbered button.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -1779,19 +1779,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -1799,12 +1799,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered is shown for None_Period and Decimal_Period only.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered is shown for Numbered and Custom only.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -1897,19 +1897,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -1918,11 +1918,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' The two _Period types are the only numbered ones.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -2008,26 +2008,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Circle, Decimal, LowerAlpha, UpperAlpha and None clear both buttons.
+                    ' LowerLetter, UpperLetter and None clear both buttons.
                     ' Unlisted types change nothing.
                     Select Case Rtf15.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -2035,12 +2035,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Only None_Period and Decimal_Period check the numbered button.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Only Numbered and Custom check the numbered button.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -2133,19 +2133,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -2154,11 +2154,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' Numbered is checked only for the two _Period types.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -2256,19 +2256,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -2276,12 +2276,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' None_Period and Decimal_Period are the only numbered types.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered and Custom are the only numbered types.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -2373,19 +2373,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -2393,12 +2393,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered is checked for None_Period and Decimal_Period only.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered is checked for Numbered and Custom only.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -2483,26 +2483,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Circle, Decimal, LowerAlpha, UpperAlpha and None clear both buttons.
+                    ' LowerLetter, UpperLetter and None clear both buttons.
                     ' Unlisted types leave them as they were.
                     Select Case Rtf19.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -2511,11 +2511,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' Only the two _Period types count as numbered.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -2608,19 +2608,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -2628,12 +2628,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered is shown only for None_Period and Decimal_Period.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered is shown only for Numbered and Custom.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -2726,19 +2726,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -2747,11 +2747,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' The two _Period types are the only ones shown as numbered.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -2843,19 +2843,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -2863,12 +2863,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered is checked only for None_Period and Decimal_Period.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered is checked only for Numbered and Custom.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -2960,26 +2960,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Circle, Decimal, LowerAlpha, UpperAlpha and None clear both buttons. An
+                    ' LowerLetter, UpperLetter and None clear both buttons. An
                     ' unlisted type changes neither.
                     Select Case Rtf23.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -2987,12 +2987,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Only None_Period and Decimal_Period check the numbered button.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Only Numbered and Custom check the numbered button.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -3085,19 +3085,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -3106,11 +3106,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' Numbered covers the two _Period types only.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -3202,19 +3202,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -3222,12 +3222,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' None_Period and Decimal_Period are the only numbered types.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered and Custom are the only numbered types.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -3313,26 +3313,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Circle, Decimal, LowerAlpha, UpperAlpha and None clear both buttons.
+                    ' LowerLetter, UpperLetter and None clear both buttons.
                     ' Unlisted types change nothing.
                     Select Case Rtf26.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -3340,12 +3340,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered is shown only for None_Period and Decimal_Period.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered is shown only for Numbered and Custom.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -3437,19 +3437,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -3458,11 +3458,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' Only the two _Period types check the numbered button.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -3555,19 +3555,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -3575,12 +3575,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered is checked for None_Period and Decimal_Period only.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered is checked for Numbered and Custom only.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -3666,26 +3666,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Circle, Decimal, LowerAlpha, UpperAlpha and None clear both buttons. An
+                    ' LowerLetter, UpperLetter and None clear both buttons. An
                     ' unlisted type changes neither.
                     Select Case Rtf29.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -3693,12 +3693,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' None_Period and Decimal_Period are the only numbered types.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered and Custom are the only numbered types.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -3798,19 +3798,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -3819,11 +3819,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' The two _Period types are the only ones shown as numbered.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -3916,19 +3916,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -3936,12 +3936,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered is checked only for None_Period and Decimal_Period.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered is checked only for Numbered and Custom.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -4028,26 +4028,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Circle, Decimal, LowerAlpha, UpperAlpha and None clear both buttons.
+                    ' LowerLetter, UpperLetter and None clear both buttons.
                     ' Unlisted types leave them as they were.
                     Select Case Rtf32.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -4055,12 +4055,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Only None_Period and Decimal_Period count as numbered.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Only Numbered and Custom count as numbered.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -4152,19 +4152,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -4173,11 +4173,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' Numbered is shown for the two _Period types only.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -4270,19 +4270,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -4290,12 +4290,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' None_Period and Decimal_Period are the only numbered types.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered and Custom are the only numbered types.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -4381,26 +4381,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Circle, Decimal, LowerAlpha, UpperAlpha and None clear both buttons. An
+                    ' LowerLetter, UpperLetter and None clear both buttons. An
                     ' unlisted type changes neither.
                     Select Case Rtf35.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -4409,11 +4409,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' Only the two _Period types check the numbered button.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -4506,19 +4506,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -4526,12 +4526,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered is checked only for None_Period and Decimal_Period.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered is checked only for Numbered and Custom.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -4628,19 +4628,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -4649,11 +4649,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' The two _Period types are the only numbered ones.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -4739,26 +4739,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Circle, Decimal, LowerAlpha, UpperAlpha and None clear both buttons.
+                    ' LowerLetter, UpperLetter and None clear both buttons.
                     ' Unlisted types change nothing.
                     Select Case Rtf38.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -4766,12 +4766,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered covers None_Period and Decimal_Period only.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered covers Numbered and Custom only.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -4864,19 +4864,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -4884,12 +4884,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Only None_Period and Decimal_Period check the numbered button.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Only Numbered and Custom check the numbered button.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -4982,19 +4982,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -5003,11 +5003,11 @@ Partial Public Class mClientes
                             btnBulletedList.Checked = True
 
                         ' Numbered is shown only for the two _Period types.
-                        Case ParaListStyle.ListType.None_Period
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -5093,26 +5093,26 @@ Partial Public Class mClientes
                         btnStrikeThrough.Checked = False
                     End If
 
-                    ' Circle, Decimal, LowerAlpha, UpperAlpha and None clear both buttons.
+                    ' LowerLetter, UpperLetter and None clear both buttons.
                     ' Unlisted types leave them as they were.
                     Select Case Rtf41.SelectionListType.Type
                         Case ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -5120,12 +5120,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' None_Period and Decimal_Period are the only types shown as numbered.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered and Custom are the only types shown as numbered.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
@@ -5218,19 +5218,19 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Circle
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.LowerAlpha
+                        Case ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.UpperAlpha
+                        Case ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
 
@@ -5238,12 +5238,12 @@ Partial Public Class mClientes
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
 
-                        ' Numbered is checked for None_Period and Decimal_Period only.
-                        Case ParaListStyle.ListType.None_Period
+                        ' Numbered is checked for Numbered and Custom only.
+                        Case ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 
-                        Case ParaListStyle.ListType.Decimal_Period
+                        Case ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
 

@@ -301,22 +301,22 @@ Partial Public Class mColecoes
         If yStopCBOs Then Exit Sub
 
         Try
-            If rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.LeftTextAlign Then
+            If rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.Left Then
                 Me.bAlignLeft.Checked = True
                 Me.bAlignCenter.Checked = False
                 Me.bAlignRight.Checked = False
                 Me.bJustify.Checked = False
-            ElseIf rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.CenterTextAlign Then
+            ElseIf rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.Center Then
                 Me.bAlignLeft.Checked = False
                 Me.bAlignCenter.Checked = True
                 Me.bAlignRight.Checked = False
                 Me.bJustify.Checked = False
-            ElseIf rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.RightTextAlign Then
+            ElseIf rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.Right Then
                 Me.bAlignLeft.Checked = False
                 Me.bAlignCenter.Checked = False
                 Me.bAlignRight.Checked = True
                 Me.bJustify.Checked = False
-            ElseIf rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.JustifyTextAlign Then
+            ElseIf rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.Justify Then
                 Me.bAlignLeft.Checked = False
                 Me.bAlignRight.Checked = False
                 Me.bAlignCenter.Checked = False
@@ -402,25 +402,25 @@ Partial Public Class mColecoes
                 Case ExtendedRichTextBox.ParaListStyle.ListType.None
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.OutlineNumbered
+                Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.OutlineBulleted
+                Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.OutlineSpelled
+                Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.OutlineOutlined
+                Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.BulletList
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = True
-                Case ExtendedRichTextBox.ParaListStyle.ListType.NumberedList
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                     btnNumberedList.Checked = True
                     btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.Label
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                     btnNumberedList.Checked = True
                     btnBulletedList.Checked = False
             End Select
@@ -504,7 +504,7 @@ Partial Public Class mColecoes
     End Sub
 
     Private Sub estiloTacaPonto_Click(sender As Object, e As EventArgs) Handles estiloTacaPonto.Click
-        rtfDoc.SelectionUnderlineStyle = ExtendedRichTextBox.UnderlineStyle.AdvancedUnderline
+        rtfDoc.SelectionUnderlineStyle = ExtendedRichTextBox.UnderlineStyle.DashDotDot
     End Sub
 
     Private Sub estiloOnda_Click(sender As Object, e As EventArgs) Handles estiloOnda.Click
@@ -563,7 +563,7 @@ Partial Public Class mColecoes
     End Sub
 
     Private Sub bAlignLeft_Click(sender As Object, e As EventArgs) Handles bAlignLeft.Click
-        rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.LeftTextAlign
+        rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.Left
         Me.bAlignLeft.Checked = True
         Me.bAlignRight.Checked = False
         Me.bAlignCenter.Checked = False
@@ -571,7 +571,7 @@ Partial Public Class mColecoes
     End Sub
 
     Private Sub bAlignCenter_Click(sender As Object, e As EventArgs) Handles bAlignCenter.Click
-        rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.CenterTextAlign
+        rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.Center
         Me.bAlignLeft.Checked = False
         Me.bAlignRight.Checked = False
         Me.bAlignCenter.Checked = True
@@ -579,7 +579,7 @@ Partial Public Class mColecoes
     End Sub
 
     Private Sub bAlignRight_Click(sender As Object, e As EventArgs) Handles bAlignRight.Click
-        rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.RightTextAlign
+        rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.Right
         Me.bAlignLeft.Checked = False
         Me.bAlignRight.Checked = True
         Me.bAlignCenter.Checked = False
@@ -587,7 +587,7 @@ Partial Public Class mColecoes
     End Sub
 
     Private Sub bJustify_Click(sender As Object, e As EventArgs) Handles bJustify.Click
-        rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.JustifyTextAlign
+        rtfDoc.SelectionAlignment = ExtendedRichTextBox.RichTextAlign.Justify
         Me.bAlignLeft.Checked = False
         Me.bAlignRight.Checked = False
         Me.bAlignCenter.Checked = False
@@ -603,7 +603,7 @@ Partial Public Class mColecoes
                 Dim lp1 = New ExtendedRichTextBox.ParaListStyle
                 With lp1
                     .Type = ExtendedRichTextBox.ParaListStyle.ListType.None
-                    .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.LINEBREAK
+                    .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
                     rtfDoc.SelectionListType = lp1
                 End With
             Else
@@ -611,8 +611,8 @@ Partial Public Class mColecoes
                 Me.btnNumberedList.Checked = True
                 Dim lp2 = New ExtendedRichTextBox.ParaListStyle
                 With lp2
-                    .Type = ExtendedRichTextBox.ParaListStyle.ListType.NumberedList
-                    .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Bullet
+                    .Type = ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                    .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
                     rtfDoc.SelectionListType = lp2
                 End With
             End If
@@ -631,7 +631,7 @@ Partial Public Class mColecoes
                     ' Unchecking applies ListType.None, which removes the list from the selected
                     ' paragraphs.
                     .Type = ExtendedRichTextBox.ParaListStyle.ListType.None
-                    .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Bullet
+                    .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
                     rtfDoc.SelectionListType = lp1
                 End With
             Else
@@ -639,8 +639,8 @@ Partial Public Class mColecoes
                 Me.btnNumberedList.Checked = False
                 Dim lp2 = New ExtendedRichTextBox.ParaListStyle
                 With lp2
-                    .Type = ExtendedRichTextBox.ParaListStyle.ListType.BulletList
-                    .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.LINEBREAK
+                    .Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                    .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
                     rtfDoc.SelectionListType = lp2
                 End With
             End If

@@ -1841,10 +1841,10 @@ Partial Class mColecoes
         Me.rtfDoc.SelectionLineSpacing = ParaLineSpacing1
         ParaListStyle1.BulletCharCode = CType(0, Short)
         ParaListStyle1.NumberingStart = CType(0, Short)
-        ParaListStyle1.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Numbered
+        ParaListStyle1.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
         ParaListStyle1.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.rtfDoc.SelectionListType = ParaListStyle1
-        Me.rtfDoc.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.twips
+        Me.rtfDoc.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Absolute
         Me.rtfDoc.SelectionSpaceAfter = 0
         Me.rtfDoc.SelectionSpaceBefore = 0
         Me.rtfDoc.Size = New System.Drawing.Size(974, 261)

@@ -159,7 +159,7 @@ Partial Public Class mConcorrente
     End Sub
 
     ''' <summary>
-    ''' Applies UnderlineStyle.SemiHeavy to the selection in the focused box on the current tab. It
+    ''' Applies UnderlineStyle.DashDotDot to the selection in the focused box on the current tab. It
     ''' uses the same grouping of tabs and boxes as the highlight handler. An index outside 0 to 12,
     ''' or no focused box on that tab, changes nothing.
     ''' </summary>
@@ -170,129 +170,129 @@ Partial Public Class mConcorrente
         ' handler before yStopCBOs is put back to False.
         If tabConc.SelectedIndex = 12 Then
             ' rtfDoc is the only box checked for tab 12.
-            If rtfDoc.Focused Then rtfDoc.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+            If rtfDoc.Focused Then rtfDoc.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
         ElseIf tabConc.SelectedIndex = 0 Then
             ' Only the first focused box in the chain is changed. For example, with tab 0 selected
             ' and Rtf3 focused, only Rtf3 gets the underline.
             If Rtf1.Focused Then
-                Rtf1.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf1.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf2.Focused Then
-                Rtf2.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf2.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf3.Focused Then
-                Rtf3.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf3.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf4.Focused Then
-                Rtf4.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf4.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             End If
         ElseIf tabConc.SelectedIndex = 1 Then
             If Rtf5.Focused Then
-                Rtf5.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf5.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf6.Focused Then
-                Rtf6.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf6.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             End If
         ElseIf tabConc.SelectedIndex = 2 Then
             If Rtf7.Focused Then
-                Rtf7.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf7.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf8.Focused Then
-                Rtf8.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf8.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf9.Focused Then
-                Rtf9.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf9.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf10.Focused Then
-                Rtf10.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf10.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             End If
         ElseIf tabConc.SelectedIndex = 3 Then
             If Rtf11.Focused Then
-                Rtf11.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf11.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf12.Focused Then
-                Rtf12.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf12.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             End If
         ElseIf tabConc.SelectedIndex = 4 Then
             If Rtf13.Focused Then
-                Rtf13.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf13.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf14.Focused Then
-                Rtf14.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf14.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf15.Focused Then
-                Rtf15.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf15.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             End If
         ElseIf tabConc.SelectedIndex = 5 Then
             If Rtf16.Focused Then
-                Rtf16.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf16.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf17.Focused Then
-                Rtf17.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf17.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf18.Focused Then
-                Rtf18.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf18.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf19.Focused Then
-                Rtf19.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf19.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf20.Focused Then
-                Rtf20.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf20.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             End If
         ElseIf tabConc.SelectedIndex = 6 Then
             If Rtf21.Focused Then
-                Rtf21.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf21.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf22.Focused Then
-                Rtf22.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf22.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf23.Focused Then
-                Rtf23.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf23.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             End If
         ElseIf tabConc.SelectedIndex = 7 Then
             ' Tab 7 has ten boxes, Rtf24 to Rtf33, and must list the same boxes as the matching
             ' branch in the other two handlers.
             If Rtf24.Focused Then
-                Rtf24.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf24.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf25.Focused Then
-                Rtf25.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf25.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf26.Focused Then
-                Rtf26.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf26.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf27.Focused Then
-                Rtf27.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf27.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf28.Focused Then
-                Rtf28.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf28.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf29.Focused Then
-                Rtf29.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf29.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf30.Focused Then
-                Rtf30.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf30.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf31.Focused Then
-                Rtf31.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf31.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf32.Focused Then
-                Rtf32.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf32.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf33.Focused Then
-                Rtf33.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf33.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             End If
         ElseIf tabConc.SelectedIndex = 8 Then
             If Rtf34.Focused Then
-                Rtf34.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf34.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf35.Focused Then
-                Rtf35.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf35.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf36.Focused Then
-                Rtf36.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf36.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf37.Focused Then
-                Rtf37.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf37.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf38.Focused Then
-                Rtf38.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf38.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             End If
         ElseIf tabConc.SelectedIndex = 9 Then
             If Rtf39.Focused Then
-                Rtf39.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf39.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf40.Focused Then
-                Rtf40.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf40.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf41.Focused Then
-                Rtf41.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf41.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf42.Focused Then
-                Rtf42.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf42.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf43.Focused Then
-                Rtf43.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf43.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             End If
         ElseIf tabConc.SelectedIndex = 10 Then
             If Rtf44.Focused Then
-                Rtf44.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf44.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf45.Focused Then
-                Rtf45.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf45.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf46.Focused Then
-                Rtf46.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf46.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             ElseIf Rtf47.Focused Then
-                Rtf47.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+                Rtf47.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
             End If
         ElseIf tabConc.SelectedIndex = 11 Then
-            If Rtf48.Focused Then Rtf48.SelectionUnderlineStyle = UnderlineStyle.SemiHeavy
+            If Rtf48.Focused Then Rtf48.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
         End If
         ' Reached only when the style assignment above returned normally.
         yStopCBOs = False

@@ -39,7 +39,7 @@ Partial Public Class mConcorrente
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                         ' The off path passes ListType.None; the on path below uses Numbered with
-                        ' Decimal1.
+                        ' Period.
                         ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
 
                         ' Only the current selection in this field is affected. Text outside the
@@ -54,9 +54,9 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ' Decimal1 is the only numbering style this handler applies. The same
+                        ' Period is the only numbering style this handler applies. The same
                         ' value is used for every field on every tab.
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         ' This assignment is what actually changes the document. The button
                         ' changes above only update the toolbar.
@@ -91,9 +91,9 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ' Decimal1 turns numbering on, matching the style applied on every other
+                        ' Period turns numbering on, matching the style applied on every other
                         ' tab.
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf2.SelectionListType = ls
 
@@ -114,7 +114,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf3.SelectionListType = ls
 
@@ -135,7 +135,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf4.SelectionListType = ls
 
@@ -156,7 +156,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf1.SelectionListType = ls
 
@@ -182,7 +182,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         ' Only Rtf5's selection is numbered. Rtf6 keeps its formatting.
                         Rtf5.SelectionListType = ls
@@ -204,7 +204,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf6.SelectionListType = ls
 
@@ -230,7 +230,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf7.SelectionListType = ls
 
@@ -251,7 +251,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf8.SelectionListType = ls
 
@@ -272,7 +272,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf9.SelectionListType = ls
 
@@ -293,7 +293,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf10.SelectionListType = ls
 
@@ -318,7 +318,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf11.SelectionListType = ls
 
@@ -339,7 +339,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf12.SelectionListType = ls
 
@@ -364,7 +364,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf13.SelectionListType = ls
 
@@ -385,7 +385,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf14.SelectionListType = ls
 
@@ -406,7 +406,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf15.SelectionListType = ls
 
@@ -431,7 +431,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf16.SelectionListType = ls
 
@@ -452,7 +452,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf17.SelectionListType = ls
 
@@ -473,7 +473,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf18.SelectionListType = ls
 
@@ -494,7 +494,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf19.SelectionListType = ls
 
@@ -515,7 +515,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf20.SelectionListType = ls
 
@@ -540,7 +540,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf21.SelectionListType = ls
 
@@ -561,7 +561,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf22.SelectionListType = ls
 
@@ -582,7 +582,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf23.SelectionListType = ls
 
@@ -608,7 +608,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf24.SelectionListType = ls
 
@@ -629,7 +629,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf25.SelectionListType = ls
 
@@ -650,7 +650,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf26.SelectionListType = ls
 
@@ -671,7 +671,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf27.SelectionListType = ls
 
@@ -692,7 +692,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf28.SelectionListType = ls
 
@@ -713,7 +713,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf29.SelectionListType = ls
 
@@ -733,7 +733,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf30.SelectionListType = ls
 
@@ -754,7 +754,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf31.SelectionListType = ls
 
@@ -775,7 +775,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf32.SelectionListType = ls
 
@@ -796,7 +796,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf33.SelectionListType = ls
 
@@ -821,7 +821,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf34.SelectionListType = ls
 
@@ -842,7 +842,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf35.SelectionListType = ls
 
@@ -863,7 +863,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf36.SelectionListType = ls
 
@@ -884,7 +884,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf37.SelectionListType = ls
 
@@ -905,7 +905,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf38.SelectionListType = ls
 
@@ -930,7 +930,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf39.SelectionListType = ls
 
@@ -951,7 +951,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf40.SelectionListType = ls
 
@@ -972,7 +972,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf41.SelectionListType = ls
 
@@ -993,7 +993,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf42.SelectionListType = ls
 
@@ -1014,7 +1014,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf43.SelectionListType = ls
 
@@ -1039,7 +1039,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf44.SelectionListType = ls
 
@@ -1060,7 +1060,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf45.SelectionListType = ls
 
@@ -1081,7 +1081,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf46.SelectionListType = ls
 
@@ -1102,7 +1102,7 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
                         Rtf47.SelectionListType = ls
 
@@ -1131,9 +1131,9 @@ Partial Public Class mConcorrente
                         btnNumberedList.Checked = True
                         Dim ls As New caSharp.ExtendedRichTextBox.ParaListStyle()
                         ls.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Decimal1
+                        ls.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
 
-                        ' Decimal1 turns numbering on, the same style used on every tab.
+                        ' Period turns numbering on, the same style used on every tab.
                         Rtf48.SelectionListType = ls
 
                     End If

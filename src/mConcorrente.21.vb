@@ -39,10 +39,10 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        ' WW_NO_LIST is what removes the list. WW_PARENS is set with it in every
-                        ' removal branch of this handler.
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        ' None is what removes the list. ParentheticalDecimal is set with it in
+                        ' every removal branch of this handler.
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         ' The button states above are set before this assignment. If the
                         ' assignment throws, the exception is swallowed, so the buttons keep their
                         ' new state while the editor text keeps its old one.
@@ -53,10 +53,10 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        ' Bullets are applied with Style WW_PERIOD, not the WW_PARENS used on
-                        ' removal. Every editor in this handler uses this same pair.
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        ' Bullets are applied with Style Period, not the ParentheticalDecimal used
+                        ' on removal. Every editor in this handler uses this same pair.
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         ' Same order as on removal: buttons first, then the editor.
                         Me.rtfDoc.SelectionListType = oParaStyle
                     End If
@@ -73,15 +73,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf2.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf2.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf3.Focused Then
@@ -89,15 +89,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf3.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf3.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf4.Focused Then
@@ -105,15 +105,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf4.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf4.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf1.Focused Then
@@ -121,15 +121,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf1.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf1.SelectionListType = oParaStyle
                     End If
                 End If
@@ -140,15 +140,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf5.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf5.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf6.Focused Then
@@ -156,15 +156,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf6.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf6.SelectionListType = oParaStyle
                     End If
                 End If
@@ -175,15 +175,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf7.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf7.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf8.Focused Then
@@ -191,15 +191,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf8.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf8.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf9.Focused Then
@@ -207,15 +207,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf9.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf9.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf10.Focused Then
@@ -223,15 +223,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf10.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf10.SelectionListType = oParaStyle
                     End If
                 End If
@@ -242,15 +242,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf11.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf11.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf12.Focused Then
@@ -258,15 +258,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf12.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf12.SelectionListType = oParaStyle
                     End If
                 End If
@@ -277,15 +277,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf13.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf13.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf14.Focused Then
@@ -293,15 +293,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf14.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf14.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf15.Focused Then
@@ -309,15 +309,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf15.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf15.SelectionListType = oParaStyle
                     End If
                 End If
@@ -328,15 +328,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf16.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf16.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf17.Focused Then
@@ -344,15 +344,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf17.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf17.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf18.Focused Then
@@ -360,15 +360,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf18.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf18.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf19.Focused Then
@@ -376,15 +376,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf19.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf19.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf20.Focused Then
@@ -392,15 +392,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf20.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf20.SelectionListType = oParaStyle
                     End If
                 End If
@@ -411,15 +411,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf21.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf21.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf22.Focused Then
@@ -427,15 +427,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf22.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf22.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf23.Focused Then
@@ -443,15 +443,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf23.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf23.SelectionListType = oParaStyle
                     End If
                 End If
@@ -463,15 +463,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf24.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf24.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf25.Focused Then
@@ -479,15 +479,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf25.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf25.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf26.Focused Then
@@ -495,15 +495,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf26.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf26.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf27.Focused Then
@@ -511,15 +511,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf27.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf27.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf28.Focused Then
@@ -527,15 +527,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf28.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf28.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf29.Focused Then
@@ -543,15 +543,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf29.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf29.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf30.Focused Then
@@ -559,15 +559,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf30.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf30.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf31.Focused Then
@@ -575,15 +575,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf31.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf31.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf32.Focused Then
@@ -591,15 +591,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf32.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf32.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf33.Focused Then
@@ -607,15 +607,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf33.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf33.SelectionListType = oParaStyle
                     End If
                 End If
@@ -626,15 +626,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf34.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf34.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf35.Focused Then
@@ -642,15 +642,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf35.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf35.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf36.Focused Then
@@ -658,15 +658,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf36.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf36.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf37.Focused Then
@@ -674,15 +674,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf37.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf37.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf38.Focused Then
@@ -690,15 +690,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf38.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf38.SelectionListType = oParaStyle
                     End If
                 End If
@@ -709,15 +709,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf39.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf39.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf40.Focused Then
@@ -725,15 +725,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf40.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf40.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf41.Focused Then
@@ -741,15 +741,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf41.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf41.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf42.Focused Then
@@ -757,15 +757,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf42.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf42.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf43.Focused Then
@@ -773,15 +773,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf43.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf43.SelectionListType = oParaStyle
                     End If
                 End If
@@ -792,15 +792,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf44.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf44.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf45.Focused Then
@@ -808,15 +808,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf45.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf45.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf46.Focused Then
@@ -824,15 +824,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf46.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf46.SelectionListType = oParaStyle
                     End If
                 ElseIf Me.Rtf47.Focused Then
@@ -840,15 +840,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf47.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf47.SelectionListType = oParaStyle
                     End If
                 End If
@@ -860,15 +860,15 @@ Partial Public Class mConcorrente
                         btnBulletedList.Checked = False
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_NO_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PARENS
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                         Me.Rtf48.SelectionListType = oParaStyle
                     Else
                         btnBulletedList.Checked = True
                         btnNumberedList.Checked = False
                         Dim oParaStyle As New ExtendedRichTextBox.ParaListStyle()
-                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.WW_BULLET_LIST
-                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.WW_PERIOD
+                        oParaStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                        oParaStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                         Me.Rtf48.SelectionListType = oParaStyle
                     End If
                 End If

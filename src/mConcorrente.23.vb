@@ -218,7 +218,7 @@ Partial Public Class mConcorrente
                         rulerDoc.RightIndent = CInt(rtfDoc.SelectionRightIndent / rulerDoc.DotsPerMillimeter)
                     End If
 
-                    ' Only Bullet checks the bulleted button, and only PercentBullet and Image
+                    ' Only Bullet checks the bulleted button, and only Numbered and Custom
                     ' check the numbered button. None and the four numbering types clear both.
                     ' There is no Case Else, so any other list type leaves both buttons as the
                     ' previous selection set them.
@@ -226,25 +226,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -341,25 +341,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -443,25 +443,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -544,25 +544,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -645,25 +645,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -749,25 +749,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -849,25 +849,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -954,25 +954,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -1054,25 +1054,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -1154,25 +1154,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -1255,25 +1255,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -1359,25 +1359,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -1459,25 +1459,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -1563,25 +1563,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -1663,25 +1663,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -1764,25 +1764,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -1867,25 +1867,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -1967,25 +1967,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -2067,25 +2067,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -2167,25 +2167,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -2268,25 +2268,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -2372,25 +2372,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -2472,25 +2472,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -2572,25 +2572,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -2676,25 +2676,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -2776,25 +2776,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -2876,25 +2876,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -2976,25 +2976,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -3076,25 +3076,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -3176,25 +3176,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -3276,25 +3276,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -3376,25 +3376,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -3476,25 +3476,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -3576,25 +3576,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -3679,25 +3679,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -3779,25 +3779,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -3879,25 +3879,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -3979,25 +3979,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -4079,25 +4079,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -4182,25 +4182,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -4282,25 +4282,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -4382,25 +4382,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -4482,25 +4482,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -4582,25 +4582,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -4685,25 +4685,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -4785,25 +4785,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -4885,25 +4885,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -4985,25 +4985,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select
@@ -5089,25 +5089,25 @@ Partial Public Class mConcorrente
                         Case ExtendedRichTextBox.ParaListStyle.ListType.None
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberParentheses
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.ArabicNumberPeriod
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.RomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.LoweredRomanNumber
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = False
                         Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                             btnNumberedList.Checked = False
                             btnBulletedList.Checked = True
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.PercentBullet
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
-                        Case ExtendedRichTextBox.ParaListStyle.ListType.Image
+                        Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                             btnNumberedList.Checked = True
                             btnBulletedList.Checked = False
                     End Select

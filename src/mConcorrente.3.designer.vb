@@ -124,7 +124,7 @@ Partial Class mConcorrente
         Me.Rtf12.SelectionLineSpacing = ParaLineSpacing29
         ParaListStyle29.BulletCharCode = CType(0, Short)
         ParaListStyle29.NumberingStart = CType(0, Short)
-        ParaListStyle29.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle29.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle29.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf12.SelectionListType = ParaListStyle29
         Me.Rtf12.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -156,7 +156,7 @@ Partial Class mConcorrente
         Me.Rtf11.SelectionLineSpacing = ParaLineSpacing30
         ParaListStyle30.BulletCharCode = CType(0, Short)
         ParaListStyle30.NumberingStart = CType(0, Short)
-        ParaListStyle30.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle30.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle30.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf11.SelectionListType = ParaListStyle30
         Me.Rtf11.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -225,7 +225,7 @@ Partial Class mConcorrente
         Me.Rtf15.SelectionLineSpacing = ParaLineSpacing31
         ParaListStyle31.BulletCharCode = CType(0, Short)
         ParaListStyle31.NumberingStart = CType(0, Short)
-        ParaListStyle31.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle31.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle31.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf15.SelectionListType = ParaListStyle31
         Me.Rtf15.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -257,7 +257,7 @@ Partial Class mConcorrente
         Me.Rtf14.SelectionLineSpacing = ParaLineSpacing32
         ParaListStyle32.BulletCharCode = CType(0, Short)
         ParaListStyle32.NumberingStart = CType(0, Short)
-        ParaListStyle32.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle32.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle32.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf14.SelectionListType = ParaListStyle32
         Me.Rtf14.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -289,7 +289,7 @@ Partial Class mConcorrente
         Me.Rtf13.SelectionLineSpacing = ParaLineSpacing34
         ParaListStyle34.BulletCharCode = CType(0, Short)
         ParaListStyle34.NumberingStart = CType(0, Short)
-        ParaListStyle34.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle34.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle34.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf13.SelectionListType = ParaListStyle34
         Me.Rtf13.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -373,7 +373,7 @@ Partial Class mConcorrente
         Me.Rtf20.SelectionLineSpacing = ParaLineSpacing35
         ParaListStyle35.BulletCharCode = CType(0, Short)
         ParaListStyle35.NumberingStart = CType(0, Short)
-        ParaListStyle35.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle35.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle35.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf20.SelectionListType = ParaListStyle35
         Me.Rtf20.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -405,7 +405,7 @@ Partial Class mConcorrente
         Me.Rtf19.SelectionLineSpacing = ParaLineSpacing36
         ParaListStyle36.BulletCharCode = CType(0, Short)
         ParaListStyle36.NumberingStart = CType(0, Short)
-        ParaListStyle36.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle36.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle36.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf19.SelectionListType = ParaListStyle36
         Me.Rtf19.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -437,7 +437,7 @@ Partial Class mConcorrente
         Me.Rtf18.SelectionLineSpacing = ParaLineSpacing37
         ParaListStyle37.BulletCharCode = CType(0, Short)
         ParaListStyle37.NumberingStart = CType(0, Short)
-        ParaListStyle37.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle37.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle37.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf18.SelectionListType = ParaListStyle37
         Me.Rtf18.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -469,7 +469,7 @@ Partial Class mConcorrente
         Me.Rtf17.SelectionLineSpacing = ParaLineSpacing38
         ParaListStyle38.BulletCharCode = CType(0, Short)
         ParaListStyle38.NumberingStart = CType(0, Short)
-        ParaListStyle38.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle38.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle38.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf17.SelectionListType = ParaListStyle38
         Me.Rtf17.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -499,7 +499,7 @@ Partial Class mConcorrente
         Me.Rtf16.SelectionLineSpacing = ParaLineSpacing39
         ParaListStyle39.BulletCharCode = CType(0, Short)
         ParaListStyle39.NumberingStart = CType(0, Short)
-        ParaListStyle39.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle39.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle39.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf16.SelectionListType = ParaListStyle39
         Me.Rtf16.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -598,7 +598,7 @@ Partial Class mConcorrente
         Me.Rtf23.SelectionLineSpacing = ParaLineSpacing40
         ParaListStyle40.BulletCharCode = CType(0, Short)
         ParaListStyle40.NumberingStart = CType(0, Short)
-        ParaListStyle40.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle40.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle40.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf23.SelectionListType = ParaListStyle40
         Me.Rtf23.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -630,7 +630,7 @@ Partial Class mConcorrente
         Me.Rtf22.SelectionLineSpacing = ParaLineSpacing41
         ParaListStyle41.BulletCharCode = CType(0, Short)
         ParaListStyle41.NumberingStart = CType(0, Short)
-        ParaListStyle41.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle41.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle41.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf22.SelectionListType = ParaListStyle41
         Me.Rtf22.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -662,7 +662,7 @@ Partial Class mConcorrente
         Me.Rtf21.SelectionLineSpacing = ParaLineSpacing42
         ParaListStyle42.BulletCharCode = CType(0, Short)
         ParaListStyle42.NumberingStart = CType(0, Short)
-        ParaListStyle42.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle42.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle42.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf21.SelectionListType = ParaListStyle42
         Me.Rtf21.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -751,7 +751,7 @@ Partial Class mConcorrente
         Me.Rtf33.SelectionLineSpacing = ParaLineSpacing43
         ParaListStyle43.BulletCharCode = CType(0, Short)
         ParaListStyle43.NumberingStart = CType(0, Short)
-        ParaListStyle43.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle43.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle43.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf33.SelectionListType = ParaListStyle43
         Me.Rtf33.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -781,7 +781,7 @@ Partial Class mConcorrente
         Me.Rtf27.SelectionLineSpacing = ParaLineSpacing44
         ParaListStyle44.BulletCharCode = CType(0, Short)
         ParaListStyle44.NumberingStart = CType(0, Short)
-        ParaListStyle44.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle44.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle44.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf27.SelectionListType = ParaListStyle44
         Me.Rtf27.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -811,7 +811,7 @@ Partial Class mConcorrente
         Me.Rtf25.SelectionLineSpacing = ParaLineSpacing45
         ParaListStyle45.BulletCharCode = CType(0, Short)
         ParaListStyle45.NumberingStart = CType(0, Short)
-        ParaListStyle45.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle45.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle45.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf25.SelectionListType = ParaListStyle45
         Me.Rtf25.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -843,7 +843,7 @@ Partial Class mConcorrente
         Me.Rtf29.SelectionLineSpacing = ParaLineSpacing46
         ParaListStyle46.BulletCharCode = CType(0, Short)
         ParaListStyle46.NumberingStart = CType(0, Short)
-        ParaListStyle46.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle46.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle46.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf29.SelectionListType = ParaListStyle46
         Me.Rtf29.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -873,7 +873,7 @@ Partial Class mConcorrente
         Me.Rtf28.SelectionLineSpacing = ParaLineSpacing47
         ParaListStyle47.BulletCharCode = CType(0, Short)
         ParaListStyle47.NumberingStart = CType(0, Short)
-        ParaListStyle47.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle47.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle47.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf28.SelectionListType = ParaListStyle47
         Me.Rtf28.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -903,7 +903,7 @@ Partial Class mConcorrente
         Me.Rtf26.SelectionLineSpacing = ParaLineSpacing48
         ParaListStyle48.BulletCharCode = CType(0, Short)
         ParaListStyle48.NumberingStart = CType(0, Short)
-        ParaListStyle48.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle48.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle48.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf26.SelectionListType = ParaListStyle48
         Me.Rtf26.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right
@@ -933,7 +933,7 @@ Partial Class mConcorrente
         Me.Rtf24.SelectionLineSpacing = ParaLineSpacing49
         ParaListStyle49.BulletCharCode = CType(0, Short)
         ParaListStyle49.NumberingStart = CType(0, Short)
-        ParaListStyle49.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Indent
+        ParaListStyle49.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         ParaListStyle49.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.Rtf24.SelectionListType = ParaListStyle49
         Me.Rtf24.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Right

@@ -23,7 +23,7 @@ Partial Class mConcorrente
         Rtf30.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle2 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle2.ExactSpacing = 0
-        ParaStyle2.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle2.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf30.SelectionLineSpacing = ParaStyle2
         Dim ParaStyle3 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle3.BulletCharCode = CType(0, Short)
@@ -54,7 +54,7 @@ Partial Class mConcorrente
         Rtf31.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle5 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle5.ExactSpacing = 0
-        ParaStyle5.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle5.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf31.SelectionLineSpacing = ParaStyle5
         Dim ParaStyle6 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle6.BulletCharCode = CType(0, Short)
@@ -85,7 +85,7 @@ Partial Class mConcorrente
         Rtf32.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle8 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle8.ExactSpacing = 0
-        ParaStyle8.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle8.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf32.SelectionLineSpacing = ParaStyle8
         Dim ParaStyle9 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle9.BulletCharCode = CType(0, Short)
@@ -178,7 +178,7 @@ Partial Class mConcorrente
         Rtf38.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle11 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle11.ExactSpacing = 0
-        ParaStyle11.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle11.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf38.SelectionLineSpacing = ParaStyle11
         Dim ParaStyle12 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle12.BulletCharCode = CType(0, Short)
@@ -209,7 +209,7 @@ Partial Class mConcorrente
         Rtf37.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle14 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle14.ExactSpacing = 0
-        ParaStyle14.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle14.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf37.SelectionLineSpacing = ParaStyle14
         Dim ParaStyle15 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle15.BulletCharCode = CType(0, Short)
@@ -241,7 +241,7 @@ Partial Class mConcorrente
         Rtf36.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle17 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle17.ExactSpacing = 0
-        ParaStyle17.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle17.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf36.SelectionLineSpacing = ParaStyle17
         Dim ParaStyle18 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle18.BulletCharCode = CType(0, Short)
@@ -271,7 +271,7 @@ Partial Class mConcorrente
         Rtf35.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle20 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle20.ExactSpacing = 0
-        ParaStyle20.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle20.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf35.SelectionLineSpacing = ParaStyle20
         Dim ParaStyle21 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle21.BulletCharCode = CType(0, Short)
@@ -301,7 +301,7 @@ Partial Class mConcorrente
         Rtf34.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle23 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle23.ExactSpacing = 0
-        ParaStyle23.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle23.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf34.SelectionLineSpacing = ParaStyle23
         Dim ParaStyle24 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle24.BulletCharCode = CType(0, Short)
@@ -388,7 +388,7 @@ Partial Class mConcorrente
         Rtf43.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle26 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle26.ExactSpacing = 0
-        ParaStyle26.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle26.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf43.SelectionLineSpacing = ParaStyle26
         Dim ParaStyle27 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle27.BulletCharCode = CType(0, Short)
@@ -419,7 +419,7 @@ Partial Class mConcorrente
         Rtf42.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle29 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle29.ExactSpacing = 0
-        ParaStyle29.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle29.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf42.SelectionLineSpacing = ParaStyle29
         Dim ParaStyle30 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle30.BulletCharCode = CType(0, Short)
@@ -451,7 +451,7 @@ Partial Class mConcorrente
         Rtf41.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle32 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle32.ExactSpacing = 0
-        ParaStyle32.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle32.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf41.SelectionLineSpacing = ParaStyle32
         Dim ParaStyle33 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle33.BulletCharCode = CType(0, Short)
@@ -481,7 +481,7 @@ Partial Class mConcorrente
         Rtf40.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle35 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle35.ExactSpacing = 0
-        ParaStyle35.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle35.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf40.SelectionLineSpacing = ParaStyle35
         Dim ParaStyle36 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle36.BulletCharCode = CType(0, Short)
@@ -511,7 +511,7 @@ Partial Class mConcorrente
         Rtf39.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle38 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle38.ExactSpacing = 0
-        ParaStyle38.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle38.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf39.SelectionLineSpacing = ParaStyle38
         Dim ParaStyle39 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle39.BulletCharCode = CType(0, Short)
@@ -601,7 +601,7 @@ Partial Class mConcorrente
         Rtf47.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle41 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle41.ExactSpacing = 0
-        ParaStyle41.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle41.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf47.SelectionLineSpacing = ParaStyle41
         Dim ParaStyle42 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle42.BulletCharCode = CType(0, Short)
@@ -632,7 +632,7 @@ Partial Class mConcorrente
         Rtf46.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle44 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle44.ExactSpacing = 0
-        ParaStyle44.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle44.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf46.SelectionLineSpacing = ParaStyle44
         Dim ParaStyle45 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle45.BulletCharCode = CType(0, Short)
@@ -664,7 +664,7 @@ Partial Class mConcorrente
         Rtf45.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle47 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle47.ExactSpacing = 0
-        ParaStyle47.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle47.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf45.SelectionLineSpacing = ParaStyle47
         Dim ParaStyle48 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle48.BulletCharCode = CType(0, Short)
@@ -694,7 +694,7 @@ Partial Class mConcorrente
         Rtf44.SelectionFont2 = New System.Drawing.Font("Consolas", 13.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle50 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle50.ExactSpacing = 0
-        ParaStyle50.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle50.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf44.SelectionLineSpacing = ParaStyle50
         Dim ParaStyle51 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle51.BulletCharCode = CType(0, Short)
@@ -766,7 +766,7 @@ Partial Class mConcorrente
         Rtf48.SelectionFont2 = New System.Drawing.Font("Consolas", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         Dim ParaStyle53 As caSharp.ExtendedRichTextBox.ParaLineSpacing = New caSharp.ExtendedRichTextBox.ParaLineSpacing()
         ParaStyle53.ExactSpacing = 0
-        ParaStyle53.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaStyle53.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Rtf48.SelectionLineSpacing = ParaStyle53
         Dim ParaStyle54 As caSharp.ExtendedRichTextBox.ParaListStyle = New caSharp.ExtendedRichTextBox.ParaListStyle()
         ParaStyle54.BulletCharCode = CType(0, Short)

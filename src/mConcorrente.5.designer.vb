@@ -138,7 +138,7 @@ Partial Class mConcorrente
         Me.rtfDoc.SelectionCharStyle = CharStyle1
         Me.rtfDoc.SelectionFont2 = New System.Drawing.Font("Consolas", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
         ParaLineSpacing1.ExactSpacing = 0
-        ParaLineSpacing1.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.SingleSpace
+        ParaLineSpacing1.SpacingStyle = caSharp.ExtendedRichTextBox.ParaLineSpacing.LineSpacingStyle.[Single]
         Me.rtfDoc.SelectionLineSpacing = ParaLineSpacing1
         ParaListStyle1.BulletCharCode = CType(0, Short)
         ParaListStyle1.NumberingStart = CType(0, Short)

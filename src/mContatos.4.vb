@@ -406,13 +406,13 @@ fim:
                 btnNumberedList.Checked = False
                 Dim acumulatedStyle As New ExtendedRichTextBox.ParaListStyle
                 acumulatedStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
-                acumulatedStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.MiddleDot
+                acumulatedStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
                 rtfDoc.SelectionListType = acumulatedStyle
             Else
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = True
                 Dim acumulatedStyle As New ExtendedRichTextBox.ParaListStyle
-                acumulatedStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Number
+                acumulatedStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                 acumulatedStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                 rtfDoc.SelectionListType = acumulatedStyle
             End If
@@ -437,7 +437,7 @@ fim:
                 btnNumberedList.Checked = False
                 Dim acumulatedStyle As New ExtendedRichTextBox.ParaListStyle
                 acumulatedStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
-                acumulatedStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.MiddleDot
+                acumulatedStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
                 rtfDoc.SelectionListType = acumulatedStyle
             End If
         Catch ex As Exception
@@ -692,18 +692,18 @@ fim:
                 rulerDoc.RightIndent = CInt(rtfDoc.SelectionRightIndent / rulerDoc.DotsPerMillimeter)
             End If
 
-            ' Only Bullet lights the bullet button, Number and MultiItem light the numbered
+            ' Only Bullet lights the bullet button, Numbered and Custom light the numbered
             ' button, and alpha and roman lists clear both.
             Select Case rtfDoc.SelectionListType.Type
                 Case ExtendedRichTextBox.ParaListStyle.ListType.None
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
 
-                Case ExtendedRichTextBox.ParaListStyle.ListType.UpperAlpha
+                Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
 
-                Case ExtendedRichTextBox.ParaListStyle.ListType.LowerAlpha
+                Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
 
@@ -719,11 +719,11 @@ fim:
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = True
 
-                Case ExtendedRichTextBox.ParaListStyle.ListType.Number
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                     btnNumberedList.Checked = True
                     btnBulletedList.Checked = False
 
-                Case ExtendedRichTextBox.ParaListStyle.ListType.MultiItem
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                     btnNumberedList.Checked = True
                     btnBulletedList.Checked = False
 

@@ -1441,7 +1441,7 @@ Partial Class mContatos
         ParaListStyle3.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
         ParaListStyle3.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.rtfDoc.SelectionListType = ParaListStyle3
-        Me.rtfDoc.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Normal
+        Me.rtfDoc.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.None
         Me.rtfDoc.SelectionSpaceAfter = 0
         Me.rtfDoc.SelectionSpaceBefore = 0
         Me.rtfDoc.Size = New System.Drawing.Size(603, 165)

@@ -350,7 +350,7 @@ Partial Public Class mDocs
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = True
                 Dim lstStyle As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbers
+                lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                 lstStyle.Style = 256
                 rtfDoc.SelectionListType = lstStyle
 
@@ -372,7 +372,7 @@ Partial Public Class mDocs
                 btnBulletedList.Checked = True
                 btnNumberedList.Checked = False
                 Dim lstStyle As New caSharp.ExtendedRichTextBox.ParaListStyle()
-                lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Bullets
+                lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                 lstStyle.Style = 512
                 rtfDoc.SelectionListType = lstStyle
             End If
@@ -416,7 +416,7 @@ Partial Public Class mDocs
     End Sub
 
     Private Sub estiloTacaPonto_Click(sender As Object, e As EventArgs) Handles estiloTacaPonto.Click
-        rtfDoc.SelectionUnderlineStyle = caSharp.ExtendedRichTextBox.UnderlineStyle.Dot
+        rtfDoc.SelectionUnderlineStyle = caSharp.ExtendedRichTextBox.UnderlineStyle.DashDotDot
     End Sub
 
     Private Sub estiloOnda_Click(sender As Object, e As EventArgs) Handles estiloOnda.Click

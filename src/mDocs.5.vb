@@ -120,31 +120,31 @@ Partial Public Class mDocs
                 rulerDoc.RightIndent = CInt(Me.rtfDoc.SelectionRightIndent / rulerDoc.DotsPerMillimeter)
             End If
 
-            ' Only Bullets, Numbered and Mixed light a button, and Mixed counts as numbered.
+            ' Only Bullet, Numbered and Custom light a button, and Custom counts as numbered.
             ' Lettered and cased-numbered lists leave both buttons off.
             Select Case rtfDoc.SelectionListType.Type
                 Case ExtendedRichTextBox.ParaListStyle.ListType.None
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.LetterLowerCase
+                Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.LetterUpperCase
+                Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.NumberedLowerCase
+                Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.NumberedUpperCase
+                Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.Bullets
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = True
                 Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                     Me.btnNumberedList.Checked = True
                     Me.btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.Mixed
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                     Me.btnNumberedList.Checked = True
                     Me.btnBulletedList.Checked = False
             End Select

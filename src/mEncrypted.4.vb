@@ -830,7 +830,7 @@ Partial Public Class mEncrypted
     Private Sub estiloTacaPonto_Click(sender As Object, e As EventArgs) _
                                 Handles estiloTacaPonto.Click
 
-        rtfDoc.SelectionUnderlineStyle = caSharp.ExtendedRichTextBox.UnderlineStyle.dot_Dashed
+        rtfDoc.SelectionUnderlineStyle = caSharp.ExtendedRichTextBox.UnderlineStyle.DashDotDot
     End Sub
 
     Private Sub estiloOnda_Click(sender As Object, e As EventArgs) _

@@ -56,23 +56,23 @@ Partial Public Class mEncrypted
     End Sub
     Private Sub btnNumberedList_Click(sender As Object, e As EventArgs) Handles btnNumberedList.Click
         Try
-            ' When already checked, both list buttons clear and the selection gets List_NONE
-            ' with style List_Symbol. Otherwise it gets List_Number with style List_Number.
+            ' When already checked, both list buttons clear and the selection gets None
+            ' with style NoNumber. Otherwise it gets Numbered with style Period.
             If btnNumberedList.Checked Then
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = False
                 Dim z As New caSharp.ExtendedRichTextBox.ParaListStyle
 
-                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_NONE
-                z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.List_Symbol
+                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
+                z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
                 rtfDoc.SelectionListType = z
             Else
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = True
                 Dim z As New caSharp.ExtendedRichTextBox.ParaListStyle
 
-                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_Number
-                z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.List_Number
+                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                 rtfDoc.SelectionListType = z
             End If
         Catch ex As Exception
@@ -80,22 +80,22 @@ Partial Public Class mEncrypted
     End Sub
     Private Sub btnBulletedList_Click(sender As Object, e As EventArgs) Handles btnBulletedList.Click
         Try
-            ' Clicking a checked bullet button sets the list type to List_NONE.
+            ' Clicking a checked bullet button sets the list type to None.
             If btnBulletedList.Checked Then
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = False
                 Dim z As New caSharp.ExtendedRichTextBox.ParaListStyle
 
-                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_NONE
-                z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.List_Number
+                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
+                z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                 rtfDoc.SelectionListType = z
             Else
                 btnBulletedList.Checked = True
                 btnNumberedList.Checked = False
                 Dim z As New caSharp.ExtendedRichTextBox.ParaListStyle
 
-                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_Bullet
-                z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.List_Symbol
+                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
                 rtfDoc.SelectionListType = z
 
             End If
@@ -244,27 +244,27 @@ Partial Public Class mEncrypted
                 rulerDoc.RightIndent = rtfDoc.SelectionRightIndent / rulerDoc.DotsPerMillimeter
             End If
 
-            ' Only bullet, number and Number_Cont lists check a button. Every other list type
+            ' Only bullet, numbered and custom lists check a button. Every other list type
             ' leaves both unchecked.
             Select Case rtfDoc.SelectionListType.Type
-                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_NONE
+                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_NoClass : btnNumberedList.Checked = False
+                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter : btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_Lower_Alpha : btnNumberedList.Checked = False
+                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter : btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_Upper_Alpha : btnNumberedList.Checked = False
+                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman : btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_Upper_Roman : btnNumberedList.Checked = False
+                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman : btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_Bullet
+                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = True
-                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.List_Number
+                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                     btnNumberedList.Checked = True
                     btnBulletedList.Checked = False
-                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Number_Cont
+                Case caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Custom
                     btnNumberedList.Checked = True
                     btnBulletedList.Checked = False
             End Select

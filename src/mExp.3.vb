@@ -662,7 +662,7 @@ Partial Public Class mExp
                 Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.Bulleted
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = True
                 Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered

@@ -13,10 +13,10 @@ Partial Public Class mExp
     End Try
   End Sub
   Private Sub estiloTacaPonto_Click(sender As Object, e As EventArgs) Handles estiloTacaPonto.Click
-    rtfDoc.SelectionUnderlineStyle = caSharp.ExtendedRichTextBox.UnderlineStyle.Dotted
+    rtfDoc.SelectionUnderlineStyle = caSharp.ExtendedRichTextBox.UnderlineStyle.DashDotDot
   End Sub
   Private Sub estiloOnda_Click(sender As Object, e As EventArgs) Handles estiloOnda.Click
-    rtfDoc.SelectionUnderlineStyle = caSharp.ExtendedRichTextBox.UnderlineStyle.Squiggle
+    rtfDoc.SelectionUnderlineStyle = caSharp.ExtendedRichTextBox.UnderlineStyle.Wave
   End Sub
   Private Sub cxCorTexto_Click(sender As Object, e As EventArgs) Handles cxCorTexto.Click
     Try
@@ -291,13 +291,13 @@ Partial Public Class mExp
         Me.btnNumberedList.Checked = False
         Dim listStyle As New caSharp.ExtendedRichTextBox.ParaListStyle
         listStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
-        listStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.ListIndentContinue
+        listStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         rtfDoc.SelectionListType = listStyle
       Else
         Me.btnBulletedList.Checked = False
         Me.btnNumberedList.Checked = True
         Dim listStyle As New caSharp.ExtendedRichTextBox.ParaListStyle
-        listStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbers
+        listStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
         listStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.RightParenthesis
         rtfDoc.SelectionListType = listStyle
       End If
@@ -319,8 +319,8 @@ Partial Public Class mExp
         Me.btnBulletedList.Checked = True
         Me.btnNumberedList.Checked = False
         Dim listStyle As New caSharp.ExtendedRichTextBox.ParaListStyle
-        listStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.BulletsContinue
-        listStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.ListIndentContinue
+        listStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+        listStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Simple
         rtfDoc.SelectionListType = listStyle
       End If
     Catch ex As Exception

@@ -106,11 +106,11 @@ Partial Public Class mIllustrated
     End Sub
 
     Private Sub estiloTacaPonto_Click(ByVal sender As Object, ByVal e As EventArgs) Handles estiloTacaPonto.Click
-        Me.rtfDoc.SelectionUnderlineStyle = UnderlineStyle.USDash
+        Me.rtfDoc.SelectionUnderlineStyle = UnderlineStyle.DashDotDot
     End Sub
 
     Private Sub estiloOnda_Click(ByVal sender As Object, ByVal e As EventArgs) Handles estiloOnda.Click
-        Me.rtfDoc.SelectionUnderlineStyle = UnderlineStyle.USZigZag
+        Me.rtfDoc.SelectionUnderlineStyle = UnderlineStyle.Wave
     End Sub
 
     Private Sub cxCorTexto_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cxCorTexto.Click
@@ -226,11 +226,11 @@ Partial Public Class mIllustrated
     End Sub
 
     ''' <summary>
-    ''' LeftTab is the value used for left alignment; the four alignment buttons stay mutually
+    ''' Left is the value used for left alignment; the four alignment buttons stay mutually
     ''' exclusive.
     ''' </summary>
     Private Sub bAlignLeft_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bAlignLeft.Click
-        Me.rtfDoc.SelectionAlignment = caSharp.ExtendedRichTextBox.RichTextAlign.LeftTab
+        Me.rtfDoc.SelectionAlignment = caSharp.ExtendedRichTextBox.RichTextAlign.Left
         Me.bAlignLeft.Checked = True
         Me.bAlignRight.Checked = False
         Me.bAlignCenter.Checked = False
@@ -270,15 +270,15 @@ Partial Public Class mIllustrated
                 Me.btnBulletedList.Checked = False
                 Me.btnNumberedList.Checked = False
                 Dim oList As New caSharp.ExtendedRichTextBox.ParaListStyle
-                oList.Type = ParaListStyle.ListType.Unnumbered
-                oList.Style = (ParaListStyle.ListStyle.LS_RightAligned Or ParaListStyle.ListStyle.LS_TabNumber)
+                oList.Type = ParaListStyle.ListType.None
+                oList.Style = (ParaListStyle.ListStyle.RightAligned Or ParaListStyle.ListStyle.TabNumber)
                 Me.rtfDoc.SelectionListType = oList
             Else
                 Me.btnBulletedList.Checked = False
                 Me.btnNumberedList.Checked = True
                 Dim oList As New caSharp.ExtendedRichTextBox.ParaListStyle
-                oList.Type = ParaListStyle.ListType.Outline_DecimalPeriods
-                oList.Style = (ParaListStyle.ListStyle.LS_LeftAligned)
+                oList.Type = ParaListStyle.ListType.Numbered
+                oList.Style = (ParaListStyle.ListStyle.None)
                 Me.rtfDoc.SelectionListType = oList
             End If
         Catch ex As Exception
@@ -287,21 +287,21 @@ Partial Public Class mIllustrated
 
     Private Sub btnBulletedList_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnBulletedList.Click
         Try
-            ' Switching off uses the Unnumbered type, which SelectionChanged shows as no list.
+            ' Switching off uses the None type, which SelectionChanged shows as no list.
             If Me.btnBulletedList.Checked Then
                 Me.btnBulletedList.Checked = False
                 Me.btnNumberedList.Checked = False
                 Dim oList As New caSharp.ExtendedRichTextBox.ParaListStyle
-                oList.Type = ParaListStyle.ListType.Unnumbered
-                oList.Style = ParaListStyle.ListStyle.LS_LeftAligned
+                oList.Type = ParaListStyle.ListType.None
+                oList.Style = ParaListStyle.ListStyle.None
                 Me.rtfDoc.SelectionListType = oList
             Else
                 Me.btnBulletedList.Checked = True
                 Me.btnNumberedList.Checked = False
                 Dim oList As New caSharp.ExtendedRichTextBox.ParaListStyle
                 oList.Type = ParaListStyle.ListType.Bullet
-                oList.Style = (ParaListStyle.ListStyle.LS_RightAligned Or
-                             ParaListStyle.ListStyle.LS_TabNumber)
+                oList.Style = (ParaListStyle.ListStyle.RightAligned Or
+                             ParaListStyle.ListStyle.TabNumber)
                 Me.rtfDoc.SelectionListType = oList
             End If
         Catch ex As Exception
@@ -352,7 +352,7 @@ Partial Public Class mIllustrated
         ' Any exception skips the remaining steps, so some buttons can keep their previous state.
         Try
             'setup paragraph formatting buttons
-            If rtfDoc.SelectionAlignment = RichTextAlign.LeftTab Then
+            If rtfDoc.SelectionAlignment = RichTextAlign.Left Then
                 Me.bAlignLeft.Checked = True
                 Me.bAlignCenter.Checked = False
                 Me.bAlignRight.Checked = False
@@ -453,28 +453,28 @@ Partial Public Class mIllustrated
 
             'setup numbered bullet list formatting buttons
             Select Case rtfDoc.SelectionListType.Type
-                Case Is = ParaListStyle.ListType.Unnumbered 'rtfNone
+                Case Is = ParaListStyle.ListType.None 'rtfNone
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = False
-                Case Is = ParaListStyle.ListType.Shading
+                Case Is = ParaListStyle.ListType.LowerLetter
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = False
-                Case Is = ParaListStyle.ListType.Bullet2
+                Case Is = ParaListStyle.ListType.UpperLetter
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = False
-                Case Is = ParaListStyle.ListType.Unnumbered2
+                Case Is = ParaListStyle.ListType.LowerRoman
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = False
-                Case Is = ParaListStyle.ListType.Unnumbered3
+                Case Is = ParaListStyle.ListType.UpperRoman
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = False
                 Case Is = ParaListStyle.ListType.Bullet 'bullets
                     Me.btnNumberedList.Checked = False
                     Me.btnBulletedList.Checked = True
-                Case Is = ParaListStyle.ListType.Outline_DecimalPeriods 'numbers
+                Case Is = ParaListStyle.ListType.Numbered 'numbers
                     Me.btnNumberedList.Checked = True
                     Me.btnBulletedList.Checked = False
-                Case Is = ParaListStyle.ListType.Outline_InheritNumber_DecimalPeriods 'mix with last
+                Case Is = ParaListStyle.ListType.Custom 'mix with last
                     Me.btnNumberedList.Checked = True
                     Me.btnBulletedList.Checked = False
             End Select

@@ -1114,7 +1114,7 @@ Partial Class mIllustrated
         ParaListStyle1.Style = CType(0, caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle)
         ParaListStyle1.Type = CType(0, caSharp.ExtendedRichTextBox.ParaListStyle.ListType)
         Me.rtfDoc.SelectionListType = ParaListStyle1
-        Me.rtfDoc.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.LeftOffset
+        Me.rtfDoc.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Indent
         Me.rtfDoc.SelectionSpaceAfter = 0
         Me.rtfDoc.SelectionSpaceBefore = 0
         Me.rtfDoc.Size = New System.Drawing.Size(593, 173)

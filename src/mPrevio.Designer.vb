@@ -802,7 +802,7 @@ Partial Class mPrevio
         ParaListStyle4.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.None
         ParaListStyle4.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
         Me.rtfDoc.SelectionListType = ParaListStyle4
-        Me.rtfDoc.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Paragraph
+        Me.rtfDoc.SelectionOffsetType = caSharp.ExtendedRichTextBox.OffsetType.Indent
         Me.rtfDoc.SelectionSpaceAfter = 0
         Me.rtfDoc.SelectionSpaceBefore = 0
         Me.rtfDoc.Size = New System.Drawing.Size(650, 251)

@@ -215,8 +215,8 @@ Public Class mPrevio
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = True
                 Dim lst As New caSharp.ExtendedRichTextBox.ParaListStyle
-                lst.Type = ExtendedRichTextBox.ParaListStyle.ListType.Numbers
-                lst.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Comma
+                lst.Type = ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                lst.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                 rtfDoc.SelectionListType = lst
             End If
         Catch ex As Exception
@@ -229,13 +229,13 @@ Public Class mPrevio
                 btnNumberedList.Checked = False
                 Dim lst As New caSharp.ExtendedRichTextBox.ParaListStyle
                 lst.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
-                lst.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Comma
+                lst.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                 rtfDoc.SelectionListType = lst
             Else
                 btnBulletedList.Checked = True
                 btnNumberedList.Checked = False
                 Dim lst2 As New caSharp.ExtendedRichTextBox.ParaListStyle
-                lst2.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullets
+                lst2.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                 lst2.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                 rtfDoc.SelectionListType = lst2
             End If
@@ -338,31 +338,31 @@ Public Class mPrevio
                 rulerDoc.LeftHangingIndent = CInt(rtfDoc.SelectionHangingIndent / rulerDoc.DotsPerMillimeter) + rulerDoc.LeftIndent
                 rulerDoc.RightIndent = (rtfDoc.SelectionRightIndent / rulerDoc.DotsPerMillimeter)
             End If
-            ' Only Bullets and Numbers/FutureUse2 map to a toolbar toggle. Letter and Roman lists
+            ' Only Bullet and Numbered/Custom map to a toolbar toggle. Letter and Roman lists
             ' clear both buttons.
             Select Case rtfDoc.SelectionListType.Type
                 Case ExtendedRichTextBox.ParaListStyle.ListType.None
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.AlphabetsSmall
+                Case ExtendedRichTextBox.ParaListStyle.ListType.LowerLetter
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.Alphabets
+                Case ExtendedRichTextBox.ParaListStyle.ListType.UpperLetter
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.RomanLowercase
+                Case ExtendedRichTextBox.ParaListStyle.ListType.LowerRoman
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.RomanUppercase
+                Case ExtendedRichTextBox.ParaListStyle.ListType.UpperRoman
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.Bullets
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                     btnNumberedList.Checked = False
                     btnBulletedList.Checked = True
-                Case ExtendedRichTextBox.ParaListStyle.ListType.Numbers
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                     btnNumberedList.Checked = True
                     btnBulletedList.Checked = False
-                Case ExtendedRichTextBox.ParaListStyle.ListType.FutureUse2
+                Case ExtendedRichTextBox.ParaListStyle.ListType.Custom
                     btnNumberedList.Checked = True
                     btnBulletedList.Checked = False
             End Select
@@ -448,7 +448,7 @@ Public Class mPrevio
         End Try
     End Sub
     Private Sub estiloTacaPonto_Click(sender As Object, e As EventArgs) Handles estiloTacaPonto.Click
-        rtfDoc.SelectionUnderlineStyle = caSharp.ExtendedRichTextBox.UnderlineStyle.DashDotDotted
+        rtfDoc.SelectionUnderlineStyle = caSharp.ExtendedRichTextBox.UnderlineStyle.DashDotDot
     End Sub
     Private Sub estiloOnda_Click(sender As Object, e As EventArgs) Handles estiloOnda.Click
         rtfDoc.SelectionUnderlineStyle = caSharp.ExtendedRichTextBox.UnderlineStyle.Wave

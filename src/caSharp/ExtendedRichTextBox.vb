@@ -16,124 +16,33 @@ Namespace Global.caSharp
 
         Public Class ParaListStyle
             ''' <summary>
-            ''' Numbering kind. The modules name the same kind differently, so one value carries
-            ''' several names: 0 none, 1 bullet, 2 and 7 numbered, 3 to 6 letters and Roman numbers.
+            ''' Numbering kind: 0 none, 1 bullet, 2 and 7 numbered, 3 to 6 letters and Roman numbers.
             ''' </summary>
             Public Enum ListType
                 None = 0
-                List_NONE = 0
-                Unnumbered = 0
-                CursiveBullet = 0
-                WW_NO_LIST = 0
-                BULLET_Like_word = 0
-                Disc = 0
-                ListTypeNone = 0
-                CRM_DefListType = 0
-                ltBullets = 0
-                _Bullet = 0
-                wdListNumberList = 0
-                Bullets = 1
                 Bullet = 1
-                Bulleted = 1
-                BulletList = 1
-                List_Bullet = 1
-                BULLET_Normal = 1
-                Diamond = 1
-                WW_BULLET_LIST = 1
-                BulletsContinue = 1
-                Numbers = 2
                 Numbered = 2
-                Number = 2
-                NumberedList = 2
-                List_Number = 2
-                Outline_DecimalPeriods = 2
-                None_Period = 2
-                PercentBullet = 2
-                DECIMAL_Arabic_W_DOT = 2
-                AlphabetsSmall = 3
-                LetterLowerCase = 3
-                LowerAlpha = 3
                 LowerLetter = 3
-                Circle = 3
-                CursivePeriods = 3
-                ArabicNumberParentheses = 3
-                ArabicNumbersParentesis = 3
-                OutlineNumbered = 3
-                List_NoClass = 3
-                Shading = 3
-                Alphabets = 4
-                LetterUpperCase = 4
-                UpperAlpha = 4
                 UpperLetter = 4
-                [Decimal] = 4
-                ArabicNumberPeriod = 4
-                ArabicNumbersSimple = 4
-                OutlineBulleted = 4
-                List_Lower_Alpha = 4
-                Bullet2 = 4
-                RomanLowercase = 5
-                NumberedLowerCase = 5
                 LowerRoman = 5
-                RomanNumber = 5
-                ArabicNumbersPeriods = 5
-                OutlineSpelled = 5
-                List_Upper_Alpha = 5
-                Unnumbered2 = 5
-                RomanUppercase = 6
-                NumberedUpperCase = 6
                 UpperRoman = 6
-                LoweredRomanNumber = 6
-                OutlineOutlined = 6
-                List_Upper_Roman = 6
-                Unnumbered3 = 6
-                FutureUse2 = 7
-                Mixed = 7
-                MultiItem = 7
                 Custom = 7
-                Label = 7
-                Image = 7
-                LetterList = 7
-                Decimal_Period = 7
-                Number_Cont = 7
-                Outline_InheritNumber_DecimalPeriods = 7
             End Enum
 
             ''' <summary>
             ''' Punctuation around the number: 0 "1)", &amp;H100 "(1)", &amp;H200 "1.", &amp;H300 "1",
-            ''' &amp;H400 no number; LS_RightAligned and LS_TabNumber are flags added to it.
+            ''' &amp;H400 no number; RightAligned and TabNumber are flags added to it.
             ''' </summary>
             <System.Flags()>
             Public Enum ListStyle
                 None = 0
-                ListStyleNone = 0
                 RightParenthesis = 0
-                BulletedRightParen2 = 0
-                LS_LeftAligned = 0
-                NumberAndParenthesis = 0
                 ParentheticalDecimal = &H100
-                BulletedLeftParen2 = &H100
-                WW_PARENS = &H100
                 Period = &H200
-                WW_PERIOD = &H200
-                Decimal1 = &H200
-                wdListNumberDot = &H200
-                List_Number = &H200
-                Numbered = &H200
-                SEQ_Number_CONTINUES = &H200
-                Comma = &H200
                 Simple = &H300
-                Indent = &H300
-                HangingIndent = &H300
-                ListIndentContinue = &H300
-                lsUppercaseLetter = &H300
-                Bullet = &H400
-                MiddleDot = &H400
-                LINEBREAK = &H400
-                List_Symbol = &H400
-                ff_Bullet = &H400
-                LS_RightAligned = &H1
-                RightAlign_Or_PREV_Number = &H1
-                LS_TabNumber = &H2
+                NoNumber = &H400
+                RightAligned = &H1
+                TabNumber = &H2
             End Enum
 
             Public [Type] As ListType
@@ -145,14 +54,9 @@ Namespace Global.caSharp
         Public Class ParaLineSpacing
             Public Enum LineSpacingStyle
                 [Single] = 0
-                SingleSpace = 0
-                LineSpacingSingle = 0
-                lsSingle = 0
-                wdLineSpaceSingle = 0
-                _Auto = 0
-                LineSpace1_5 = 1
+                OneAndHalf = 1
                 [Double] = 2
-                CRM_LineSpacingStyle_AtLeast = 3
+                AtLeast = 3
                 Exact = 4
                 Percentage = 5
                 Space17 = 6
@@ -164,53 +68,39 @@ Namespace Global.caSharp
         End Class
 
         Public Enum OffsetType
+
             None = 0
-            Normal = 0
-            _Body_Text = 0
-            LeftOffset = 1
+
             Indent = 1
-            Paragraph = 1
-            Margin = 1
+
             Center = 2
-            Cm005 = 3
-            CRM_OffsetType_Absolute = 3
-            twips = 3
-            wdOffsetPosition = 3
+
+            Absolute = 3
+
             Right = 4
-            [End] = 4
-            OffsetTypeBoth = 5
-            otSuper = 6
+
+            Both = 5
+
+            Superscript = 6
         End Enum
 
         Public Enum RichTextAlign
+
             Left = 1
-            LeftTextAlign = 1
-            LeftTab = 1
+
             Right = 2
-            RightTextAlign = 2
+
             Center = 3
-            CenterTextAlign = 3
+
             Justify = 4
-            JustifyTextAlign = 4
         End Enum
 
         ''' <summary>
         ''' Underline kinds of the style menu: 7 dash-dot-dot, 8 wave.
         ''' </summary>
         Public Enum UnderlineStyle
-            DashDotDotted = 7
-            Dot = 7
-            dot_Dashed = 7
-            Dotted = 7
-            DashDot = 7
             DashDotDot = 7
-            SemiHeavy = 7
-            USDash = 7
-            AdvancedUnderline = 7
             Wave = 8
-            Squiggle = 8
-            USZigZag = 8
-            Shipped = 8
         End Enum
 
         ''' <summary>
@@ -252,7 +142,7 @@ Namespace Global.caSharp
         Private paraFormats As New Dictionary(Of Integer, ParaFormat)
         Private paraCount As Integer = 1
         Private selLink As Boolean = False
-        Private selUnderlineStyle As UnderlineStyle = UnderlineStyle.DashDotDotted
+        Private selUnderlineStyle As UnderlineStyle = UnderlineStyle.DashDotDot
 
         ''' <summary>
         ''' Nothing is taken as an empty document.
@@ -721,12 +611,12 @@ Namespace Global.caSharp
                 Dim m As System.Text.RegularExpressions.Match = listPrefix.Match(t.Substring(p))
                 If Not m.Success Then Return ls
                 If m.Value(0) = BulletChar Then
-                    ls.Type = ParaListStyle.ListType.Bullets
-                    ls.Style = ParaListStyle.ListStyle.Bullet
+                    ls.Type = ParaListStyle.ListType.Bullet
+                    ls.Style = ParaListStyle.ListStyle.NoNumber
                     ls.BulletCharCode = CShort(AscW(BulletChar))
                     Return ls
                 End If
-                ls.Type = ParaListStyle.ListType.Numbers
+                ls.Type = ParaListStyle.ListType.Numbered
                 If m.Groups(2).Success Then
                     ls.Style = ParaListStyle.ListStyle.ParentheticalDecimal
                     ls.NumberingStart = CShort(Math.Min(CInt(m.Groups(2).Value), Short.MaxValue))
@@ -754,7 +644,7 @@ Namespace Global.caSharp
                     Select Case value.Type
                         Case ParaListStyle.ListType.None
                             marks.Add("")
-                        Case ParaListStyle.ListType.Bullets
+                        Case ParaListStyle.ListType.Bullet
                             marks.Add(BulletChar & vbTab)
                         Case Else
                             Select Case value.Style And CType(&HF00, ParaListStyle.ListStyle)
