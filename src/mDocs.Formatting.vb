@@ -343,7 +343,7 @@ Partial Public Class mDocs
                 btnNumberedList.Checked = False
                 Dim lstStyle As New caSharp.ExtendedRichTextBox.ParaListStyle()
                 lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
-                lstStyle.Style = 512
+                lstStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                 rtfDoc.SelectionListType = lstStyle
 
             Else
@@ -351,7 +351,7 @@ Partial Public Class mDocs
                 btnNumberedList.Checked = True
                 Dim lstStyle As New caSharp.ExtendedRichTextBox.ParaListStyle()
                 lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                lstStyle.Style = 256
+                lstStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                 rtfDoc.SelectionListType = lstStyle
 
             End If
@@ -366,14 +366,14 @@ Partial Public Class mDocs
                 btnNumberedList.Checked = False
                 Dim lstStyle As New caSharp.ExtendedRichTextBox.ParaListStyle()
                 lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
-                lstStyle.Style = 256
+                lstStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
                 rtfDoc.SelectionListType = lstStyle
             Else
                 btnBulletedList.Checked = True
                 btnNumberedList.Checked = False
                 Dim lstStyle As New caSharp.ExtendedRichTextBox.ParaListStyle()
                 lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Bullet
-                lstStyle.Style = 512
+                lstStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
                 rtfDoc.SelectionListType = lstStyle
             End If
         Catch ex As Exception
