@@ -57,7 +57,7 @@ Partial Public Class mAbr
 
     ''' <summary>
     ''' Loads the first page of titles, notes 1 to 50, each shown as "n:: title" with n the 1-based
-    ''' note number. yStopCBOs stays True while the list is rebuilt, so cboTips_SelectedIndexChanged
+    ''' note number. yStopCBOs stays True while the list is rebuilt, so cboTits_SelectedIndexChanged
     ''' ignores the selection changes this causes.
     ''' </summary>
     Private Sub cboFirstListTips()
@@ -103,7 +103,7 @@ Partial Public Class mAbr
         yStopCBOs = False
     End Sub
 
-    Private Sub cboTips_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTits.SelectedIndexChanged
+    Private Sub cboTits_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTits.SelectedIndexChanged
         ' Both flags stop re-entry: stopCmd while another command runs, yStopCBOs while the list
         ' is being filled or reselected by code.
         If stopCmd Then Exit Sub

@@ -76,7 +76,7 @@ Partial Public Class mColecoes
         yStopCBOs = False
     End Sub
 
-    Private Sub cboTips_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboTits.SelectedIndexChanged
+    Private Sub cboTits_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboTits.SelectedIndexChanged
 
         If stopCmd = True Then Exit Sub
         ' yStopCBOs is set while the list is refilled or set in code, so those changes do not

@@ -70,7 +70,7 @@ Partial Public Class mExp
   End Sub
   Private Sub cboFirstListTips()
     ' yStopCBOs stays raised while the list is rebuilt, so clearing and selecting do not run
-    ' cboTips_SelectedIndexChanged.
+    ' cboTits_SelectedIndexChanged.
     yStopCBOs = True
     cboTits.Items.Clear()
     totalTipsVisiveis = 50
@@ -111,7 +111,7 @@ Partial Public Class mExp
 
     yStopCBOs = False
   End Sub
-  Private Sub cboTips_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboTits.SelectedIndexChanged
+  Private Sub cboTits_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboTits.SelectedIndexChanged
     If stopCmd Then Exit Sub
     If yStopCBOs Then Exit Sub
 
