@@ -142,7 +142,7 @@ Partial Public Class mColecoes
         selected_Index = cboTemaColecao.SelectedIndex
         cboTemaColecao.Items.Clear()
         For idxJ = 1 To clone_TotalTemas
-            udt.sTit = CType(doAce,_cbAce).getTit_Colecoes(clone_HdlTemas, idxJ)
+            udt.sTit = doAce.getTit_Colecoes(clone_HdlTemas, idxJ)
             cboTemaColecao.Items.Add(udt.sTit)
         Next idxJ
         ' If the list shrank, the selection is clamped to the last item. Example: old index 5 with
@@ -155,7 +155,7 @@ Partial Public Class mColecoes
         selected_Index = cboEstado.SelectedIndex
         cboEstado.Items.Clear()
         For idxJ = 1 To clone_TotalEstados
-            udt.sTit = CType(doAce,_cbAce).getTit_Colecoes(clone_HdlSituacoes, idxJ)
+            udt.sTit = doAce.getTit_Colecoes(clone_HdlSituacoes, idxJ)
             cboEstado.Items.Add(udt.sTit)
         Next idxJ
         If selected_Index >= clone_TotalEstados Then selected_Index = clone_TotalEstados - 1
@@ -169,7 +169,7 @@ Partial Public Class mColecoes
         selected_Index = cboPais.SelectedIndex
         cboPais.Items.Clear()
         For idxJ = 1 To udtAce.totalPaises
-            udt.sTit = CType(doAce,_cbAce).getTit_Colecoes(udtAce.hdlPaises, idxJ)
+            udt.sTit = doAce.getTit_Colecoes(udtAce.hdlPaises, idxJ)
             cboPais.Items.Add(udt.sTit)
         Next idxJ
         cboPais.SelectedIndex = selected_Index
@@ -179,7 +179,7 @@ Partial Public Class mColecoes
         selected_Index = cboSitio.SelectedIndex
         cboSitio.Items.Clear()
         For idxJ = 1 To udtAce.totalSitios
-            udt.sTit = CType(doAce,_cbAce).getTit_Colecoes(udtAce.hdlSitios, idxJ)
+            udt.sTit = doAce.getTit_Colecoes(udtAce.hdlSitios, idxJ)
             cboSitio.Items.Add(udt.sTit)
         Next idxJ
         cboSitio.SelectedIndex = selected_Index
@@ -189,7 +189,7 @@ Partial Public Class mColecoes
         selected_Index = cboEstante.SelectedIndex
         cboEstante.Items.Clear()
         For idxJ = 1 To udtAce.totalEstantes
-            udt.sTit = CType(doAce,_cbAce).getTit_Colecoes(udtAce.hdlEstantes, idxJ)
+            udt.sTit = doAce.getTit_Colecoes(udtAce.hdlEstantes, idxJ)
             cboEstante.Items.Add(udt.sTit)
         Next idxJ
         cboEstante.SelectedIndex = selected_Index
@@ -199,7 +199,7 @@ Partial Public Class mColecoes
         selected_Index = cboPrateleira.SelectedIndex
         cboPrateleira.Items.Clear()
         For idxJ = 1 To udtAce.totalPrateleiras
-            udt.sTit = CType(doAce,_cbAce).getTit_Colecoes(udtAce.hdlPrateleiras, idxJ)
+            udt.sTit = doAce.getTit_Colecoes(udtAce.hdlPrateleiras, idxJ)
             cboPrateleira.Items.Add(udt.sTit)
         Next idxJ
         cboPrateleira.SelectedIndex = selected_Index
@@ -212,7 +212,7 @@ Partial Public Class mColecoes
         selected_Index = cboColuna.SelectedIndex
         cboColuna.Items.Clear()
         For idxJ = 1 To udtAce.totalColunas
-            udt.sTit = CType(doAce,_cbAce).getTit_Colecoes(udtAce.hdlColunas, idxJ)
+            udt.sTit = doAce.getTit_Colecoes(udtAce.hdlColunas, idxJ)
             cboColuna.Items.Add(udt.sTit)
         Next idxJ
         cboColuna.SelectedIndex = selected_Index
@@ -271,7 +271,7 @@ Partial Public Class mColecoes
         stopCmd = True
         chkChgs()
         Cursor.Current = Cursors.WaitCursor
-        CType(doAce,_cbAce).sortTits(clone_HdlTit, clone_TotalTits, selAcervo, stopCmd)
+        doAce.sortTits(clone_HdlTit, clone_TotalTits, selAcervo, stopCmd)
         Cursor.Current = Cursors.Default
         getTip()
         cboFirstListTips()
@@ -288,7 +288,7 @@ Partial Public Class mColecoes
         stopCmd = True
         chkChgs()
         Cursor.Current = Cursors.WaitCursor
-        CType(doAce,_cbAce).defragTotalTits(clone_Path, clone_HdlTit, clone_HdlRtf, clone_TotalTits, selAcervo, stopCmd)
+        doAce.defragTotalTits(clone_Path, clone_HdlTit, clone_HdlRtf, clone_TotalTits, selAcervo, stopCmd)
         Cursor.Current = Cursors.Default
         getTip()
     End Sub
@@ -314,7 +314,7 @@ Partial Public Class mColecoes
                 ' The search receives the form's current field values, not the stored ones, so
                 ' chkChgs runs first. For text fields posFind is treated as a 1-based position,
                 ' hence the "- 1" in the selections below.
-                posFind = CType(doAce,_cbAce).searchFirstPos(udt.strSearch, yForward, clone_BytesRtf, clone_HdlTit, clone_HdlRtf, selAcervo, clone_AtualTit, txTitulo.Text, txtAutor.Text, txtEditor.Text, rtfDoc.Rtf, udt.intNumUni, udt.dblPrecoUni, udt.dblTotalCustoUni, numTemaCol, numSituacao, numPais, numSitio, numEstante, numPrateleira, numColuna, chkCarimbo.Checked, udt.dblPrecoFacial, udt.dblPrecoNaPraca, txtDataAqui.Value, txtDataTema.Value, My.Forms.mMDIParent.dataRec.Text, indexSch, clone_TotalTits, udt.sgl_Iva, txtCustosTotaisColecao.Text, qtdTotalCol, clone_hdlTot, txtId.Text, stopCmd)
+                posFind = doAce.searchFirstPos(udt.strSearch, yForward, clone_BytesRtf, clone_HdlTit, clone_HdlRtf, selAcervo, clone_AtualTit, txTitulo.Text, txtAutor.Text, txtEditor.Text, rtfDoc.Rtf, udt.intNumUni, udt.dblPrecoUni, udt.dblTotalCustoUni, numTemaCol, numSituacao, numPais, numSitio, numEstante, numPrateleira, numColuna, chkCarimbo.Checked, udt.dblPrecoFacial, udt.dblPrecoNaPraca, txtDataAqui.Value, txtDataTema.Value, My.Forms.mMDIParent.dataRec.Text, indexSch, clone_TotalTits, udt.sgl_Iva, txtCustosTotaisColecao.Text, qtdTotalCol, clone_hdlTot, txtId.Text, stopCmd)
                 Cursor.Current = Cursors.Default
                 If posFind >= 0 Then
                     numPic = clone_AtualTit : getTip()

@@ -18,7 +18,7 @@ Partial Public Class mDocs
         ' Pending edits are handled before the records are reordered.
         chkChgs()
         Cursor.Current = Cursors.WaitCursor
-        CType(doDoc, _cDocs).sortTips(udtDoc.hdlTip, udtDoc.totTips, stopCmd)
+        doDoc.sortTips(udtDoc.hdlTip, udtDoc.totTips, stopCmd)
         Cursor.Current = Cursors.Default
         ' The current record and both lists are reloaded because the sort changes their order.
         getTip()
@@ -31,7 +31,7 @@ Partial Public Class mDocs
         stopCmd = True
         chkChgs()
         Cursor.Current = Cursors.WaitCursor
-        CType(doDoc, _cDocs).sortTits(udtDoc.hdlTit, udtDoc.totalTitsInTip, udtDoc.firstTit, stopCmd)
+        doDoc.sortTits(udtDoc.hdlTit, udtDoc.totalTitsInTip, udtDoc.firstTit, stopCmd)
         Cursor.Current = Cursors.Default
         getTit()
         cboFirstListTips()
@@ -77,7 +77,7 @@ Partial Public Class mDocs
         End If
         chkChgs()
         UseWaitCursor = True
-        CType(doDoc, _cDocs).totalTipsDefrag(udtDoc.path, udtDoc.hdlTip, udtDoc.hdlTit, udtDoc.hdlRtf, udtDoc.totTips, udtDoc.totTits, ynRemoverRec, stopCmd)
+        doDoc.totalTipsDefrag(udtDoc.path, udtDoc.hdlTip, udtDoc.hdlTit, udtDoc.hdlRtf, udtDoc.totTips, udtDoc.totTits, ynRemoverRec, stopCmd)
         UseWaitCursor = False
         ' posFind holds the title count from before the defrag, set in yesRemoveRec. If records
         ' were removed, the count shrank, so the current type is clamped and the lists are
@@ -494,7 +494,7 @@ Partial Public Class mDocs
             ' Reused as a scratch folder. doExportar writes the current type's records under
             ' pathApl\DataBase\, that folder is zipped, and then it is deleted.
             .cboTit = pathApl & "DataBase\"
-            CType(doDoc, _cDocs).doExportar(.cboTit, udtDoc.hdlTip, udtDoc.hdlTit, udtDoc.hdlRtf, udtDoc.atualTip)
+            doDoc.doExportar(.cboTit, udtDoc.hdlTip, udtDoc.hdlTit, udtDoc.hdlRtf, udtDoc.atualTip)
             Cursor.Current = Cursors.Default
             ' Example: 5 titles in type 3 gives "5 Documento(s) - Tipo 3.zip". path_Out is joined
             ' by plain concatenation, so it must already end with a path separator.
@@ -543,7 +543,7 @@ Partial Public Class mDocs
             ' message is skipped.
             .yn = False
             Try
-                .yn = CType(doDoc, _cDocs).ynImportar(.cboTit, udtDoc.hdlTip, udtDoc.hdlTit, udtDoc.hdlRtf, _
+                .yn = doDoc.ynImportar(.cboTit, udtDoc.hdlTip, udtDoc.hdlTit, udtDoc.hdlRtf, _
                                                       udtDoc.totTips, udtDoc.totTits)
                 If .yn Then
                     totTips.Text = "de " & udtDoc.totTips

@@ -1,14 +1,14 @@
 Namespace Global.GreatMark
 
     ''' <summary>
-    ''' Default interface of the collections store (the members mColecoes reaches through
-    ''' CType(doAce, _cbAce)) and the record logic they share with cbAce.
+    ''' The collections store (doAce): seven collections, their lookup lists, the shared places lists
+    ''' and the caption of the Diversos collection.
     ''' Each collection keeps, in its own folder, a random-access item file (bd*Tits), its notes as
     ''' RTF in one binary file (bd*Rtf, offset and length in the item), a totals file (bd*Tot: units
     ''' and cost of the collection) and its themes and states lists (bd*Temas, bd*Esta). Items and
     ''' list entries are numbered from 1; lookup numbers in an item are list positions, 0 = none.
     ''' </summary>
-    Public Class _cbAce
+    Public Class cbAce
 
         Public Structure recItem
             <VBFixedString(33)> Public tit As String
@@ -45,14 +45,14 @@ Namespace Global.GreatMark
         End Structure
 
         ''' <summary>File prefixes by selAcervo (1 Livros … 7 Filatelia).</summary>
-        Protected Shared ReadOnly prefixos() As String = {"", "Liv", "Mus", "Use", "Mod", "Lic", "Moe", "Sel"}
+        Private Shared ReadOnly prefixos() As String = {"", "Liv", "Mus", "Use", "Mod", "Lic", "Moe", "Sel"}
 
         ''' <summary>A fixed-width field as text: without its padding (blanks or NULs).</summary>
-        Protected Shared Function texto(ByVal campo As String) As String
+        Private Shared Function texto(ByVal campo As String) As String
             Return If(campo, String.Empty).Replace(ControlChars.NullChar, " "c).Trim()
         End Function
 
-        Protected Shared Function totalRecs(ByVal hdl As Short, ByVal lenRec As Integer) As Integer
+        Private Shared Function totalRecs(ByVal hdl As Short, ByVal lenRec As Integer) As Integer
             Return CInt(LOF(hdl) \ lenRec)
         End Function
 
@@ -64,13 +64,13 @@ Namespace Global.GreatMark
             Return texto(rec.tit)
         End Function
 
-        Protected Shared Function getItem(ByVal hdlTit As Short, ByVal idx As Integer) As recItem
+        Private Shared Function getItem(ByVal hdlTit As Short, ByVal idx As Integer) As recItem
             Dim rec As New recItem
             If idx >= 1 AndAlso idx <= totalRecs(hdlTit, Len(rec)) Then FileGet(hdlTit, rec, idx)
             Return rec
         End Function
 
-        Protected Shared Function getRtf(ByVal hdlRtf As Short, ByRef rec As recItem) As String
+        Private Shared Function getRtf(ByVal hdlRtf As Short, ByRef rec As recItem) As String
             If rec.lenRtf <= 0 Then Return String.Empty
             Dim bytes(rec.lenRtf - 1) As Byte
             FileGet(hdlRtf, bytes, rec.posRtf)
@@ -81,27 +81,27 @@ Namespace Global.GreatMark
         ''' Writes the notes of rec: in place when they fit where the old ones were, else at the end of
         ''' the file (defragTotalTits reclaims the gaps).
         ''' </summary>
-        Protected Shared Sub putRtf(ByVal hdlRtf As Short, ByRef rec As recItem, ByVal rtf As String)
+        Private Shared Sub putRtf(ByVal hdlRtf As Short, ByRef rec As recItem, ByVal rtf As String)
             Dim bytes() As Byte = System.Text.Encoding.UTF8.GetBytes(If(rtf, String.Empty))
             If bytes.Length > rec.lenRtf OrElse rec.posRtf < 1 Then rec.posRtf = CInt(LOF(hdlRtf)) + 1
             rec.lenRtf = bytes.Length
             If bytes.Length > 0 Then FilePut(hdlRtf, bytes, rec.posRtf)
         End Sub
 
-        Protected Shared Function getTotais(ByVal hdlTot As Short) As recTotais
+        Private Shared Function getTotais(ByVal hdlTot As Short) As recTotais
             Dim tot As New recTotais
             If LOF(hdlTot) > 0 Then FileGet(hdlTot, tot, 1)
             Return tot
         End Function
 
         ''' <summary>Dates the form's pickers accept (from 1753); an unset date gives today.</summary>
-        Protected Shared Function dataValida(ByVal d As Date) As Date
+        Private Shared Function dataValida(ByVal d As Date) As Date
             If d.Year < 1753 Then Return Date.Today
             Return d
         End Function
 
         ''' <summary>Copies an item into the form's fields (getOneNomeTit and a search hit).</summary>
-        Protected Shared Sub putItemOut(ByRef rec As recItem, ByVal hdlRtf As Short, ByRef autor As String, ByRef editor As String,
+        Private Shared Sub putItemOut(ByRef rec As recItem, ByVal hdlRtf As Short, ByRef autor As String, ByRef editor As String,
                                         ByRef rtf As String, ByRef bytesRtf As Integer, ByRef numUni As Integer,
                                         ByRef precoUni As Double, ByRef totCustoUni As Double, ByRef nTema As Integer,
                                         ByRef nEstado As Integer, ByRef nPais As Integer, ByRef nSitio As Integer,
@@ -234,15 +234,6 @@ Namespace Global.GreatMark
             stopCmd = False
             Return -1
         End Function
-
-    End Class
-
-    ''' <summary>
-    ''' The collections store (doAce): seven collections, their lookup lists, the shared places lists
-    ''' and the caption of the Diversos collection.
-    ''' </summary>
-    Public Class cbAce
-        Inherits _cbAce
 
         Public Structure recNome
             <VBFixedString(15)> Public nome As String
