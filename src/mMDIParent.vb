@@ -493,14 +493,14 @@ Public Class mMDIParent
                 ' gives a 1000x800 canvas with the image at (100,100).
                 mypicCtrl.CanvasSize = New Size(gbmp.Size.Width + 200, gbmp.Size.Height + 200)
                 mypicCtrl.ImageLocation = New Point(100, 100)
-                mypicCtrl.CanvasImage = CType(gbmp, Drawing.Image)
+                mypicCtrl.CanvasImage = gbmp
             Catch
                 ' If the file cannot be loaded, the image already in the active PictureBox is used
                 ' instead.
                 gbmp = mypicCtrl2.Image
                 mypicCtrl.CanvasSize = New Size(gbmp.Size.Width + 200, gbmp.Size.Height + 200)
                 mypicCtrl.ImageLocation = New Point(100, 100)
-                mypicCtrl.CanvasImage = CType(gbmp, Drawing.Image)
+                mypicCtrl.CanvasImage = gbmp
                 gbmp = Nothing
             End Try
 
