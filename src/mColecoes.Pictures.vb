@@ -600,20 +600,20 @@ Partial Public Class mColecoes
                 Me.btnBulletedList.Checked = False
                 Me.btnNumberedList.Checked = False
 
-                Dim lp1 = New ExtendedRichTextBox.ParaListStyle
-                With lp1
+                Dim lstStyle = New ExtendedRichTextBox.ParaListStyle
+                With lstStyle
                     .Type = ExtendedRichTextBox.ParaListStyle.ListType.None
                     .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
-                    rtfDoc.SelectionListType = lp1
+                    rtfDoc.SelectionListType = lstStyle
                 End With
             Else
                 Me.btnBulletedList.Checked = False
                 Me.btnNumberedList.Checked = True
-                Dim lp2 = New ExtendedRichTextBox.ParaListStyle
-                With lp2
+                Dim lstStyle = New ExtendedRichTextBox.ParaListStyle
+                With lstStyle
                     .Type = ExtendedRichTextBox.ParaListStyle.ListType.Numbered
                     .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
-                    rtfDoc.SelectionListType = lp2
+                    rtfDoc.SelectionListType = lstStyle
                 End With
             End If
 
@@ -626,22 +626,22 @@ Partial Public Class mColecoes
             If btnBulletedList.Checked = True Then
                 Me.btnBulletedList.Checked = False
                 Me.btnNumberedList.Checked = False
-                Dim lp1 = New ExtendedRichTextBox.ParaListStyle
-                With lp1
+                Dim lstStyle = New ExtendedRichTextBox.ParaListStyle
+                With lstStyle
                     ' Unchecking applies ListType.None, which removes the list from the selected
                     ' paragraphs.
                     .Type = ExtendedRichTextBox.ParaListStyle.ListType.None
                     .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
-                    rtfDoc.SelectionListType = lp1
+                    rtfDoc.SelectionListType = lstStyle
                 End With
             Else
                 Me.btnBulletedList.Checked = True
                 Me.btnNumberedList.Checked = False
-                Dim lp2 = New ExtendedRichTextBox.ParaListStyle
-                With lp2
+                Dim lstStyle = New ExtendedRichTextBox.ParaListStyle
+                With lstStyle
                     .Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
                     .Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
-                    rtfDoc.SelectionListType = lp2
+                    rtfDoc.SelectionListType = lstStyle
                 End With
             End If
 

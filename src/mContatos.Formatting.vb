@@ -404,17 +404,17 @@ fim:
                 ' checked.
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = False
-                Dim acumulatedStyle As New ExtendedRichTextBox.ParaListStyle
-                acumulatedStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
-                acumulatedStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
-                rtfDoc.SelectionListType = acumulatedStyle
+                Dim lstStyle As New ExtendedRichTextBox.ParaListStyle
+                lstStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                lstStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
+                rtfDoc.SelectionListType = lstStyle
             Else
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = True
-                Dim acumulatedStyle As New ExtendedRichTextBox.ParaListStyle
-                acumulatedStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                acumulatedStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
-                rtfDoc.SelectionListType = acumulatedStyle
+                Dim lstStyle As New ExtendedRichTextBox.ParaListStyle
+                lstStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                lstStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
+                rtfDoc.SelectionListType = lstStyle
             End If
         Catch ex As Exception
         End Try
@@ -428,17 +428,17 @@ fim:
             If btnBulletedList.Checked Then
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = False
-                Dim acumulatedStyle As New ExtendedRichTextBox.ParaListStyle
-                acumulatedStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
-                acumulatedStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
-                rtfDoc.SelectionListType = acumulatedStyle
+                Dim lstStyle As New ExtendedRichTextBox.ParaListStyle
+                lstStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.None
+                lstStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.ParentheticalDecimal
+                rtfDoc.SelectionListType = lstStyle
             Else
                 btnBulletedList.Checked = True
                 btnNumberedList.Checked = False
-                Dim acumulatedStyle As New ExtendedRichTextBox.ParaListStyle
-                acumulatedStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
-                acumulatedStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
-                rtfDoc.SelectionListType = acumulatedStyle
+                Dim lstStyle As New ExtendedRichTextBox.ParaListStyle
+                lstStyle.Type = ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                lstStyle.Style = ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
+                rtfDoc.SelectionListType = lstStyle
             End If
         Catch ex As Exception
         End Try

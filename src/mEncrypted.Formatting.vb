@@ -61,19 +61,19 @@ Partial Public Class mEncrypted
             If btnNumberedList.Checked Then
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = False
-                Dim z As New caSharp.ExtendedRichTextBox.ParaListStyle
+                Dim lstStyle As New caSharp.ExtendedRichTextBox.ParaListStyle
 
-                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
-                z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
-                rtfDoc.SelectionListType = z
+                lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
+                lstStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
+                rtfDoc.SelectionListType = lstStyle
             Else
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = True
-                Dim z As New caSharp.ExtendedRichTextBox.ParaListStyle
+                Dim lstStyle As New caSharp.ExtendedRichTextBox.ParaListStyle
 
-                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
-                z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
-                rtfDoc.SelectionListType = z
+                lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Numbered
+                lstStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
+                rtfDoc.SelectionListType = lstStyle
             End If
         Catch ex As Exception
         End Try
@@ -84,19 +84,19 @@ Partial Public Class mEncrypted
             If btnBulletedList.Checked Then
                 btnBulletedList.Checked = False
                 btnNumberedList.Checked = False
-                Dim z As New caSharp.ExtendedRichTextBox.ParaListStyle
+                Dim lstStyle As New caSharp.ExtendedRichTextBox.ParaListStyle
 
-                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
-                z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
-                rtfDoc.SelectionListType = z
+                lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.None
+                lstStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.Period
+                rtfDoc.SelectionListType = lstStyle
             Else
                 btnBulletedList.Checked = True
                 btnNumberedList.Checked = False
-                Dim z As New caSharp.ExtendedRichTextBox.ParaListStyle
+                Dim lstStyle As New caSharp.ExtendedRichTextBox.ParaListStyle
 
-                z.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Bullet
-                z.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
-                rtfDoc.SelectionListType = z
+                lstStyle.Type = caSharp.ExtendedRichTextBox.ParaListStyle.ListType.Bullet
+                lstStyle.Style = caSharp.ExtendedRichTextBox.ParaListStyle.ListStyle.NoNumber
+                rtfDoc.SelectionListType = lstStyle
 
             End If
         Catch ex As Exception
