@@ -472,15 +472,12 @@ Partial Public Class mAbr
     End Sub
 
     ''' <summary>
-    ''' Counts matches from the start point to the end and reports the count together with the text
-    ''' length held in udt.start.
+    ''' Counts matches from the start of the text to the end and reports the count together with
+    ''' the text length held in udt.start.
     ''' </summary>
     Private Sub FindOcorrencias()
         idxJ = 0
-        If lastFind < 0 Then lastFind = 0
-        If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind > rtfDoc.TextLength Then lastFind = 0
+        lastFind = 0
         udt.start = rtfDoc.TextLength
         For i As Integer = 1 To udt.start
             lastFind = rtfDoc.Find(gsFindText, lastFind, rtfFinds)

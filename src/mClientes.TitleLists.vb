@@ -310,10 +310,7 @@ Partial Public Class mClientes
 
     Private Sub FindOcorrencias()
         idxJ = 0
-        If lastFind < 0 Then lastFind = 0
-        If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind > rtfDoc.TextLength Then lastFind = 0
+        lastFind = 0
         udt.start = rtfDoc.TextLength
         For idxI = 1 To udt.start
             lastFind = rtfDoc.Find(gsFindText, lastFind, rtfFinds)

@@ -290,10 +290,7 @@ Partial Public Class mColecoes
 
     Private Sub FindOcorrencias()
         idxJ = 0
-        If lastFind < 0 Then lastFind = 0
-        If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind > rtfDoc.TextLength Then lastFind = 0
+        lastFind = 0
         ' Holds the text length, used both as the loop bound and as the character total in the
         ' message.
         udt.start = rtfDoc.TextLength

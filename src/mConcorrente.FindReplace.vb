@@ -328,14 +328,7 @@ Partial Public Class mConcorrente
     Private Sub FindOcorrencias()
 
         idxJ = Nothing
-        If lastFind < 0 Then lastFind = 0
-        'Se o rtfDoc_MouseUp ou rtfDoc_KeyUp posteriormente alteraram
-        If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        'Se substituímos a inicial e procedemos à busca na final
-        If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind > rtfDoc.TextLength Then
-            lastFind = 0
-        End If
+        lastFind = 0
 
         ' The length is read once; counting does not change the text, so it also serves as the
         ' character total shown below.

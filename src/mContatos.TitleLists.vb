@@ -259,10 +259,7 @@ Partial Public Class mContatos
 
     Private Sub FindOcorrencias()
         idxJ = 0
-        If lastFind < 0 Then lastFind = 0
-        If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind > rtfDoc.TextLength Then lastFind = 0
+        lastFind = 0
         ' udt.start holds the text length here. It is both the pass limit and the total shown in
         ' the message.
         udt.start = rtfDoc.TextLength

@@ -304,11 +304,7 @@ Partial Public Class mDocs
 #Region " Procurar Ocorrencias e Total de carateres."
     Private Sub FindOcorrencias()
         idxJ = 0
-        ' Unlike FindAndReplace, both directions move the start one past the caret.
-        If lastFind < 0 Then lastFind = 0
-        If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind > rtfDoc.TextLength Then lastFind = 0
+        lastFind = 0
 
         ' udt.start holds the character count taken before counting. It is both the loop cap and
         ' the total reported.

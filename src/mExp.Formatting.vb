@@ -447,16 +447,7 @@ Partial Public Class mExp
   End Sub
   Private Sub FindOcorrencias()
     idxJ = 0
-    If lastFind < 0 Then lastFind = 0
-    If lastFind > rtfDoc.SelectionStart Then
-      lastFind = rtfDoc.SelectionStart + 1
-    End If
-    If lastFind < rtfDoc.SelectionStart Then
-      lastFind = rtfDoc.SelectionStart + 1
-    End If
-    If lastFind > rtfDoc.TextLength Then
-      lastFind = 0
-    End If
+    lastFind = 0
 
     ' The text length is kept as a fixed bound for the loop and for the message.
     udt.start = rtfDoc.TextLength

@@ -632,12 +632,7 @@ Partial Public Class mIllustrated
 
     Private Sub FindOcorrencias()
         idxJ = 0
-        ' Counting begins at the caret or one past it, not at the start of the text, so earlier
-        ' occurrences are not counted.
-        If lastFind < 0 Then lastFind = 0
-        If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind > rtfDoc.TextLength Then lastFind = 0
+        lastFind = 0
 
         ' udt.start holds the text length at the start. It is both the loop limit and the
         ' character total in the message.

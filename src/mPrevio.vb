@@ -666,10 +666,7 @@ Public Class mPrevio
 
     Private Sub FindOcorrencias()
         idxJ = 0
-        If lastFind < 0 Then lastFind = 0
-        If lastFind > rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind < rtfDoc.SelectionStart Then lastFind = rtfDoc.SelectionStart + 1
-        If lastFind > rtfDoc.TextLength Then lastFind = 0
+        lastFind = 0
         ' udt.start holds the text length. It bounds the loop and is reported as the character
         ' total.
         udt.start = rtfDoc.TextLength

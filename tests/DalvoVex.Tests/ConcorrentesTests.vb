@@ -353,7 +353,7 @@ Namespace DalvoVex.Tests
                 Assert.Contains("2 substituições", responder(Sub() f.substituirTudo.PerformClick()).Single())
                 Assert.StartsWith("gama beta gama", f.rtfDoc.Text)
                 f.cboTxtEncontrar.Text = "gama"
-                f.rtfDoc.Select(f.rtfDoc.TextLength, 0) ' from the end the count wraps to the start
+                f.rtfDoc.Select(f.rtfDoc.TextLength, 0) ' the count covers the whole text wherever the caret is
                 Assert.Contains("Ocorrência(s): 2", responder(Sub() f.contarMatch.PerformClick()).Single())
             End Sub)
         End Sub

@@ -208,11 +208,12 @@ Namespace DalvoVex.Tests
                     msgs = responder(Sub() clicar(f, "contarMatch_Click"))
                     Assert.StartsWith("Ocorrência(s): 1", msgs.Single)
 
-                    ' Matches side by side all count; once a count has run to the end, the next
-                    ' count and the next find start again at the first character.
+                    ' Matches side by side all count, and the count covers the whole text wherever
+                    ' the caret is; once a count has run to the end, the next find starts again at
+                    ' the first character.
                     f.rtfDoc.Text = "gatogato gato"
                     f.cboTxtEncontrar.Text = "gato"
-                    f.rtfDoc.Select(0, 0)
+                    f.rtfDoc.Select(5, 0)
                     Assert.StartsWith("Ocorrência(s): 3", responder(Sub() clicar(f, "contarMatch_Click")).Single)
                     Assert.StartsWith("Ocorrência(s): 3", responder(Sub() clicar(f, "contarMatch_Click")).Single)
                     clicar(f, "Adiante_Click")
