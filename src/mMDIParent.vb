@@ -516,7 +516,6 @@ Public Class mMDIParent
         Dim mdiChild As Form = ActiveMdiChild
         ' An open Prévios window is reused; otherwise a new one is created.
         If mdiChild IsNot Nothing AndAlso mdiChild.Text = "Prévios" Then
-            If mdiChild Is Nothing Then Exit Sub
             Dim myTxtCxChild As caSharp.ExtendedRichTextBox = TryCast(mdiChild.ActiveControl, caSharp.ExtendedRichTextBox)
             myTxtCxChild.Rtf = cxLogin.rtfTmp.Rtf
         Else
