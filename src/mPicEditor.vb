@@ -10,9 +10,9 @@ Public Class mPicEditor
         My.Settings.sizeAmpliar = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
         My.Settings.locAmpliar = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
         Try
-            ' gbmp is Nothing after a failed load, so this call can throw. The error is ignored so
-            ' that closing still goes ahead.
-            gbmp.Dispose()
+            ' gbmp is shared by every editor window, so it is disposed only while it is the picture
+            ' this window shows. The error is ignored so that closing still goes ahead.
+            If gbmp Is Canvas1.CanvasImage Then gbmp.Dispose()
         Catch ex As Exception
 
         End Try

@@ -28,7 +28,10 @@ Namespace DalvoVex.Tests
 
         <Fact>
         Public Sub CinzaRodar90ESalvarPng_DaImagemCinzentaDeLadosTrocados()
+            Dim outro As mPicEditor = editor(imagem("outra.png", 5, 5, Color.Green))
             Dim f As mPicEditor = editor(imagem("foto.png", 40, 20, Color.FromArgb(200, 40, 10)))
+            ' Closing another editor leaves this one's picture whole.
+            outro.Close()
             f.EscalaZinza_Img.PerformClick()
             f.rodar_90.PerformClick()
             Dim saida As String = arquivoNovo("cinza.png")
